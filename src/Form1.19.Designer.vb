@@ -1,0 +1,64 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PicGameOver_J01 As PictureBox
+    Friend WithEvents PicGameOver_J02 As PictureBox
+    Friend WithEvents PicGameOver_J03 As PictureBox
+    Friend WithEvents PicItem0_0 As PictureBox
+    Friend WithEvents PicJ1_Shot1_0 As PictureBox
+    Friend WithEvents PicJ1_Shot1_1 As PictureBox
+    Friend WithEvents PicJ1_Shot1_2 As PictureBox
+    Friend WithEvents PicJ1_Shot1_0_Stf00 As PictureBox
+    Friend WithEvents PicJ2_Shot1_0 As PictureBox
+    Friend WithEvents PicJ2_Shot1_1 As PictureBox
+    Friend WithEvents PicJ2_Shot1_0_Stf00 As PictureBox
+    Friend WithEvents PicJ2_Shot1_1_Stf00 As PictureBox
+    Friend WithEvents PicJ3_Shot1_1 As PictureBox
+    Friend WithEvents PicJ3_Shot1_2 As PictureBox
+    Friend WithEvents PicJ3_Shot1_0_Stf00 As PictureBox
+    Friend WithEvents PicJ3_Shot1_1_Stf00 As PictureBox
+    Friend WithEvents PicJ1_Shot2_0 As PictureBox
+    Friend WithEvents PicJ1_Shot2_1 As PictureBox
+    Friend WithEvents PicJ1_Shot2_2 As PictureBox
+    Friend WithEvents PicJ1_Shot2_0_Stf00 As PictureBox
+    Friend WithEvents PicJ2_Shot2_0 As PictureBox
+    Friend WithEvents PicJ2_Shot2_1 As PictureBox
+    Friend WithEvents PicJ2_Shot2_0_Stf00 As PictureBox
+    Friend WithEvents PicJ2_Shot2_1_Stf00 As PictureBox
+    Friend WithEvents PicJ3_Shot2_1 As PictureBox
+    Friend WithEvents PicJ3_Shot2_2 As PictureBox
+    Friend WithEvents PicJ3_Shot2_0_Stf00 As PictureBox
+    Friend WithEvents PicJ3_Shot2_1_Stf00 As PictureBox
+    Friend WithEvents PicText_StageEnd_1_1 As PictureBox
+    Friend WithEvents PicText_CGOA_1_1 As PictureBox
+    Friend WithEvents PicText_AllClear_1_1 As PictureBox
+    Friend WithEvents PicText_GoodShooter_1_1 As PictureBox
+    Friend WithEvents PicText_ThankYou_1_1 As PictureBox
+    Friend WithEvents PicText_SRSG_1_1 As PictureBox
+    Friend WithEvents PicText_FlightVulcan_1_1 As PictureBox
+    Friend WithEvents PicText_EnemyRoll_1_1 As PictureBox
+    Friend WithEvents PicText_FinalEnemy_1_1 As PictureBox
+    Friend WithEvents PicText_EndEnemyRoll_1_1 As PictureBox
+    Friend WithEvents PicText_CGCA_1_1 As PictureBox
+
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Stage1ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Stage2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Stage3ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Stage4ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StageEndToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StageAllToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FormToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TitleBarOnToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TitleBarOffToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiType1ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiType2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiType3ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo1ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo3ToolStripMenuItem As ToolStripMenuItem
+End Class
