@@ -42,4 +42,5 @@ Partial Class Form1
     Friend WithEvents MouseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MousePlayOnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MousePlayOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DisplayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

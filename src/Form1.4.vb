@@ -1,9 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public m_Jiki_No As Integer
-    Public m_Jiki_Suu As Integer
-
     Public Sub Ptn_DrawBack2_0_0_Bou01(ByVal CanvasWork As Bitmap, ByVal Img As Image)
 
         If m_Back_No = 3 Or m_Back_No = 5 Then

@@ -4,6 +4,8 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
+	Public Const RAD As Double = PI / 180
+
 	'-----------------------------------------------------------------------------------
 	
 	Public Sub MoveTeki1_1_CLR_V10_Val0_0_0()

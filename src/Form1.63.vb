@@ -85,34 +85,43 @@ Partial Public Class Form1
 
     End Sub 'SetTeki1_1_V36_Val0
     Public Sub MoveTeki1_1_V36_Val0_0_0()
+        MoveTeki1_1_V36(ch_Teki1_1_V36_Val0_0_0_x, ch_Teki1_1_V36_Val0_0_0_y, ch_Teki1_1_V36_Val0_0_0_dx, ch_Teki1_1_V36_Val0_0_0_dy, ch_Teki1_1_V36_Val0_0_0_dr, ch_Teki1_1_V36_Val0_0_0_active)
+    End Sub
+    Public Sub MoveTeki1_1_V36_Val0_0_1()
+        MoveTeki1_1_V36(ch_Teki1_1_V36_Val0_0_1_x, ch_Teki1_1_V36_Val0_0_1_y, ch_Teki1_1_V36_Val0_0_1_dx, ch_Teki1_1_V36_Val0_0_1_dy, ch_Teki1_1_V36_Val0_0_1_dr, ch_Teki1_1_V36_Val0_0_1_active)
+    End Sub
+    ''' <summary>
+    ''' Moves one V36 bullet set (_0_0_0 or _0_0_1), whose arrays are passed in.
+    ''' </summary>
+    Private Sub MoveTeki1_1_V36(V36_x(,) As Double, V36_y(,) As Double, V36_dx(,) As Integer, V36_dy(,) As Integer, V36_dr(,) As Double, V36_active(,) As Integer)
         For ix As Integer = 0 To 64
             For ie1 As Integer = 0 To 35
-                If ch_Teki1_1_V36_Val0_0_0_active(ix, ie1) = 1 Then
+                If V36_active(ix, ie1) = 1 Then
                     ' dx and dy are integer speeds scaled by the cosine and sine of the angle dr
                     ' in radians.
-                    ch_Teki1_1_V36_Val0_0_0_x(ix, ie1) += ch_Teki1_1_V36_Val0_0_0_dx(ix, ie1) * Cos(ch_Teki1_1_V36_Val0_0_0_dr(ix, ie1))
-                    ch_Teki1_1_V36_Val0_0_0_y(ix, ie1) += ch_Teki1_1_V36_Val0_0_0_dy(ix, ie1) * Sin(ch_Teki1_1_V36_Val0_0_0_dr(ix, ie1))
+                    V36_x(ix, ie1) += V36_dx(ix, ie1) * Cos(V36_dr(ix, ie1))
+                    V36_y(ix, ie1) += V36_dy(ix, ie1) * Sin(V36_dr(ix, ie1))
                     ' The culling bounds extend 60 pixels past the play area on each side. The
                     ' horizontal bounds are shifted by WG.
-                    If ch_Teki1_1_V36_Val0_0_0_x(ix, ie1) <= -60 + WG Or
-                        ch_Teki1_1_V36_Val0_0_0_x(ix, ie1) >= B270 + WG + 60 Or
-                        ch_Teki1_1_V36_Val0_0_0_y(ix, ie1) <= -60 Or
-                        ch_Teki1_1_V36_Val0_0_0_y(ix, ie1) >= B480 + 60 Then
+                    If V36_x(ix, ie1) <= -60 + WG Or
+                        V36_x(ix, ie1) >= B270 + WG + 60 Or
+                        V36_y(ix, ie1) <= -60 Or
+                        V36_y(ix, ie1) >= B480 + 60 Then
                         ' A culled bullet is parked far to the right and centred vertically. It is
                         ' then stopped and marked inactive until it is fired again.
-                        ch_Teki1_1_V36_Val0_0_0_x(ix, ie1) = B270 + 2550
-                        ch_Teki1_1_V36_Val0_0_0_y(ix, ie1) = (B480 - 10) / 2
-                        ch_Teki1_1_V36_Val0_0_0_dx(ix, ie1) = 0
-                        ch_Teki1_1_V36_Val0_0_0_dy(ix, ie1) = 0
-                        ch_Teki1_1_V36_Val0_0_0_active(ix, ie1) = 0
+                        V36_x(ix, ie1) = B270 + 2550
+                        V36_y(ix, ie1) = (B480 - 10) / 2
+                        V36_dx(ix, ie1) = 0
+                        V36_dy(ix, ie1) = 0
+                        V36_active(ix, ie1) = 0
                     End If
 
                     ' Only bullets right of x = 0 are tested against the ship.
-                    If ch_Teki1_1_V36_Val0_0_0_x(ix, ie1) > 0 Then
+                    If V36_x(ix, ie1) > 0 Then
                         If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
                             '自機に跳ね返った
-                            If ch_Teki1_1_V36_Val0_0_0_x(ix, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V36_Val0_0_0_x(ix, ie1) <= ch_Jiki1_1_Px + 30 Then
-                                If ch_Teki1_1_V36_Val0_0_0_y(ix, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_V36_Val0_0_0_y(ix, ie1) <= ch_Jiki1_1_Py + 70 Then
+                            If V36_x(ix, ie1) >= ch_Jiki1_1_Px + 20 And V36_x(ix, ie1) <= ch_Jiki1_1_Px + 30 Then
+                                If V36_y(ix, ie1) >= ch_Jiki1_1_Py + 30 And V36_y(ix, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1
 
                                 End If

@@ -7,7 +7,6 @@ Partial Public Class Form1
 #Region "member"
 
 
-    Public m_Jiki_Suu_Gage_On As Integer
 
 
 #End Region
