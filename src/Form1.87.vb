@@ -284,7 +284,7 @@ Partial Public Class Form1
     ''' is checked, 0 when it is not. The flag therefore always follows the check mark, unlike the
     ''' count and mouse handlers.
     ''' </summary>
-    Private Sub ScoreToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ScoreToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ScoreToolStripMenuItem.Click
         If (ScoreToolStripMenuItem.Checked = True) Then
             m_Score_On = 1
         End If
@@ -296,7 +296,7 @@ Partial Public Class Form1
     ''' Every click writes m_Jiki_Suu_Gage_On: 1 when the item is checked, 0 when it is not, so the
     ''' flag always matches the check mark.
     ''' </summary>
-    Private Sub JikiSuuGageToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub JikiSuuGageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JikiSuuGageToolStripMenuItem.Click
         If (JikiSuuGageToolStripMenuItem.Checked = True) Then
             m_Jiki_Suu_Gage_On = 1
         End If
@@ -307,7 +307,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' m_Gage_On follows the check mark of this item: 1 when it is checked, 0 when it is not.
     ''' </summary>
-    Private Sub CircleLineGageToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CircleLineGageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CircleLineGageToolStripMenuItem.Click
         If (CircleLineGageToolStripMenuItem.Checked = True) Then
             m_Gage_On = 1
         End If
@@ -320,7 +320,7 @@ Partial Public Class Form1
     ''' Pausing stops Timer1 from raising Tick, so anything driven by the timer freezes. Unchecking
     ''' the item enables the timer again and play resumes from the same state.
     ''' </summary>
-    Private Sub StopToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub StopToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StopToolStripMenuItem.Click
         If (StopToolStripMenuItem.Checked = True) Then
             Timer1.Enabled = False
         End If
