@@ -25,8 +25,8 @@ Partial Public Class Form1
 
         Dim GageH As Integer
 
-        ' GageH moves the whole block down 30 px.
-        GageH = 30
+        ' GageH moves the whole block down 30 px, and m_Gage_Y (F3 0, F4 450) further.
+        GageH = 30 + m_Gage_Y
 
         Dim MyPen0 As Pen
         MyPen0 = New Pen(Cl1, 2)

@@ -30,6 +30,15 @@ Module GameDriver
         Return Game
     End Function
 
+    ''' <summary>Runs the steps of a test on the game, then closes its window.</summary>
+    Sub Play(Game As Form1, Steps As Action(Of Form1))
+        Try
+            Steps(Game)
+        Finally
+            Game.Close()
+        End Try
+    End Sub
+
     Private Sub Raise(Target As Object, OnEvent As String, Args As EventArgs)
         Dim Method As MethodInfo = Nothing
         Dim Type As Type = Target.GetType()
