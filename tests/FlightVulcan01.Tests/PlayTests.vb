@@ -97,10 +97,21 @@ Public Class PlayTests
             End Sub)
     End Sub
 
+    Private Function EnemyBulletsInFlight(Game As Form1) As Integer
+        Return GetType(Form1).GetFields().Where(Function(Field) Field.Name.StartsWith("ch_Teki1_1_") And Field.Name.EndsWith("_active")) _
+            .Sum(Function(Field) CType(Field.GetValue(Game), Integer(,)).Cast(Of Integer)().Count(Function(Active) Active = 1))
+    End Function
+
     <Fact>
-    Public Sub ShotsDestroyEnemiesAndScore()
+    Public Sub EnemiesEnterFireAndFallToShots()
         Play(StartStageOne(),
             Sub(Game)
+                Dim BackPy As Integer = Game.ch_Back0_0_0_Py
+                Tick(Game)
+                Assert.NotEqual(BackPy, Game.ch_Back0_0_0_Py)
+                KeyDown(Game, Keys.I)
+                TickUntil(Game, Function() EnemyBulletsInFlight(Game) > 0)
+                Assert.Contains(1, Game.ch_Teki1_1_Active)
                 KeyDown(Game, Keys.Space)
                 TickUntil(Game, Function() Game.m_Gekituisuu > 0)
                 Assert.True(Game.m_Score_p1 > 0)
@@ -217,6 +228,29 @@ Public Class PlayTests
                 Assert.Equal(Px + 40, Game.ch_Jiki1_1_Px)
                 Click(Game)
                 Assert.Equal(1, Game.ch_Jiki1_1_Shot1_1_No)
+            End Sub)
+    End Sub
+
+    Private Function Track() As String
+        Dim Audio As Object = FlightVulcan01.My.MyProject.Computer.Audio
+        Dim Player = Audio.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Single(Function(Field) Field.FieldType Is GetType(Media.SoundPlayer))
+        Return IO.Path.GetFileName(CType(Player.GetValue(Audio), Media.SoundPlayer).SoundLocation)
+    End Function
+
+    <Fact>
+    Public Sub EachStageStartsItsTrack()
+        Play(StartGame(),
+            Sub(Game)
+                Tick(Game, 2)
+                Assert.Equal("SoundBgm00.wav", Track())
+                Dim Stages = {Game.Stage1ToolStripMenuItem, Game.Stage2ToolStripMenuItem, Game.Stage3ToolStripMenuItem, Game.Stage4ToolStripMenuItem, Game.StageEndToolStripMenuItem}
+                For No As Integer = 1 To 5
+                    Stages(No - 1).PerformClick()
+                    Tick(Game, 200)
+                    Assert.Equal("SoundBgm0" & (No - 1) & ".wav", Track())
+                    Tick(Game)
+                    Assert.Equal("SoundBgm0" & No & ".wav", Track())
+                Next
             End Sub)
     End Sub
 End Class
