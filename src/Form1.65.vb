@@ -9,9 +9,9 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Draws every active bullet of one V36 set (_0_0_0 or _0_0_1) onto CanvasWork for the current
-    ''' stage (m_Back_No 1 to 4); any other stage value draws nothing. The arrays must allow row index up to 56 and column
-    ''' index up to 35. Rows pick the sprite and columns 0 to 35 are the slots within a row. Active
-    ''' rows outside a stage's ranges are not drawn.
+    ''' stage (m_Back_No 1 to 4); any other stage value draws nothing. The arrays must allow row
+    ''' index up to 56 and column index up to 35. Rows pick the sprite and columns 0 to 35 are the
+    ''' slots within a row. Active rows outside a stage's ranges are not drawn.
     ''' </summary>
     Private Sub DrawTeki1_1_V36(ByVal CanvasWork As Bitmap, V36_x(,) As Double, V36_y(,) As Double, V36_dr(,) As Double, V36_active(,) As Integer)
         Dim tgt As Graphics
