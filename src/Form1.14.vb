@@ -74,6 +74,7 @@ Partial Public Class Form1
         Gr1_4.DrawImage(PicSt4_Fbs0_7.Image, ch_Teki1_1_Px(ti1_1) - 68 + 83 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1) + 4.7 * ch_Teki1_1_Rt1_5(ti1_1), ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67, 166, 166)
         Gr1_4.DrawImage(PicSt4_Fbs0_4.Image, ch_Teki1_1_Px(ti1_1) - 35 - 50 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - ch_Teki1_1_Rt1_3(ti1_1) - 8.2 * ch_Teki1_1_Rt1_4(ti1_1), ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85, 100, 200)
         Gr1_4.DrawImage(PicSt4_Fbs0_5.Image, ch_Teki1_1_Px(ti1_1) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1), ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85, 100, 200)
+        Gr1_4.Dispose()
 
         Dim Gr As Graphics
         Dim Mt As New Matrix
@@ -85,7 +86,7 @@ Partial Public Class Form1
         ' The transform also applies to the flame drawn below, so the flame turns with the engine.
         Gr.Transform = Mt
         Gr.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(ti1_1) - 55 - 70 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - ch_Teki1_1_Rt1_3(ti1_1) - 8.2 * ch_Teki1_1_Rt1_4(ti1_1) - 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122, 60, 60)
-        If (ch_Teki1_1_Py(ti1_1) >= 80 Or ch_Teki1_1_Py(ti1_1) <= B480 - 100) Then
+        If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100) Then
             ' Rnd.Next(12) lifts the flame by 0 to 11 pixels on each draw to make it flicker.
             Gr.DrawImage(PicSt4_Fbs0_10.Image, ch_Teki1_1_Px(ti1_1) - 55 - 70 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - ch_Teki1_1_Rt1_3(ti1_1) - 8.2 * ch_Teki1_1_Rt1_4(ti1_1) - 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40 + 4, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122 + 47 - Rnd.Next(12), 52, 76)
         Else
@@ -100,11 +101,15 @@ Partial Public Class Form1
         Gr3 = Graphics.FromImage(CanvasWork)
         Gr3.Transform = Mt3
         Gr3.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(ti1_1) - 55 + 70 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1) + 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122, 60, 60)
-        If (ch_Teki1_1_Py(ti1_1) >= 80 Or ch_Teki1_1_Py(ti1_1) <= B480 - 100) Then
+        If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100) Then
             Gr3.DrawImage(PicSt4_Fbs0_10.Image, ch_Teki1_1_Px(ti1_1) - 55 + 70 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1) + 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40 + 4, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122 + 47 - Rnd.Next(12), 52, 76)
         Else
             Gr3.DrawImage(PicSt4_Fbs0_10.Image, ch_Teki1_1_Px(ti1_1) - 55 + 70 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1) + 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40 + 4, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122 + 47, 52, 76)
         End If
+        Gr.Dispose()
+        Mt.Dispose()
+        Gr3.Dispose()
+        Mt3.Dispose()
 
     End Sub
 
