@@ -50,6 +50,8 @@ Partial Public Class Form1
                             ' bottom end: the flame stops at Py and the hull starts at Py - 5.
                             g3.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 5, 40, 40)
 
+                            g3.Dispose()
+                            GrpMr1.Dispose()
                         End If
 
                         If I = 4 Or I = 6 Then
@@ -78,6 +80,10 @@ Partial Public Class Form1
                             g3_2.DrawImage(PicBo00.Image, ch_Teki1_1_Px(I) - 15, ch_Teki1_1_Py(I) - 15, 60, 60)
 
 
+                            g3.Dispose()
+                            g3_2.Dispose()
+                            GrpMr1.Dispose()
+                            GrpMr1_2.Dispose()
                         End If
 
                         If I = 5 Or I = 7 Then
@@ -98,6 +104,10 @@ Partial Public Class Form1
                             g3_2.Transform = GrpMr1_2
                             g3_2.DrawImage(PicBo00.Image, ch_Teki1_1_Px(I) - 15, ch_Teki1_1_Py(I) - 15, 60, 60)
 
+                            g3.Dispose()
+                            g3_2.Dispose()
+                            GrpMr1.Dispose()
+                            GrpMr1_2.Dispose()
                         End If
 
                         If I >= 8 And I <= 10 Then
@@ -117,6 +127,8 @@ Partial Public Class Form1
                             g3.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 1, ch_Teki1_1_Py(I) - 5 + 5 - 5 * ch_Teki1_1_BkfCnt1_1(I)), New Size(28, 5 * ch_Teki1_1_BkfCnt1_1(I))), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
                             g3.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 5, 40, 40)
 
+                            g3.Dispose()
+                            GrpMr1.Dispose()
                         End If
 
                         If I >= 11 And I <= 13 Then
@@ -129,6 +141,8 @@ Partial Public Class Form1
                             g3.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 1, ch_Teki1_1_Py(I) - 5 + 5 - 5 * ch_Teki1_1_BkfCnt1_1(I)), New Size(28, 5 * ch_Teki1_1_BkfCnt1_1(I))), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
                             g3.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 5, 40, 40)
 
+                            g3.Dispose()
+                            GrpMr1.Dispose()
                         End If
 
                         If I >= 14 And I <= 18 Then
@@ -147,6 +161,8 @@ Partial Public Class Form1
                             g3.DrawImage(PicSzak2_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 2, ch_Teki1_1_Py(I) - 10 + 12 - 7 * ch_Teki1_1_BkfCnt1_1(I)), New Size(34, 7 * ch_Teki1_1_BkfCnt1_1(I))), New Rectangle(New Point(0, 0), New Size(34, 56)), GraphicsUnit.Pixel)
                             g3.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 10, 50, 50)
 
+                            g3.Dispose()
+                            GrpMr1.Dispose()
                         End If
 
                         If I >= 19 And I <= 21 Then
@@ -168,6 +184,8 @@ Partial Public Class Form1
                             g3.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 5 - 20 - 0.5 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 5 + 22 - 4.4 * ch_Teki1_1_Rt1_3(I), 40, 40)
                             g3.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 5 + 20 + 0.5 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 5 + 22 - 4.4 * ch_Teki1_1_Rt1_3(I), 40, 40)
 
+                            g3.Dispose()
+                            GrpMr1.Dispose()
                         End If
 
                         ' Slots 22-44 share one layered assembly, and nested ranges add parts by
@@ -282,6 +300,8 @@ Partial Public Class Form1
                                 g3.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 - 20 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) + 15,
                                                                                             ch_Teki1_1_Py(I) - 5 + 21 - 13 + 16 - 5 * ch_Teki1_1_BkfCnt1_1(I)), New Size(10, 5 * ch_Teki1_1_BkfCnt1_1(I))), New Rectangle(New Point(0, 0), New Size(10, 44)), GraphicsUnit.Pixel)
 
+                                g5.Dispose()
+                                GrpMr2.Dispose()
                             End If
 
                             If I >= 32 And I <= 44 Then
@@ -325,6 +345,10 @@ Partial Public Class Form1
                                 g3.DrawImage(PicSt1_Sfs3_3_Bkf01.Image, ch_Teki1_1_Px(I) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) - 2.2 * ch_Teki1_1_Rt1_4(I) + 34,
                              ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(I), 12, 7 * ch_Teki1_1_BkfCnt1_1(I))
 
+                                g5.Dispose()
+                                g6.Dispose()
+                                GrpMr2.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 38 And I <= 44 Then
@@ -356,6 +380,10 @@ Partial Public Class Form1
                                 g3.DrawImage(PicSt1_Sfs5_11_Bkf00.Image, ch_Teki1_1_Px(I) - 55 - 70 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) - 2.2 * ch_Teki1_1_Rt1_4(I) - 3.2 * ch_Teki1_1_Rt1_5(I) - 31 - 20 + 33,
                              ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 - 31 - 9 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(I), 34, 12 * ch_Teki1_1_BkfCnt1_1(I))
 
+                                g5.Dispose()
+                                g6.Dispose()
+                                GrpMr2.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 35 And I <= 44 Then
@@ -419,6 +447,8 @@ Partial Public Class Form1
                                 g6.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 55 - 70 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) - 2.2 * ch_Teki1_1_Rt1_4(I) - 3.2 * ch_Teki1_1_Rt1_5(I) + 50,
                                          ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38, 40, 40)
 
+                                g6.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 22 And I <= 31 Then
@@ -436,6 +466,8 @@ Partial Public Class Form1
 
                                 g3.DrawImage(PicSzak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 + 20 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 15,
                                                                                             ch_Teki1_1_Py(I) - 5 + 21 - 13 + 16 - 5 * ch_Teki1_1_BkfCnt1_1(I)), New Size(10, 5 * ch_Teki1_1_BkfCnt1_1(I))), New Rectangle(New Point(0, 0), New Size(10, 44)), GraphicsUnit.Pixel)
+                                g7.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 32 And I <= 44 Then
@@ -471,6 +503,10 @@ Partial Public Class Form1
                                 g3.DrawImage(PicSt1_Sfs3_3_Bkf01.Image, ch_Teki1_1_Px(I) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 2.2 * ch_Teki1_1_Rt1_4(I) + 34,
                              ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(I), 12, 7 * ch_Teki1_1_BkfCnt1_1(I))
 
+                                g6.Dispose()
+                                g7.Dispose()
+                                GrpMr4.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 38 And I <= 44 Then
@@ -498,6 +534,10 @@ Partial Public Class Form1
 
                                 g3.DrawImage(PicSt1_Sfs5_11_Bkf00.Image, ch_Teki1_1_Px(I) - 55 + 70 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 2.2 * ch_Teki1_1_Rt1_4(I) + 3.2 * ch_Teki1_1_Rt1_5(I) + 140 - 29 - 20 + 33,
                              ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 - 31 - 9 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(I), 34, 12 * ch_Teki1_1_BkfCnt1_1(I))
+                                g6.Dispose()
+                                g7.Dispose()
+                                GrpMr3.Dispose()
+                                GrpMr4.Dispose()
                             End If
 
                             If I >= 35 And I <= 44 Then
@@ -544,6 +584,8 @@ Partial Public Class Form1
                                 g6.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 55 + 70 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 2.2 * ch_Teki1_1_Rt1_4(I) + 3.2 * ch_Teki1_1_Rt1_5(I) + 50,
                          ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38, 40, 40)
 
+                                g6.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
 
@@ -571,6 +613,8 @@ Partial Public Class Form1
 
                             End If
 
+                            g3.Dispose()
+                            GrpMr1.Dispose()
                         End If
 
                         ' Every range test inside this block holds for slots 45-47, the repeated
@@ -661,6 +705,10 @@ Partial Public Class Form1
                                 g3.DrawImage(PicSt1_Sfs5_11_Bkf00.Image, ch_Teki1_1_Px(I) - 55 - 70 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) - 2.2 * ch_Teki1_1_Rt1_4(I) - 3.2 * ch_Teki1_1_Rt1_5(I) - 31 - 20 + 33,
                              ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 - 31 - 9 - 85 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(I), 34, 12 * ch_Teki1_1_BkfCnt1_1(I))
 
+                                g5.Dispose()
+                                g6.Dispose()
+                                GrpMr2.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 35 And I <= 47 Then
@@ -716,6 +764,8 @@ Partial Public Class Form1
                                 g6.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 55 - 70 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) - 2.2 * ch_Teki1_1_Rt1_4(I) - 3.2 * ch_Teki1_1_Rt1_5(I) + 50,
                          ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38 - 31, 40, 40)
 
+                                g6.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 32 And I <= 47 Then
@@ -749,6 +799,10 @@ Partial Public Class Form1
 
                                 g3.DrawImage(PicSt1_Sfs5_11_Bkf00.Image, ch_Teki1_1_Px(I) - 55 + 70 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 2.2 * ch_Teki1_1_Rt1_4(I) + 3.2 * ch_Teki1_1_Rt1_5(I) + 140 - 29 - 20 + 33,
                              ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 - 31 - 9 - 85 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(I), 34, 12 * ch_Teki1_1_BkfCnt1_1(I))
+                                g6.Dispose()
+                                g7.Dispose()
+                                GrpMr4.Dispose()
+                                GrpMr5.Dispose()
                             End If
 
 
@@ -799,6 +853,8 @@ Partial Public Class Form1
                                 g6.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(I) - 55 + 70 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 2.2 * ch_Teki1_1_Rt1_4(I) + 3.2 * ch_Teki1_1_Rt1_5(I) + 50,
                          ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38 - 31, 40, 40)
 
+                                g6.Dispose()
+                                GrpMr3.Dispose()
                             End If
 
                             If I >= 35 And I <= 47 Then
@@ -821,6 +877,8 @@ Partial Public Class Form1
 
                             End If
 
+                            g3.Dispose()
+                            GrpMr1.Dispose()
                         End If
 
 
@@ -841,6 +899,10 @@ Partial Public Class Form1
                             g3_2.Transform = GrpMr1_2
                             g3_2.DrawImage(PicBo1_0.Image, ch_Teki1_1_Px(I) - 15, ch_Teki1_1_Py(I) - 15, 60, 60)
 
+                            g3.Dispose()
+                            g3_2.Dispose()
+                            GrpMr1.Dispose()
+                            GrpMr1_2.Dispose()
                         End If
 
 
@@ -861,6 +923,10 @@ Partial Public Class Form1
                             g3_2.Transform = GrpMr1_2
                             g3_2.DrawImage(PicBo1_0.Image, ch_Teki1_1_Px(I) - 15, ch_Teki1_1_Py(I) - 15, 60, 60)
 
+                            g3.Dispose()
+                            g3_2.Dispose()
+                            GrpMr1.Dispose()
+                            GrpMr1_2.Dispose()
                         End If
 
                         'ステテコを出す
