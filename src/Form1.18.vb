@@ -4,6 +4,7 @@ Partial Public Class Form1
 #Region "Grobal Variants Teki DisPlay"
 
     Public Sub DisplayTeki_0_56_St4(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Only stage four draws here. For any other m_Back_No the canvas is left untouched and no
         ' explosion step runs for any slot.
@@ -22,17 +23,18 @@ Partial Public Class Form1
                     ' explosion call below.
                     If ch_Teki1_1_BonBon(LpCnt) = 0 Then
                         If LpCnt >= 0 And LpCnt <= 3 Or LpCnt >= 4 And LpCnt <= 7 Then
+                            Using gEng As Graphics = Graphics.FromImage(CanvasWork)
                             ' The flame height is 6 * BkfCnt1_1 and its top is raised by the same
                             ' amount, so the bottom edge stays at Py - 22 and the flame grows
                             ' upward. With BkfCnt1_1 = 4 it spans Py - 46 to Py - 22. The whole 20
                             ' x 52 source is scaled into that box.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Bkf01.Image,
+                            gEng.DrawImage(PicSzak7_0_Bkf01.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 5, ch_Teki1_1_Py(LpCnt) - 35 + 13 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(20, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(20, 52)),
                         GraphicsUnit.Pixel)
 
                             '左エンジン
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Bkf00.Image,
+                            gEng.DrawImage(PicSzak7_0_Bkf00.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 1 - 30, ch_Teki1_1_Py(LpCnt) - 35 + 19 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(28, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(28, 112)),
                         GraphicsUnit.Pixel)
@@ -40,7 +42,7 @@ Partial Public Class Form1
                             ' Right copy of the left engine flame, 30 px the other side of Px + 1.
                             ' With BkfCnt1_1 = 4 it is 48 px tall, from Py - 64 down to a fixed
                             ' bottom at Py - 16. The 28 x 112 source is scaled to fit.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Bkf00.Image,
+                            gEng.DrawImage(PicSzak7_0_Bkf00.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 1 + 30, ch_Teki1_1_Py(LpCnt) - 35 + 19 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(28, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(28, 112)),
                         GraphicsUnit.Pixel)
@@ -49,19 +51,20 @@ Partial Public Class Form1
                             ' 100 x 100 engine at Px - 35 and the 20 px flame at Px + 5 both
                             ' centre there. Later draws cover earlier ones, so the flames are
                             ' drawn first and sit under the engine.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35, ch_Teki1_1_Py(LpCnt) - 35, 100, 100) 'エンジン
+                            gEng.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35, ch_Teki1_1_Py(LpCnt) - 35, 100, 100) 'エンジン
+                            End Using
                         End If
 
                         If LpCnt >= 8 And LpCnt <= 15 Then
                             '機体バックファイヤー(左側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Op0_0_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 11, ch_Teki1_1_Py(LpCnt) - 35 + 22 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt), 52, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Op0_0.Image, ch_Teki1_1_Px(LpCnt) - 18, ch_Teki1_1_Py(LpCnt) - 35, 66, 100)
+                            gWork.DrawImage(PicSzak7_0_Op0_0_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 11, ch_Teki1_1_Py(LpCnt) - 35 + 22 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt), 52, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))
+                            gWork.DrawImage(PicSzak7_0_Op0_0.Image, ch_Teki1_1_Px(LpCnt) - 18, ch_Teki1_1_Py(LpCnt) - 35, 66, 100)
                         End If
 
                         If LpCnt >= 16 And LpCnt <= 23 Then
                             '機体バックファイヤー(右側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Op0_1_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 2, ch_Teki1_1_Py(LpCnt) - 15 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(LpCnt), 26, 7 * ch_Teki1_1_BkfCnt1_1(LpCnt))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Op0_1.Image, ch_Teki1_1_Px(LpCnt) - 5, ch_Teki1_1_Py(LpCnt) - 15, 40, 60)
+                            gWork.DrawImage(PicSzak7_0_Op0_1_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 2, ch_Teki1_1_Py(LpCnt) - 15 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(LpCnt), 26, 7 * ch_Teki1_1_BkfCnt1_1(LpCnt))
+                            gWork.DrawImage(PicSzak7_0_Op0_1.Image, ch_Teki1_1_Px(LpCnt) - 5, ch_Teki1_1_Py(LpCnt) - 15, 40, 60)
                         End If
 
                         If LpCnt >= 24 And LpCnt <= 28 Then
@@ -75,20 +78,20 @@ Partial Public Class Form1
                             ' With Rt1_2 = 10 they sit at Px - 82 and Px + 24, top at Py + 20.
                             ' Throughout this method, parts labelled 右 sit on the minus-x side and
                             ' 左 on the plus-x side.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_1.Image, ch_Teki1_1_Px(LpCnt) - 29 - 44 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 35 - 30 + 3 * ch_Teki1_1_Rt1_2(LpCnt), 88, 158) '右カナード側面
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_2.Image, ch_Teki1_1_Px(LpCnt) - 29 + 44 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 35 - 30 + 3 * ch_Teki1_1_Rt1_2(LpCnt), 88, 158) '左カナード側面
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_0.Image, ch_Teki1_1_Px(LpCnt) + 2, ch_Teki1_1_Py(LpCnt) - 15 + 41 - 20 + 2 * ch_Teki1_1_Rt1_2(LpCnt), 26, 100) '機体正面
+                            gWork.DrawImage(PicSt4_Sfs0_1.Image, ch_Teki1_1_Px(LpCnt) - 29 - 44 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 35 - 30 + 3 * ch_Teki1_1_Rt1_2(LpCnt), 88, 158) '右カナード側面
+                            gWork.DrawImage(PicSt4_Sfs0_2.Image, ch_Teki1_1_Px(LpCnt) - 29 + 44 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 35 - 30 + 3 * ch_Teki1_1_Rt1_2(LpCnt), 88, 158) '左カナード側面
+                            gWork.DrawImage(PicSt4_Sfs0_0.Image, ch_Teki1_1_Px(LpCnt) + 2, ch_Teki1_1_Py(LpCnt) - 15 + 41 - 20 + 2 * ch_Teki1_1_Rt1_2(LpCnt), 26, 100) '機体正面
                             ' The cockpit flame is 30 px wide at Px, centred on Px + 15, with its
                             ' bottom fixed at Py - 3. It is drawn before the 60 x 60 frame so the
                             ' frame covers its base.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_9_Bkf00.Image, ch_Teki1_1_Px(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 12 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 30, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'コクピット
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15, ch_Teki1_1_Py(LpCnt) - 15, 60, 60) 'コクピット画像枠
+                            gWork.DrawImage(PicSt4_Sfs0_9_Bkf00.Image, ch_Teki1_1_Px(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 12 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 30, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'コクピット
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15, ch_Teki1_1_Py(LpCnt) - 15, 60, 60) 'コクピット画像枠
                             ' Outer parts add the offsets of every part inside them. The engines
                             ' move 1.6 px per Rt1_2, and the gatling parts below add 9 px per
                             ' Rt1_3 on top. Keep these sums matched between a part and what rides
                             ' on it, or pieces drift apart.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36, 100, 100) 'エンジン右
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36, 100, 100) 'エンジン左
+                            gWork.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36, 100, 100) 'エンジン右
+                            gWork.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36, 100, 100) 'エンジン左
                             'ガトリング(機体右側)
                             Dim g As Graphics
                             Dim mx As New Drawing2D.Matrix
@@ -100,12 +103,14 @@ Partial Public Class Form1
                             ' fraction.
                             mx.RotateAt(-2 * ch_Teki1_1_Rt1_3(LpCnt), New Point(ch_Teki1_1_Px(LpCnt) - 10 - 25 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt) - 9 * ch_Teki1_1_Rt1_3(LpCnt) + 15 + 10, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50 + 137))
                             ' A new Graphics is created for each rotated part so its transform
-                            ' stays on that object alone. Every unrotated draw below creates its
-                            ' own Graphics with the identity transform, which is why those parts
-                            ' do not turn with the gatling.
+                            ' stays on that object alone. Every unrotated draw below goes through
+                            ' gWork, which keeps the identity transform, so those parts do not
+                            ' turn with the gatling.
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = mx
                             g.DrawImage(PicSt4_Sfs0_4.Image, ch_Teki1_1_Px(LpCnt) - 10 - 25 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt) - 9 * ch_Teki1_1_Rt1_3(LpCnt) + 15, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50 + 137, 20, 100) 'ガトリング(機体右側)
+                            g.Dispose()
+                            mx.Dispose()
                             'ガトリング(機体左側)
                             Dim h As Graphics
                             Dim mx1 As New Drawing2D.Matrix
@@ -115,24 +120,26 @@ Partial Public Class Form1
                             h = Graphics.FromImage(CanvasWork)
                             h.Transform = mx1
                             h.DrawImage(PicSt4_Sfs0_4.Image, ch_Teki1_1_Px(LpCnt) - 10 + 25 + 1.6 * ch_Teki1_1_Rt1_2(LpCnt) + 9 * ch_Teki1_1_Rt1_3(LpCnt) + 15, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50 + 137, 20, 100) 'ガトリング(機体左側)
+                            h.Dispose()
+                            mx1.Dispose()
 
                             ' The support frame carries the same x sum as the gatling minus 15, so
                             ' the gatling stays 15 px in from the frame's left edge as Rt1_2 and
                             ' Rt1_3 change.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_3.Image, ch_Teki1_1_Px(LpCnt) - 10 - 25 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt) - 9 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50, 50, 158) 'ガトリング支持フレーム(上下スライド)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_3.Image, ch_Teki1_1_Px(LpCnt) - 10 + 25 + 1.6 * ch_Teki1_1_Rt1_2(LpCnt) + 9 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50, 50, 158) 'ガトリング支持フレーム(上下スライド)
+                            gWork.DrawImage(PicSt4_Sfs0_3.Image, ch_Teki1_1_Px(LpCnt) - 10 - 25 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt) - 9 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50, 50, 158) 'ガトリング支持フレーム(上下スライド)
+                            gWork.DrawImage(PicSt4_Sfs0_3.Image, ch_Teki1_1_Px(LpCnt) - 10 + 25 + 1.6 * ch_Teki1_1_Rt1_2(LpCnt) + 9 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50, 50, 158) 'ガトリング支持フレーム(上下スライド)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_5.Image, ch_Teki1_1_Px(LpCnt) - 10 - 25 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt) - 9 * ch_Teki1_1_Rt1_3(LpCnt) - 83, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50 - 108, 122, 136) 'クロー(右側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_6.Image, ch_Teki1_1_Px(LpCnt) - 10 + 25 + 1.6 * ch_Teki1_1_Rt1_2(LpCnt) + 9 * ch_Teki1_1_Rt1_3(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50 - 108, 122, 136) 'クロー(左側)
+                            gWork.DrawImage(PicSt4_Sfs0_5.Image, ch_Teki1_1_Px(LpCnt) - 10 - 25 - 1.6 * ch_Teki1_1_Rt1_2(LpCnt) - 9 * ch_Teki1_1_Rt1_3(LpCnt) - 83, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50 - 108, 122, 136) 'クロー(右側)
+                            gWork.DrawImage(PicSt4_Sfs0_6.Image, ch_Teki1_1_Px(LpCnt) - 10 + 25 + 1.6 * ch_Teki1_1_Rt1_2(LpCnt) + 9 * ch_Teki1_1_Rt1_3(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 50 - 108, 122, 136) 'クロー(左側)
 
                             'カナード下部
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 31 - 46 - 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 62 - 22 * ch_Teki1_1_BkfCnt1_1(LpCnt), 50, 22 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り最側面
+                            gWork.DrawImage(PicSt4_Sfs0_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 31 - 46 - 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 62 - 22 * ch_Teki1_1_BkfCnt1_1(LpCnt), 50, 22 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り最側面
                             ' Each outer flame is drawn just before its canard so the canard
                             ' covers the flame's base. The flame bottom is fixed at Py - 101, 21
                             ' px in from the canard's left edge.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(LpCnt) - 31 - 46 - 0.3 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112, 92, 200) '最側面
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 62 - 22 * ch_Teki1_1_BkfCnt1_1(LpCnt), 50, 22 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り最側面
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112, 92, 200) '最側面
+                            gWork.DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(LpCnt) - 31 - 46 - 0.3 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112, 92, 200) '最側面
+                            gWork.DrawImage(PicSt4_Sfs0_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 62 - 22 * ch_Teki1_1_BkfCnt1_1(LpCnt), 50, 22 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り最側面
+                            gWork.DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112, 92, 200) '最側面
 
                             Dim g7 As Graphics
                             Dim mx7 As New Drawing2D.Matrix
@@ -155,6 +162,8 @@ Partial Public Class Form1
                             Else
                                 g7.DrawImage(PicSt4_Sfs0_8.Image, ch_Teki1_1_Px(LpCnt) - 31 - 46 - 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 26 + 7, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 78 + 26, 26, 28) 'クロー根本付け根右側
                             End If
+                            g7.Dispose()
+                            mx7.Dispose()
 
                             Dim g8 As Graphics
                             Dim mx8 As New Drawing2D.Matrix
@@ -168,6 +177,8 @@ Partial Public Class Form1
                             Else
                                 g8.DrawImage(PicSt4_Sfs0_8.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 26 + 7, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 78 + 26, 26, 28) 'クロー根本付け根左側
                             End If
+                            g8.Dispose()
+                            mx8.Dispose()
 
                         End If
 
@@ -177,21 +188,21 @@ Partial Public Class Form1
 
                             ' This frame moves 2.7 px outward per Rt1_2 (0.6 + 2.1) and 3 px down
                             ' per Rt1_3. With Rt1_2 = 10 it shifts 27 px out.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_6_1.Image, ch_Teki1_1_Px(LpCnt) - 9 - 24 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 + 26 - 30 + 3 * ch_Teki1_1_Rt1_3(LpCnt), 48, 60) '右上フレーム側面(左向き)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_6_2.Image, ch_Teki1_1_Px(LpCnt) - 9 + 24 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 + 26 - 30 + 3 * ch_Teki1_1_Rt1_3(LpCnt), 48, 60) '左上フレーム側面(右向き)
+                            gWork.DrawImage(PicSt4_Sfs1_6_1.Image, ch_Teki1_1_Px(LpCnt) - 9 - 24 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 + 26 - 30 + 3 * ch_Teki1_1_Rt1_3(LpCnt), 48, 60) '右上フレーム側面(左向き)
+                            gWork.DrawImage(PicSt4_Sfs1_6_2.Image, ch_Teki1_1_Px(LpCnt) - 9 + 24 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 + 26 - 30 + 3 * ch_Teki1_1_Rt1_3(LpCnt), 48, 60) '左上フレーム側面(右向き)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_0.Image, ch_Teki1_1_Px(LpCnt) - 5 - 20 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 - 20 + 2 * ch_Teki1_1_Rt1_3(LpCnt), 40, 40) 'サイドブースター(右側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_0.Image, ch_Teki1_1_Px(LpCnt) - 5 + 20 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 - 20 + 2 * ch_Teki1_1_Rt1_3(LpCnt), 40, 40) 'サイドブースター(左側)
+                            gWork.DrawImage(PicSt2_Sfs2_0.Image, ch_Teki1_1_Px(LpCnt) - 5 - 20 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 - 20 + 2 * ch_Teki1_1_Rt1_3(LpCnt), 40, 40) 'サイドブースター(右側)
+                            gWork.DrawImage(PicSt2_Sfs2_0.Image, ch_Teki1_1_Px(LpCnt) - 5 + 20 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 29 - 20 + 2 * ch_Teki1_1_Rt1_3(LpCnt), 40, 40) 'サイドブースター(左側)
 
                             ' The flame is 10 px wide at Px + 10, centred on Px + 15, with its
                             ' bottom fixed at Py + 6 under the 40 x 40 frame at 128.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_8_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 5 + 11 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 5, ch_Teki1_1_Py(LpCnt) - 5, 40, 40) '画像枠(サイドブースター)
+                            gWork.DrawImage(PicSt4_Sfs1_8_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 5 + 11 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 5, ch_Teki1_1_Py(LpCnt) - 5, 40, 40) '画像枠(サイドブースター)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 17, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 7 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60) 'ステルス翼根本補強金属
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 25 - 17, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 7 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60) 'ステルス翼根本補強金属
+                            gWork.DrawImage(PicSt4_Sfs1_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 17, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 7 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60) 'ステルス翼根本補強金属
+                            gWork.DrawImage(PicSt4_Sfs1_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 25 - 17, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 7 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60) 'ステルス翼根本補強金属
 
                             'ミサイル下部飛行タイプ
                             Dim g1 As Graphics
@@ -203,6 +214,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = mx1
                             g1.DrawImage(PicSt4_Sfs1_1.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 37, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 154, 26, 220) 'ミサイル下部飛行タイプ
+                            g1.Dispose()
+                            mx1.Dispose()
 
                             Dim g2 As Graphics
                             Dim mx2 As New Drawing2D.Matrix
@@ -210,28 +223,30 @@ Partial Public Class Form1
                             g2 = Graphics.FromImage(CanvasWork)
                             g2.Transform = mx2
                             g2.DrawImage(PicSt4_Sfs1_1.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 37, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 154, 26, 220) 'ミサイル下部飛行タイプ
+                            g2.Dispose()
+                            mx2.Dispose()
 
                             '左右ランチャー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(LpCnt) - 29 - 44 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) - 6.8 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 105, 88, 212) 'ランチャー側面カナード側(右)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_5.Image, ch_Teki1_1_Px(LpCnt) - 29 + 44 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 6.8 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 105, 88, 212) 'ランチャー側面カナード側(左)
+                            gWork.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(LpCnt) - 29 - 44 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) - 6.8 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 105, 88, 212) 'ランチャー側面カナード側(右)
+                            gWork.DrawImage(PicSt4_Sfs1_5.Image, ch_Teki1_1_Px(LpCnt) - 29 + 44 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 6.8 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 105, 88, 212) 'ランチャー側面カナード側(左)
 
                             'ノーズ下部前ジェットエンジン
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_9_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 36 - 31, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 34 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 28, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り側面前ジェットエンジン(右)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62, 100, 200) '側面前ジェットエンジン(右)
+                            gWork.DrawImage(PicSt4_Sfs1_9_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 36 - 31, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 34 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 28, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り側面前ジェットエンジン(右)
+                            gWork.DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62, 100, 200) '側面前ジェットエンジン(右)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_9_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 36 + 31, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 34 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 28, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り側面前ジェットエンジン(左)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62, 100, 200) '側面前ジェットエンジン(左)
+                            gWork.DrawImage(PicSt4_Sfs1_9_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 36 + 31, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 34 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 28, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り側面前ジェットエンジン(左)
+                            gWork.DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62, 100, 200) '側面前ジェットエンジン(左)
 
                             '通常後部ジェットエンジン(左右)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_0_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 0.2 * ch_Teki1_1_Rt1_3(LpCnt) + 27, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136 + 63 - 19 * ch_Teki1_1_BkfCnt1_1(LpCnt), 46, 19 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り後ろ姿側面通常ジェットエンジン
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 0.2 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136, 100, 200) '後ろ姿側面通常ジェットエンジン
+                            gWork.DrawImage(PicSt4_Sfs1_0_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 0.2 * ch_Teki1_1_Rt1_3(LpCnt) + 27, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136 + 63 - 19 * ch_Teki1_1_BkfCnt1_1(LpCnt), 46, 19 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り後ろ姿側面通常ジェットエンジン
+                            gWork.DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 0.2 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136, 100, 200) '後ろ姿側面通常ジェットエンジン
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_0_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 0.2 * ch_Teki1_1_Rt1_3(LpCnt) + 27, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136 + 63 - 19 * ch_Teki1_1_BkfCnt1_1(LpCnt), 46, 19 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り後ろ姿側面通常ジェットエンジン
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 0.2 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136, 100, 200) '後ろ姿側面通常ジェットエンジン
+                            gWork.DrawImage(PicSt4_Sfs1_0_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 0.2 * ch_Teki1_1_Rt1_3(LpCnt) + 27, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136 + 63 - 19 * ch_Teki1_1_BkfCnt1_1(LpCnt), 46, 19 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー有り後ろ姿側面通常ジェットエンジン
+                            gWork.DrawImage(PicSt4_Sfs1_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 0.2 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 - 136, 100, 200) '後ろ姿側面通常ジェットエンジン
 
                             'ステルス飛行翼(右側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) - 8.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28, 90, 90) 'ステルス飛行翼(右側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs1_3.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 8.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28, 90, 90) 'ステルス飛行翼(左側)
+                            gWork.DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) - 8.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28, 90, 90) 'ステルス飛行翼(右側)
+                            gWork.DrawImage(PicSt4_Sfs1_3.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 8.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28, 90, 90) 'ステルス飛行翼(左側)
 
                             'ミサイル(右)
                             Dim g4 As Graphics
@@ -250,6 +265,8 @@ Partial Public Class Form1
                             Else
                                 g4.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) - 8.3 * ch_Teki1_1_Rt1_3(LpCnt) + 25 + 10, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28 + 46 + 22, 40, 60) 'ミサイル(右)
                             End If
+                            g4.Dispose()
+                            mx4.Dispose()
 
                             'ミサイル(左)
                             Dim g5 As Graphics
@@ -263,6 +280,8 @@ Partial Public Class Form1
                             Else
                                 g5.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 8.3 * ch_Teki1_1_Rt1_3(LpCnt) + 25 - 10, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28 + 46 + 22, 40, 60) 'ミサイル(左)
                             End If
+                            g5.Dispose()
+                            mx5.Dispose()
                         End If
 
 
@@ -271,33 +290,33 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(LpCnt)
 
                             '右側面3:大型チェストチャンニング&2段ミサイルランチャー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 36 + 35, 100, 200)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 36 + 35, 100, 200)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_0.Image, ch_Teki1_1_Px(LpCnt) - 23, ch_Teki1_1_Py(LpCnt) - 10 + 36, 76, 160) 'コクピット(横)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(LpCnt) - 10, ch_Teki1_1_Py(LpCnt) - 10, 50, 50) 'チェストチャンニング 画像コピー枠等倍
+                            gWork.DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 36 + 35, 100, 200)
+                            gWork.DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 36 + 35, 100, 200)
+                            gWork.DrawImage(PicSt4_Sfs2_0.Image, ch_Teki1_1_Px(LpCnt) - 23, ch_Teki1_1_Py(LpCnt) - 10 + 36, 76, 160) 'コクピット(横)
+                            gWork.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(LpCnt) - 10, ch_Teki1_1_Py(LpCnt) - 10, 50, 50) 'チェストチャンニング 画像コピー枠等倍
 
                             ' The flame is 56 px wide at Px - 13, centred on Px + 15, with its
                             ' bottom fixed at Py - 50. It sits under the 70 x 70 body at 211,
                             ' whose top edge is Py - 67.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 13, ch_Teki1_1_Py(LpCnt) - 10 - 57 + 17 - 13 * ch_Teki1_1_BkfCnt1_1(LpCnt), 56, 13 * ch_Teki1_1_BkfCnt1_1(LpCnt))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(LpCnt) - 20, ch_Teki1_1_Py(LpCnt) - 10 - 57, 70, 70) '後ろ姿(バックファイヤーあり):チェストチャンニング 画像コピー枠等倍
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24, 60, 60) '右翼根本(横)連結
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24, 60, 60) '左翼根本(横)連結
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_2.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 3.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42, 60, 60) '主翼(後ろ姿)右
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_3.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 3.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42, 60, 60) '主翼(後ろ姿)左
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 3.3 * ch_Teki1_1_Rt1_3(LpCnt) - 3.3 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37, 80, 160) '主翼(側面)右
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 3.3 * ch_Teki1_1_Rt1_3(LpCnt) + 3.3 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37, 80, 160) '主翼(側面)左
+                            gWork.DrawImage(PicSt4_Sfs2_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 13, ch_Teki1_1_Py(LpCnt) - 10 - 57 + 17 - 13 * ch_Teki1_1_BkfCnt1_1(LpCnt), 56, 13 * ch_Teki1_1_BkfCnt1_1(LpCnt))
+                            gWork.DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(LpCnt) - 20, ch_Teki1_1_Py(LpCnt) - 10 - 57, 70, 70) '後ろ姿(バックファイヤーあり):チェストチャンニング 画像コピー枠等倍
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24, 60, 60) '右翼根本(横)連結
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24, 60, 60) '左翼根本(横)連結
+                            gWork.DrawImage(PicSt4_Sfs2_2.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 3.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42, 60, 60) '主翼(後ろ姿)右
+                            gWork.DrawImage(PicSt4_Sfs2_3.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 3.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42, 60, 60) '主翼(後ろ姿)左
+                            gWork.DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 3.3 * ch_Teki1_1_Rt1_3(LpCnt) - 3.3 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37, 80, 160) '主翼(側面)右
+                            gWork.DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 3.3 * ch_Teki1_1_Rt1_3(LpCnt) + 3.3 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37, 80, 160) '主翼(側面)左
                             ' Outermost side piece: 1.1 * Rt1_2 + 3.3 * Rt1_3 + 3.3 * Rt1_4 + 4.6
                             ' * Rt1_5. It repeats every term of the side wing at 216, so it moves
                             ' with that wing plus 4.6 px per Rt1_5.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 3.3 * ch_Teki1_1_Rt1_3(LpCnt) - 3.3 * ch_Teki1_1_Rt1_4(LpCnt) - 4.6 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 + 16, 100, 200) '主翼(側面)右
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 3.3 * ch_Teki1_1_Rt1_3(LpCnt) + 3.3 * ch_Teki1_1_Rt1_4(LpCnt) + 4.6 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 + 16, 100, 200) '主翼(側面)左
+                            gWork.DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 3.3 * ch_Teki1_1_Rt1_3(LpCnt) - 3.3 * ch_Teki1_1_Rt1_4(LpCnt) - 4.6 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 + 16, 100, 200) '主翼(側面)右
+                            gWork.DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 3.3 * ch_Teki1_1_Rt1_3(LpCnt) + 3.3 * ch_Teki1_1_Rt1_4(LpCnt) + 4.6 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 + 16, 100, 200) '主翼(側面)左
 
                             'カナード上右側面向き飛行
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_4_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60 + 24, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84 + 45 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84, 80, 160) '主翼(側面)右
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_4_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60 + 24, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84 + 45 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84, 80, 160) '主翼(側面)左
+                            gWork.DrawImage(PicSt4_Sfs2_4_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60 + 24, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84 + 45 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84, 80, 160) '主翼(側面)右
+                            gWork.DrawImage(PicSt4_Sfs2_4_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60 + 24, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84 + 45 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 60, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 - 84, 80, 160) '主翼(側面)左
 
                             Dim g16 As Graphics
                             Dim mx16 As New Drawing2D.Matrix
@@ -308,6 +327,8 @@ Partial Public Class Form1
                             ' top plus 16 * BkfCnt1_1, so the nozzle end stays put while the flame
                             ' grows and tilts. The angle is a fixed -16 degrees, not animated.
                             g16.DrawImage(PicSt4_Sfs2_5_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 84 - 60 + 4, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 21 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g16.Dispose()
+                            mx16.Dispose()
 
                             Dim g17 As Graphics
                             Dim mx17 As New Drawing2D.Matrix
@@ -318,9 +339,11 @@ Partial Public Class Form1
                             ' bottom-centre 112 px to the right. There is no unrotated middle
                             ' flame in this build.
                             g17.DrawImage(PicSt4_Sfs2_5_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 84 + 60 - 4, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 21 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g17.Dispose()
+                            mx17.Dispose()
 
                             ' Drawn after both tilted flames so the wing body covers their roots.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_5.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75, 200, 100) '主翼(側面)右
+                            gWork.DrawImage(PicSt4_Sfs2_5.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75, 200, 100) '主翼(側面)右
 
                             Dim g18 As Graphics
                             Dim mx18 As New Drawing2D.Matrix
@@ -328,6 +351,8 @@ Partial Public Class Form1
                             g18 = Graphics.FromImage(CanvasWork)
                             g18.Transform = mx18
                             g18.DrawImage(PicSt4_Sfs2_5_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 84 - 60 + 4, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 21 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g18.Dispose()
+                            mx18.Dispose()
 
                             Dim g19 As Graphics
                             Dim mx19 As New Drawing2D.Matrix
@@ -335,7 +360,9 @@ Partial Public Class Form1
                             g19 = Graphics.FromImage(CanvasWork)
                             g19.Transform = mx19
                             g19.DrawImage(PicSt4_Sfs2_5_BKf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 84 + 60 - 4, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 21 - 16 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 16 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs2_5.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75, 200, 100) '主翼(側面)左
+                            g19.Dispose()
+                            mx19.Dispose()
+                            gWork.DrawImage(PicSt4_Sfs2_5.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75, 200, 100) '主翼(側面)左
 
                             'カナード上右側面向き飛行(ミサイルランチャー根本枠)
                             Dim g11 As Graphics
@@ -351,6 +378,8 @@ Partial Public Class Form1
                             Else
                                 g11.DrawImage(PicSt4_Sfs2_6.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75 + 3, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58 + 30, 44, 48) 'ドア開くタイプミサイルランチャー
                             End If
+                            g11.Dispose()
+                            mx11.Dispose()
 
                             'カナード上左側面向き飛行(ミサイルランチャー根本枠)
                             Dim g12 As Graphics
@@ -364,6 +393,8 @@ Partial Public Class Form1
                             Else
                                 g12.DrawImage(PicSt4_Sfs2_6.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75 + 3, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58 + 30, 44, 48) 'ドア開くタイプミサイルランチャー
                             End If
+                            g12.Dispose()
+                            mx12.Dispose()
                         End If
 
                         If LpCnt = 36 Then
@@ -371,37 +402,37 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(LpCnt)
 
                             '右側面4:その他大型
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 15 - 58 + 17 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_6_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10 - 12, ch_Teki1_1_Py(LpCnt) - 15 - 58 + 16 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー左
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_6_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10 + 12, ch_Teki1_1_Py(LpCnt) - 15 - 58 + 16 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー右
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(LpCnt) - 30, ch_Teki1_1_Py(LpCnt) - 15 - 58, 90, 90) '大型エンジン
+                            gWork.DrawImage(PicSt4_Sfs3_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 15 - 58 + 17 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt))
+                            gWork.DrawImage(PicSt4_Sfs3_6_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10 - 12, ch_Teki1_1_Py(LpCnt) - 15 - 58 + 16 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー左
+                            gWork.DrawImage(PicSt4_Sfs3_6_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10 + 12, ch_Teki1_1_Py(LpCnt) - 15 - 58 + 16 - 8 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 8 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー右
+                            gWork.DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(LpCnt) - 30, ch_Teki1_1_Py(LpCnt) - 15 - 58, 90, 90) '大型エンジン
                             ' The second large engine moves 3 px down per Rt1_2, while the first
                             ' at 293 stays fixed with its top at Py - 73.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(LpCnt) - 30, ch_Teki1_1_Py(LpCnt) - 15 + 46 - 30 + 3 * ch_Teki1_1_Rt1_2(LpCnt), 90, 90)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15, ch_Teki1_1_Py(LpCnt) - 15, 60, 60) 'エンジン枠
+                            gWork.DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(LpCnt) - 30, ch_Teki1_1_Py(LpCnt) - 15 + 46 - 30 + 3 * ch_Teki1_1_Rt1_2(LpCnt), 90, 90)
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15, ch_Teki1_1_Py(LpCnt) - 15, 60, 60) 'エンジン枠
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_0.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 46 - 60 + 6 * ch_Teki1_1_Rt1_3(LpCnt), 90, 180) '主翼根本機体に連結
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_0.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 46 - 60 + 6 * ch_Teki1_1_Rt1_3(LpCnt), 90, 180) '主翼根本機体に連結
+                            gWork.DrawImage(PicSt4_Sfs3_0.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 46 - 60 + 6 * ch_Teki1_1_Rt1_3(LpCnt), 90, 180) '主翼根本機体に連結
+                            gWork.DrawImage(PicSt4_Sfs3_0.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 + 46 - 60 + 6 * ch_Teki1_1_Rt1_3(LpCnt), 90, 180) '主翼根本機体に連結
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28, 60, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28, 60, 60) '画像枠
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28, 60, 60)
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28, 60, 60) '画像枠
 
                             ' The main wings add 3.4 px per Rt1_3 to the 1.7 per Rt1_2 of the
                             ' frames at 300 and 301 they attach to.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_1.Image, ch_Teki1_1_Px(LpCnt) - 20 - 40 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63, 80, 180) '上方向から胴体から見て左主翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_1.Image, ch_Teki1_1_Px(LpCnt) - 20 + 40 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63, 80, 180) '上方向から胴体から見て右主翼
+                            gWork.DrawImage(PicSt4_Sfs3_1.Image, ch_Teki1_1_Px(LpCnt) - 20 - 40 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63, 80, 180) '上方向から胴体から見て左主翼
+                            gWork.DrawImage(PicSt4_Sfs3_1.Image, ch_Teki1_1_Px(LpCnt) - 20 + 40 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63, 80, 180) '上方向から胴体から見て右主翼
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_2_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 23 - 38 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 0.3 * ch_Teki1_1_Rt1_3(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81 + 46 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 34, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_2.Image, ch_Teki1_1_Px(LpCnt) - 23 - 38 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 0.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81, 76, 180) 'エンジン
+                            gWork.DrawImage(PicSt4_Sfs3_2_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 23 - 38 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 0.3 * ch_Teki1_1_Rt1_3(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81 + 46 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 34, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー
+                            gWork.DrawImage(PicSt4_Sfs3_2.Image, ch_Teki1_1_Px(LpCnt) - 23 - 38 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 0.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81, 76, 180) 'エンジン
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_2_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 23 + 38 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 0.3 * ch_Teki1_1_Rt1_3(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81 + 46 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 34, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_2.Image, ch_Teki1_1_Px(LpCnt) - 23 + 38 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 0.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81, 76, 180) 'エンジン
+                            gWork.DrawImage(PicSt4_Sfs3_2_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 23 + 38 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 0.3 * ch_Teki1_1_Rt1_3(LpCnt) + 21, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81 + 46 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 34, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'エンジンバックファイヤー
+                            gWork.DrawImage(PicSt4_Sfs3_2.Image, ch_Teki1_1_Px(LpCnt) - 23 + 38 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 0.3 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 81, 76, 180) 'エンジン
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33, 100, 100) 'エンジン
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33, 100, 100) 'エンジン
+                            gWork.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33, 100, 100) 'エンジン
+                            gWork.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33, 100, 100) 'エンジン
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_3.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74, 100, 200) '主翼外側連結
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_3.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74, 100, 200) '主翼外側連結
+                            gWork.DrawImage(PicSt4_Sfs3_3.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74, 100, 200) '主翼外側連結
+                            gWork.DrawImage(PicSt4_Sfs3_3.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74, 100, 200) '主翼外側連結
 
                             'カナード下部
                             Dim g20 As Graphics
@@ -413,6 +444,8 @@ Partial Public Class Form1
                             ' 58 px either side of the centre, and two at ±16 degrees plus one
                             ' unrotated at the centre. All pivot on their bottom-centre.
                             g20.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88 - 58, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 5 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g20.Dispose()
+                            mx20.Dispose()
 
                             Dim g21 As Graphics
                             Dim mx21 As New Drawing2D.Matrix
@@ -420,6 +453,8 @@ Partial Public Class Form1
                             g21 = Graphics.FromImage(CanvasWork)
                             g21.Transform = mx21
                             g21.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88 + 58, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 5 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g21.Dispose()
+                            mx21.Dispose()
 
                             Dim g22 As Graphics
                             Dim mx22 As New Drawing2D.Matrix
@@ -427,6 +462,8 @@ Partial Public Class Form1
                             g22 = Graphics.FromImage(CanvasWork)
                             g22.Transform = mx22
                             g22.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g22.Dispose()
+                            mx22.Dispose()
 
                             Dim g23 As Graphics
                             Dim mx23 As New Drawing2D.Matrix
@@ -434,10 +471,12 @@ Partial Public Class Form1
                             g23 = Graphics.FromImage(CanvasWork)
                             g23.Transform = mx23
                             g23.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g23.Dispose()
+                            mx23.Dispose()
                             ' The unrotated centre flame. It is drawn after the tilted ones and
                             ' before the canard body at 347, which covers the roots of all five.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_4.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93, 200, 120) '左カナード左下部
+                            gWork.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSt4_Sfs3_4.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 0.3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93, 200, 120) '左カナード左下部
 
                             Dim g24 As Graphics
                             Dim mx24 As New Drawing2D.Matrix
@@ -445,6 +484,8 @@ Partial Public Class Form1
                             g24 = Graphics.FromImage(CanvasWork)
                             g24.Transform = mx24
                             g24.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88 - 58, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 5 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g24.Dispose()
+                            mx24.Dispose()
 
                             Dim g25 As Graphics
                             Dim mx25 As New Drawing2D.Matrix
@@ -452,6 +493,8 @@ Partial Public Class Form1
                             g25 = Graphics.FromImage(CanvasWork)
                             g25.Transform = mx25
                             g25.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88 + 58, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 5 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g25.Dispose()
+                            mx25.Dispose()
 
                             Dim g26 As Graphics
                             Dim mx26 As New Drawing2D.Matrix
@@ -459,6 +502,8 @@ Partial Public Class Form1
                             g26 = Graphics.FromImage(CanvasWork)
                             g26.Transform = mx26
                             g26.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g26.Dispose()
+                            mx26.Dispose()
 
                             Dim g27 As Graphics
                             Dim mx27 As New Drawing2D.Matrix
@@ -466,8 +511,10 @@ Partial Public Class Form1
                             g27 = Graphics.FromImage(CanvasWork)
                             g27.Transform = mx27
                             g27.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs3_4.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93, 200, 120) '左カナード左下部
+                            g27.Dispose()
+                            mx27.Dispose()
+                            gWork.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt) + 88, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93 + 16 - 20 * ch_Teki1_1_BkfCnt1_1(LpCnt), 24, 20 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSt4_Sfs3_4.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 0.3 * ch_Teki1_1_Rt1_5(LpCnt), ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 - 93, 200, 120) '左カナード左下部
 
                             'ミサイル(右側 )
                             Dim g13 As Graphics
@@ -483,6 +530,8 @@ Partial Public Class Form1
                             Else
                                 g13.DrawImage(PicSt4_Sfs3_5.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20 + 4, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70 + 31, 52, 62) 'ドア開くタイプミサイルランチャー
                             End If
+                            g13.Dispose()
+                            mx13.Dispose()
 
                             'ミサイル(左側 )
                             Dim g14 As Graphics
@@ -497,6 +546,8 @@ Partial Public Class Form1
                             Else
                                 g14.DrawImage(PicSt4_Sfs3_5.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20 + 4, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70 + 31, 52, 62) 'ドア開くタイプミサイルランチャー
                             End If
+                            g14.Dispose()
+                            mx14.Dispose()
 
                         End If
 
@@ -505,25 +556,25 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(LpCnt)
 
                             'インフォプレインドラゴン(ソードフィッシュ)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 5 + 9 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSt4_Sfs4_7_Bkf00.Image, ch_Teki1_1_Px(LpCnt) + 10, ch_Teki1_1_Py(LpCnt) - 5 + 9 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt), 10, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
                             ' This 40 x 40 frame at Px - 5 centres on Px + 15, the same centre as
                             ' the 10 px flame at Px + 10 drawn under it.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 5, ch_Teki1_1_Py(LpCnt) - 5, 40, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(LpCnt) - 20, ch_Teki1_1_Py(LpCnt) - 5 + 35, 70, 70) 'インフォプレインドラゴン(ソードフィッシュ)上部フレーム枠
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_1.Image, ch_Teki1_1_Px(LpCnt) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 35 + 10 + 31, 50, 294) 'インフォプレインドラゴン(ソードフィッシュ)上部フレーム枠
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_1.Image, ch_Teki1_1_Px(LpCnt) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 35 + 10 + 31, 50, 294) 'インフォプレインドラゴン(ソードフィッシュ)上部フレーム枠
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 5, ch_Teki1_1_Py(LpCnt) - 5, 40, 40)
+                            gWork.DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(LpCnt) - 20, ch_Teki1_1_Py(LpCnt) - 5 + 35, 70, 70) 'インフォプレインドラゴン(ソードフィッシュ)上部フレーム枠
+                            gWork.DrawImage(PicSt4_Sfs4_1.Image, ch_Teki1_1_Px(LpCnt) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 35 + 10 + 31, 50, 294) 'インフォプレインドラゴン(ソードフィッシュ)上部フレーム枠
+                            gWork.DrawImage(PicSt4_Sfs4_1.Image, ch_Teki1_1_Px(LpCnt) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 + 35 + 10 + 31, 50, 294) 'インフォプレインドラゴン(ソードフィッシュ)上部フレーム枠
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_0.Image, ch_Teki1_1_Px(LpCnt) + 2, ch_Teki1_1_Py(LpCnt) - 5 + 35 + 10, 34, 160) 'インフォプレインドラゴンヘッドページ
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60) '画像枠
+                            gWork.DrawImage(PicSt4_Sfs4_0.Image, ch_Teki1_1_Px(LpCnt) + 2, ch_Teki1_1_Py(LpCnt) - 5 + 35 + 10, 34, 160) 'インフォプレインドラゴンヘッドページ
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60)
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34, 60, 60) '画像枠
 
                             'ドラゴンソードフィッシュ後ろ姿前カナード枠
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_4.Image, ch_Teki1_1_Px(LpCnt) - 47 - 62 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 2.4 * ch_Teki1_1_Rt1_3(LpCnt) - 5.4 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 258, 124, 286)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_5.Image, ch_Teki1_1_Px(LpCnt) - 47 + 62 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 2.4 * ch_Teki1_1_Rt1_3(LpCnt) + 5.4 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 258, 124, 286)
+                            gWork.DrawImage(PicSt4_Sfs4_4.Image, ch_Teki1_1_Px(LpCnt) - 47 - 62 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 2.4 * ch_Teki1_1_Rt1_3(LpCnt) - 5.4 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 258, 124, 286)
+                            gWork.DrawImage(PicSt4_Sfs4_5.Image, ch_Teki1_1_Px(LpCnt) - 47 + 62 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 2.4 * ch_Teki1_1_Rt1_3(LpCnt) + 5.4 * ch_Teki1_1_Rt1_4(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 258, 124, 286)
 
                             'ドラゴンソードフィッシュ後ろ姿ハンドルクロー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_2.Image, ch_Teki1_1_Px(LpCnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 2.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17, 80, 80) '後ろ姿ハンドル
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_2.Image, ch_Teki1_1_Px(LpCnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 2.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17, 80, 80) '後ろ姿ハンドル
+                            gWork.DrawImage(PicSt4_Sfs4_2.Image, ch_Teki1_1_Px(LpCnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 2.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17, 80, 80) '後ろ姿ハンドル
+                            gWork.DrawImage(PicSt4_Sfs4_2.Image, ch_Teki1_1_Px(LpCnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 2.4 * ch_Teki1_1_Rt1_3(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17, 80, 80) '後ろ姿ハンドル
 
                             '小型エンジン前姿
                             Dim g30 As Graphics
@@ -534,30 +585,38 @@ Partial Public Class Form1
                             g30 = Graphics.FromImage(CanvasWork)
                             g30.Transform = mx30
                             g30.DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g30.Dispose()
+                            mx30.Dispose()
                             Dim g31 As Graphics
                             Dim mx31 As New Drawing2D.Matrix
                             mx31.RotateAt(12, New Point(ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29 + 16, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65))
                             g31 = Graphics.FromImage(CanvasWork)
                             g31.Transform = mx31
                             g31.DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g31.Dispose()
+                            mx31.Dispose()
                             ' The third, unrotated flame sits between the ±12 degree pair. The
                             ' engine at 445 is drawn last and covers all three roots.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_3.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165, 90, 180)
+                            gWork.DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSt4_Sfs4_3.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165, 90, 180)
                             Dim g32 As Graphics
                             Dim mx32 As New Drawing2D.Matrix
                             mx32.RotateAt(-12, New Point(ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29 + 16, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65))
                             g32 = Graphics.FromImage(CanvasWork)
                             g32.Transform = mx32
                             g32.DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            g32.Dispose()
+                            mx32.Dispose()
                             Dim g33 As Graphics
                             Dim mx33 As New Drawing2D.Matrix
                             mx33.RotateAt(12, New Point(ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29 + 16, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65))
                             g33 = Graphics.FromImage(CanvasWork)
                             g33.Transform = mx33
                             g33.DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Sfs4_3.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165, 90, 180)
+                            g33.Dispose()
+                            mx33.Dispose()
+                            gWork.DrawImage(PicSt4_Sfs4_3_Bkf00.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 29, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 65 - 23 * ch_Teki1_1_BkfCnt1_1(LpCnt), 32, 23 * ch_Teki1_1_BkfCnt1_1(LpCnt)) 'バックブァイヤー
+                            gWork.DrawImage(PicSt4_Sfs4_3.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt), ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165, 90, 180)
 
                             'ミサイル(右側 )
                             Dim g34 As Graphics
@@ -576,6 +635,8 @@ Partial Public Class Form1
                             ' while the other launchers draw the frame first. Keep this order if
                             ' the current layering must stay.
                             g34.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109, 40, 40)
+                            g34.Dispose()
+                            mx34.Dispose()
 
                             'ミサイル(左側 )
                             Dim g35 As Graphics
@@ -589,51 +650,53 @@ Partial Public Class Form1
                                 g35.DrawImage(PicSt4_Sfs4_6.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 3, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109 + 28, 34, 52) 'ミサイル(左側 )
                             End If
                             g35.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109, 40, 40)
+                            g35.Dispose()
+                            mx35.Dispose()
 
                         End If
 
                         If LpCnt = 38 Or LpCnt = 39 Then
                             ' Same engine build as slots 0–7, including the flame bottom fixed at
                             ' Py - 22.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Bkf01.Image,
+                            gWork.DrawImage(PicSzak7_0_Bkf01.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 5, ch_Teki1_1_Py(LpCnt) - 35 + 13 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(20, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(20, 52)),
                         GraphicsUnit.Pixel)
 
                             '左エンジン
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Bkf00.Image,
+                            gWork.DrawImage(PicSzak7_0_Bkf00.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 1 - 30, ch_Teki1_1_Py(LpCnt) - 35 + 19 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(28, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(28, 112)),
                         GraphicsUnit.Pixel)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0_Bkf00.Image,
+                            gWork.DrawImage(PicSzak7_0_Bkf00.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 1 + 30, ch_Teki1_1_Py(LpCnt) - 35 + 19 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(28, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(28, 112)),
                         GraphicsUnit.Pixel)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35, ch_Teki1_1_Py(LpCnt) - 35, 100, 100) 'エンジン
+                            gWork.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35, ch_Teki1_1_Py(LpCnt) - 35, 100, 100) 'エンジン
                         End If
 
                         If LpCnt = 40 Or LpCnt = 41 Then
                             '機体バックファイヤー(左側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf01.Image,
+                            gWork.DrawImage(PicSzak3_0_Bkf01.Image,
                                                                      New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 12, ch_Teki1_1_Py(LpCnt) - 15 + 11 - 4 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(6, 4 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                                                                      New Rectangle(New Point(0, 0), New Size(6, 30)),
                                                                      GraphicsUnit.Pixel)
 
                             '機体バックファイヤー(右側)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf00.Image,
+                            gWork.DrawImage(PicSzak3_0_Bkf00.Image,
                                                                      New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) - 15 + 25 - 18, ch_Teki1_1_Py(LpCnt) - 15 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(10, 7 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                                                                      New Rectangle(New Point(0, 0), New Size(10, 58)),
                                                                      GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf00.Image,
+                            gWork.DrawImage(PicSzak3_0_Bkf00.Image,
                                                                      New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) - 15 + 25 + 18, ch_Teki1_1_Py(LpCnt) - 15 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(10, 7 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                                                                      New Rectangle(New Point(0, 0), New Size(10, 58)),
                                                                      GraphicsUnit.Pixel)
 
                             ' Drawn last so the 60 x 60 frame at Px - 15 covers all three flames;
                             ' it centres on Px + 15.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15, ch_Teki1_1_Py(LpCnt) - 15, 60, 60)
+                            gWork.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 15, ch_Teki1_1_Py(LpCnt) - 15, 60, 60)
                         End If
 
                         ' Slot 56 alone also calls Enkei1_1_KakuDo2, then passes this canvas and
@@ -661,6 +724,7 @@ Partial Public Class Form1
 
         End If
 
+        End Using
     End Sub
 
 #End Region
