@@ -163,6 +163,7 @@ Partial Public Class Form1
 
 	Public Sub DisplayTeki1_1_Bakuhatuen1_1_0(ByVal CanvasWork As Bitmap)
 
+		Using gBak As Graphics = Graphics.FromImage(CanvasWork)
 		For ii = 0 To 64
 			For jj = 0 To 64
 				If ch_Teki1_1_Bakuhatuen1_1_0_active(ii, jj) = 1 Then
@@ -173,19 +174,19 @@ Partial Public Class Form1
 						' 40, 32..47 at 60, 48..64 at 80.
 						If ch_Teki1_1_BonBon_Cnt(ii) >= 1 And ch_Teki1_1_BonBon_Cnt(ii) <= 11 Then
 							If jj >= 0 And jj <= 15 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
+								gBak.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
 							End If
 							If jj >= 16 And jj <= 31 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel) '灰
+								gBak.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel) '灰
 							End If
 							If jj >= 32 And jj <= 47 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel) '赤
+								gBak.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel) '赤
 							End If
 							If jj >= 48 And jj <= 55 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
+								gBak.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
 							End If
 							If jj >= 56 And jj <= 64 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '緑
+								gBak.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '緑
 							End If
 
 						End If
@@ -196,19 +197,19 @@ Partial Public Class Form1
 								' From count 12 the sprite shrinks by 2 px per frame per axis and
 								' the offset grows by half that, keeping it centred; at count 22
 								' all five bands reach size 0 (e.g. 20 - 2*10, 80 - 8*10).
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 10 + (ch_Teki1_1_BonBon_Cnt(ii) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 10 + (ch_Teki1_1_BonBon_Cnt(ii) - 12)), New Size(20 - (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 20 - (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
+								gBak.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 10 + (ch_Teki1_1_BonBon_Cnt(ii) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 10 + (ch_Teki1_1_BonBon_Cnt(ii) - 12)), New Size(20 - (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 20 - (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
 							End If
 							If jj >= 16 And jj <= 31 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(40 - (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 40 - (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel) '灰
+								gBak.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(40 - (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 40 - (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel) '灰
 							End If
 							If jj >= 32 And jj <= 47 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(60 - (6 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 60 - (6 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel) '赤
+								gBak.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(60 - (6 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 60 - (6 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel) '赤
 							End If
 							If jj >= 48 And jj <= 55 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
+								gBak.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '白(輝)
 							End If
 							If jj >= 56 And jj <= 64 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '緑
+								gBak.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(ii) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(ii) - 12)))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel) '緑
 							End If
 
 						End If
@@ -218,6 +219,7 @@ Partial Public Class Form1
 				End If
 			Next
 		Next
+		End Using
 
 
 	End Sub
@@ -493,6 +495,8 @@ Partial Public Class Form1
 								RotateZBak5bAa.Transform = RotateMatrix
 
 								RotateZBak5bAa.DrawImage(PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(ii, jj) - 24, ch_Item1_1_y(ii, jj) - 12), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel) '緑
+								RotateZBak5bAa.Dispose()
+								RotateMatrix.Dispose()
 							End If
 
 							If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
@@ -504,6 +508,8 @@ Partial Public Class Form1
 								RotateZBak5bAa.Transform = RotateMatrix
 
 								RotateZBak5bAa.DrawImage(PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(ii, jj) - 24, ch_Item1_1_y(ii, jj) - 12), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel) '緑
+								RotateZBak5bAa.Dispose()
+								RotateMatrix.Dispose()
 							End If
 
 
