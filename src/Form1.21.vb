@@ -45,6 +45,8 @@ Partial Public Class Form1
                         ' are the same size, so the picture is never scaled, and only its top-left
                         ' block of that size is used.
                         gra.DrawImage(PicSzak1_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 12 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 36 / 2)), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -76,6 +78,8 @@ Partial Public Class Form1
                         If wi >= 32 And wi <= 34 Then
                             gra.DrawImage(PicSt1_Sfs3_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 42 / 2)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -90,6 +94,8 @@ Partial Public Class Form1
                         gra = Graphics.FromImage(CanvasWork)
                         gra.Transform = matrix1
                         gra.DrawImage(PicBo1_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 22 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 44 / 2)), New Size(22, 44)), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -112,6 +118,8 @@ Partial Public Class Form1
                         If wi >= 0 And wi <= 10 Then
                             gra.DrawImage(PicSzak3_0_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 36 / 2)), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -133,6 +141,8 @@ Partial Public Class Form1
                         If wi >= 34 And wi <= 38 Then
                             gra.DrawImage(PicSzak4_0_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 12 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 40 / 2)), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -149,6 +159,8 @@ Partial Public Class Form1
                         If wi >= 44 And wi <= 53 Then
                             gra.DrawImage(PicSzak4_0_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 12 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 40 / 2)), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -169,6 +181,8 @@ Partial Public Class Form1
                         If wi >= 0 And wi <= 9 Then
                             gra.DrawImage(PicSt3_S_Hou0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 14 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 38 / 2)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -193,6 +207,8 @@ Partial Public Class Form1
                         If wi >= 24 And wi <= 33 Then
                             gra.DrawImage(PicSt3_Sfs1_0_Op0_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 12 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 40 / 2)), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -207,6 +223,8 @@ Partial Public Class Form1
                         If wi >= 34 And wi <= 43 Then
                             gra.DrawImage(PicSt3_S_Hou1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 20 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 44 / 2)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -221,6 +239,8 @@ Partial Public Class Form1
                         If wi >= 47 And wi <= 52 Then
                             gra.DrawImage(PicSt3_Sfs2_0_Op0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 44 / 2)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -237,6 +257,8 @@ Partial Public Class Form1
                         If wi = 54 Or wi = 55 Then
                             gra.DrawImage(PicSt3_Sfs3_0_Op0_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 42 / 2)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -256,6 +278,8 @@ Partial Public Class Form1
                         If wi >= 0 And wi <= 3 Then
                             gra.DrawImage(PicSzak7_0_Val06.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 20 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 46 / 2)), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -285,6 +309,8 @@ Partial Public Class Form1
                         If wi = 40 Or wi = 41 Then
                             gra.DrawImage(PicSt4_Sfs4_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 22 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 44 / 2)), New Size(22, 44)), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -299,6 +325,8 @@ Partial Public Class Form1
                         gra = Graphics.FromImage(CanvasWork)
                         gra.Transform = matrix1
                         gra.DrawImage(PicSt4_Fbs0_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(wi, wj) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(wi, wj) - 52 / 2)), New Size(16, 52)), New Rectangle(New Point(0, 0), New Size(16, 52)), GraphicsUnit.Pixel)
+                        gra.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
