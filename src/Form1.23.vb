@@ -90,6 +90,8 @@ Partial Public Class Form1
                         New Size(14, 38)), _
                         New Rectangle(New Point(0, 0), New Size(14, 38)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
 
 
@@ -119,6 +121,8 @@ Partial Public Class Form1
                         New Size(14, 40)), _
                         New Rectangle(New Point(0, 0), New Size(14, 40)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
                 '///////////////////////////////////////////////////////////////
@@ -147,6 +151,8 @@ Partial Public Class Form1
                         New Size(16, 36)), _
                         New Rectangle(New Point(0, 0), New Size(16, 36)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -172,6 +178,8 @@ Partial Public Class Form1
                         New Size(14, 38)), _
                         New Rectangle(New Point(0, 0), New Size(14, 38)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -196,6 +204,8 @@ Partial Public Class Form1
                         New Size(14, 36)), _
                         New Rectangle(New Point(0, 0), New Size(14, 36)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -220,6 +230,8 @@ Partial Public Class Form1
                         New Size(16, 42)), _
                         New Rectangle(New Point(0, 0), New Size(16, 42)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
                 '///////////////////////////////////////////////////////////////
@@ -248,6 +260,8 @@ Partial Public Class Form1
                         New Size(16, 48)), _
                         New Rectangle(New Point(0, 0), New Size(16, 48)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
 
                     End If
@@ -273,6 +287,8 @@ Partial Public Class Form1
                         New Size(14, 42)), _
                         New Rectangle(New Point(0, 0), New Size(14, 42)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
 
                     End If
@@ -299,6 +315,8 @@ Partial Public Class Form1
                         New Size(16, 50)), _
                         New Rectangle(New Point(0, 0), New Size(16, 50)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -323,6 +341,8 @@ Partial Public Class Form1
                         New Size(14, 46)), _
                         New Rectangle(New Point(0, 0), New Size(14, 46)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -381,6 +401,8 @@ Partial Public Class Form1
                         New Size(14, 44)), _
                         New Rectangle(New Point(0, 0), New Size(14, 44)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -406,6 +428,8 @@ Partial Public Class Form1
                         New Size(18, 48)), _
                         New Rectangle(New Point(0, 0), New Size(18, 48)), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
                 '///////////////////////////////////////////////////////////////
