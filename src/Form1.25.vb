@@ -65,6 +65,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(14, 38)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -81,6 +83,8 @@ Partial Public Class Form1
                                          New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(k, i) - (14 / 2)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(k, i) - (40 / 2))), New Size(14, 40)), _
                                          New Rectangle(New Point(0, 0), New Size(14, 40)), _
                                          GraphicsUnit.Pixel)
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -101,6 +105,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(16, 36)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -117,6 +123,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(14, 38)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -133,6 +141,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(14, 36)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -147,6 +157,8 @@ Partial Public Class Form1
                                          New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(k, i) - (16 / 2)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(k, i) - (42 / 2))), New Size(16, 42)), _
                                          New Rectangle(New Point(0, 0), New Size(16, 42)), _
                                          GraphicsUnit.Pixel)
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -167,6 +179,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(16, 48)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -183,6 +197,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(14, 42)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -199,6 +215,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(16, 50)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -215,6 +233,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(14, 46)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -254,6 +274,8 @@ Partial Public Class Form1
                                              New Rectangle(New Point(0, 0), New Size(14, 44)), _
                                              GraphicsUnit.Pixel)
                         End If
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
@@ -268,6 +290,8 @@ Partial Public Class Form1
                                          New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(k, i) - (18 / 2)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(k, i) - (48 / 2))), New Size(18, 48)), _
                                          New Rectangle(New Point(0, 0), New Size(18, 48)), _
                                          GraphicsUnit.Pixel)
+                        G_Teki.Dispose()
+                        Matrix_Teki.Dispose()
                     End If
                 Next i
             Next k
