@@ -203,6 +203,8 @@ Partial Public Class Form1
                         If Kazu0 >= 38 And Kazu0 <= 41 Then g.DrawImage(PicSt1_Sfs5_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 11), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 19)), New Size(22, 38)), New Rectangle(New Point(0, 0), New Size(22, 38)), GraphicsUnit.Pixel)
                         If Kazu0 >= 42 And Kazu0 <= 44 Then g.DrawImage(PicSt1_Sfs5_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                         If Kazu0 >= 45 And Kazu0 <= 47 Then g.DrawImage(PicSt1_Sfs7_15_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -214,6 +216,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         If Kazu0 = 56 Then g.DrawImage(PicSt1_Fbs0_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -228,6 +232,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         If Kazu0 >= 39 And Kazu0 <= 43 Then g.DrawImage(PicSt2_Sfs2_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 18)), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -239,6 +245,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         If Kazu0 = 56 Then g.DrawImage(PicSt2_Fbs0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -253,6 +261,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         If Kazu0 = 35 Then g.DrawImage(PicSt4_Sfs2_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 10), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 27)), New Size(20, 54)), New Rectangle(New Point(0, 0), New Size(20, 54)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -264,6 +274,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         If Kazu0 = 56 Then g.DrawImage(PicSt4_Fbs0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 29)), New Size(16, 58)), New Rectangle(New Point(0, 0), New Size(16, 58)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
