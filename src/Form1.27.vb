@@ -219,6 +219,8 @@ Partial Public Class Form1
                         If Kazu0 >= 45 And Kazu0 <= 47 Then
                             gb.DrawImage(Me.PicSt1_Sfs7_15_Val00.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
                         End If
+                        gb.Dispose()
+                        transMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -230,6 +232,8 @@ Partial Public Class Form1
                         Dim gb As Graphics = Graphics.FromImage(CanvasWork)
                         gb.Transform = transMatrix
                         gb.DrawImage(Me.PicSt1_Fbs0_10_Val00.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        gb.Dispose()
+                        transMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -245,6 +249,8 @@ Partial Public Class Form1
                         If Kazu0 >= 39 And Kazu0 <= 43 Then
                             gb.DrawImage(Me.PicSt2_Sfs2_9_Val00.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) - 18)), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
                         End If
+                        gb.Dispose()
+                        transMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -256,6 +262,8 @@ Partial Public Class Form1
                         Dim gb As Graphics = Graphics.FromImage(CanvasWork)
                         gb.Transform = transMatrix
                         gb.DrawImage(Me.PicSt2_Fbs0_8_Val00.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) - 8), CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                        gb.Dispose()
+                        transMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -271,6 +279,8 @@ Partial Public Class Form1
                         If Kazu0 = 35 Then
                             gb.DrawImage(Me.PicSt4_Sfs2_4_Val00.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) - 10), CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) - 27)), New Size(20, 54)), New Rectangle(New Point(0, 0), New Size(20, 54)), GraphicsUnit.Pixel)
                         End If
+                        gb.Dispose()
+                        transMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -282,6 +292,8 @@ Partial Public Class Form1
                         Dim gb As Graphics = Graphics.FromImage(CanvasWork)
                         gb.Transform = transMatrix
                         gb.DrawImage(Me.PicSt4_Fbs0_8_Val00.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) - 8), CInt(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) - 29)), New Size(16, 58)), New Rectangle(New Point(0, 0), New Size(16, 58)), GraphicsUnit.Pixel)
+                        gb.Dispose()
+                        transMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
