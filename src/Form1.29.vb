@@ -68,7 +68,7 @@ Partial Public Class Form1
                     If m_Back_No = 1 Then
                         If ii >= 19 And ii <= 21 Then '19：マーク15型 20：マーク16型 21：マーク17,17-2型
                             ch_Teki1_1_C_V1_Val0_0_0_drt(ii, jj) += 1
-                            If jj >= 100 And jj <= 109 Then
+                            If jj >= 0 And jj <= 19 Then
                                 '-------------------------------------------------------------------------------
                                 If ch_Teki1_1_C_V1_Val0_0_0_drt(ii, jj) >= 1 And ch_Teki1_1_C_V1_Val0_0_0_drt(ii, jj) <= 3 Then
                                     ch_Teki1_1_C_V1_Val0_0_0_dr(ii, jj) = 90 * Math.PI / 180

@@ -117,6 +117,14 @@ Public Class PlayTests
                 Assert.True(Game.m_Score_p1 > 0)
                 Tick(Game)
                 Assert.Equal(Game.m_Score_p1, Game.m_HiScore_p1)
+                ' A shot of craft 19 weaves around straight down instead of flying straight.
+                Game.ch_Teki1_1_C_V1_Val0_0_0_active(19, 0) = 0
+                Game.PutTeki1_1_C_V1_Val0_0_0(19, 0)
+                Game.ch_Teki1_1_C_V1_Val0_0_0_x(19, 0) = Game.WG + 100
+                Game.ch_Teki1_1_C_V1_Val0_0_0_y(19, 0) = 100
+                Tick(Game, 10)
+                Assert.Equal(1, Game.ch_Teki1_1_C_V1_Val0_0_0_active(19, 0))
+                Assert.Equal(0.5 * Math.PI + 7 * 1.6 * Math.PI / 180, Game.ch_Teki1_1_C_V1_Val0_0_0_dr(19, 0), 6)
             End Sub)
     End Sub
 
