@@ -244,12 +244,14 @@ Partial Public Class Form1
 			sDist = New Size(320, 360)
 			rSrc = New Rectangle(320, 360, 320, 360)
 			g.DrawImage(Img, New Rectangle(pDist, sDist), rSrc, GraphicsUnit.Pixel)
+			g.Dispose()
 			
 		Else
 			' With the background off, the field area is painted black instead, so last frame's
 			' scenery does not remain.
 			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			g.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+			g.Dispose()
 		End If
 		
 	End Sub
@@ -301,6 +303,7 @@ Partial Public Class Form1
 			sDist = New Size(160, 120)
 			rSrc = New Rectangle(480, 0, 160, 120)
 			g.DrawImage(Img, New Rectangle(pDist, sDist), rSrc, GraphicsUnit.Pixel)
+			g.Dispose()
 			
 		End If
 		
@@ -353,6 +356,7 @@ Partial Public Class Form1
 			sDist = New Size(120, 180)
 			rSrc = New Rectangle(0, 540, 120, 180)
 			g.DrawImage(Img, New Rectangle(pDist, sDist), rSrc, GraphicsUnit.Pixel)
+			g.Dispose()
 			
 		End If
 		
@@ -385,6 +389,8 @@ Partial Public Class Form1
 			g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 - 60, ch_Back0_0_0_W0_Py - 540), New Size(120, 180)), New Rectangle(0, 180, 120, 180), GraphicsUnit.Pixel)
 			g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 - 60, ch_Back0_0_0_W0_Py - 360), New Size(120, 180)), New Rectangle(0, 360, 120, 180), GraphicsUnit.Pixel)
 			g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 - 60, ch_Back0_0_0_W0_Py - 180), New Size(120, 180)), New Rectangle(0, 540, 120, 180), GraphicsUnit.Pixel)
+			g.Dispose()
+			m.Dispose()
 			
 			
 			' 座標を系変更する。
@@ -398,6 +404,8 @@ Partial Public Class Form1
 			g_1_2.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 - 60, ch_Back0_0_0_W0_Py + 180), New Size(120, 180)), New Rectangle(0, 180, 120, 180), GraphicsUnit.Pixel)
 			g_1_2.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 - 60, ch_Back0_0_0_W0_Py + 360), New Size(120, 180)), New Rectangle(0, 360, 120, 180), GraphicsUnit.Pixel)
 			g_1_2.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 - 60, ch_Back0_0_0_W0_Py + 540), New Size(120, 180)), New Rectangle(0, 540, 120, 180), GraphicsUnit.Pixel)
+			g_1_2.Dispose()
+			m_1_2.Dispose()
 			
 			
 			' 座標を系変更する。
@@ -411,6 +419,8 @@ Partial Public Class Form1
 			g_2_0.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 + 60, ch_Back0_0_0_W0_Py - 540), New Size(120, 180)), New Rectangle(0, 180, 120, 180), GraphicsUnit.Pixel)
 			g_2_0.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 + 60, ch_Back0_0_0_W0_Py - 360), New Size(120, 180)), New Rectangle(0, 360, 120, 180), GraphicsUnit.Pixel)
 			g_2_0.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 + 60, ch_Back0_0_0_W0_Py - 180), New Size(120, 180)), New Rectangle(0, 540, 120, 180), GraphicsUnit.Pixel)
+			g_2_0.Dispose()
+			m_2_0.Dispose()
 			
 			
 			' 座標を系変更する。
@@ -424,6 +434,8 @@ Partial Public Class Form1
 			g_2_1.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 + 60, ch_Back0_0_0_W0_Py + 180), New Size(120, 180)), New Rectangle(0, 180, 120, 180), GraphicsUnit.Pixel)
 			g_2_1.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 + 60, ch_Back0_0_0_W0_Py + 360), New Size(120, 180)), New Rectangle(0, 360, 120, 180), GraphicsUnit.Pixel)
 			g_2_1.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_W0_Px + 260 + 60, ch_Back0_0_0_W0_Py + 540), New Size(120, 180)), New Rectangle(0, 540, 120, 180), GraphicsUnit.Pixel)
+			g_2_1.Dispose()
+			m_2_1.Dispose()
 			
 		End If
 		
