@@ -55,6 +55,8 @@ Partial Public Class Form1
 						
 						'敵1弾Sz6 5/25
 						If kx >= 35 And kx <= 37 Then gra.DrawImage(PicSt1_Sfs4_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 5), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 16)), New Size(10, 32)), New Rectangle(New Point(0, 0), New Size(10, 32)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 						
 					End If
 				Next
@@ -73,6 +75,8 @@ Partial Public Class Form1
 						gra = Graphics.FromImage(CanvasWork)
 						gra.Transform = trans
 						gra.DrawImage(PicSt1_Fbs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 4), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 13)), New Size(8, 26)), New Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 						
 					End If
 				Next
@@ -118,6 +122,8 @@ Partial Public Class Form1
 						
 						'メッポ弾1
 						If kx >= 39 And kx <= 53 Then gra.DrawImage(PicSt2_Sfs2_17_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 3), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 16)), New Size(6, 32)), New Rectangle(New Point(0, 0), New Size(6, 32)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 					End If
 				Next
 			Next
@@ -134,6 +140,8 @@ Partial Public Class Form1
 						' This is the stage 2 sprite for group 56, drawn as 12x28 centred on (x,
 						' y).
 						gra.DrawImage(PicSt2_Fbs0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 6), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 14)), New Size(12, 28)), New Rectangle(New Point(0, 0), New Size(12, 28)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 						
 					End If
 				Next
@@ -163,6 +171,8 @@ Partial Public Class Form1
 						
 						'敵1弾Sz8 7/24
 						If kx >= 24 And kx <= 33 Then gra.DrawImage(PicSt3_Sfs1_0_Op0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 4), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 16)), New Size(8, 32)), New Rectangle(New Point(0, 0), New Size(8, 32)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 					End If
 				Next
 			Next
@@ -182,6 +192,8 @@ Partial Public Class Form1
 						' This is the stage 3 sprite for group 56, drawn as 16x38 centred on (x,
 						' y).
 						If kx = 56 Then gra.DrawImage(PicSt3_Fbs0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 8), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 19)), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 					End If
 				Next
 			Next
@@ -231,6 +243,8 @@ Partial Public Class Form1
 						
 						'Szak7_0_Op0_1 8/20
 						If kx = 40 Or kx = 41 Then gra.DrawImage(PicSzak7_0_Op0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 8), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 18)), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 					End If
 				Next
 			Next
@@ -247,6 +261,8 @@ Partial Public Class Form1
 						' This is the stage 4 sprite for group 56, drawn as 12x38 centred on (x,
 						' y).
 						gra.DrawImage(PicSt4_Fbs0_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V1_Val0_0_0_x(kx, ky) - 6), CInt(ch_Teki1_1_C_V1_Val0_0_0_y(kx, ky) - 19)), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+						gra.Dispose()
+						trans.Dispose()
 						
 					End If
 				Next
