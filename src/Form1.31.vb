@@ -166,6 +166,8 @@ Partial Public Class Form1
                             ' on the shell position.
                             g.DrawImage(Me.PicSt3_S_Hou0_2_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point((ch_Teki1_1_Hou_C_V1_Val0_0_0_x(j, i) - 16), (ch_Teki1_1_Hou_C_V1_Val0_0_0_y(j, i) - 25)), New System.Drawing.Size(32, 50)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(32, 50)), System.Drawing.GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mx.Dispose()
 					End If
 				Next 
 			Next 
@@ -179,6 +181,8 @@ Partial Public Class Form1
                         If j >= 34 And j <= 43 Then
                             g.DrawImage(Me.PicSt3_S_Hou1_2_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point((ch_Teki1_1_Hou_C_V1_Val0_0_0_x(j, i) - 20), (ch_Teki1_1_Hou_C_V1_Val0_0_0_y(j, i) - 23)), New System.Drawing.Size(40, 46)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 46)), System.Drawing.GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mx.Dispose()
 					End If
 				Next 
 			Next 
@@ -196,6 +200,8 @@ Partial Public Class Form1
                         If j = 53 Then
                             g.DrawImage(Me.PicSt3_Sfs3_7_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point((ch_Teki1_1_Hou_C_V1_Val0_0_0_x(j, i) - 16), (ch_Teki1_1_Hou_C_V1_Val0_0_0_y(j, i) - 24)), New System.Drawing.Size(32, 48)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(32, 48)), System.Drawing.GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mx.Dispose()
 					End If
 				Next 
             Next
