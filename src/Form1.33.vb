@@ -49,6 +49,8 @@ Partial Public Class Form1
                         If jjj >= 45 And jjj <= 47 Then
                             g.DrawImage(Me.PicSt1_Sfs7_0_Hou00_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 12), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 21)), New Size(24, 42)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -69,6 +71,8 @@ Partial Public Class Form1
                         If jjj >= 30 And jjj <= 33 Then
                             g.DrawImage(Me.PicSt2_Sfs1_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 15), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 20)), New Size(30, 40)), New Rectangle(New Point(0, 0), New Size(30, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -86,6 +90,8 @@ Partial Public Class Form1
                         If jjj >= 39 And jjj <= 43 Then
                             g.DrawImage(Me.PicSt2_Sfs2_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 13), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 23)), New Size(26, 46)), New Rectangle(New Point(0, 0), New Size(26, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -104,6 +110,8 @@ Partial Public Class Form1
                         ' This block has no row test. Every active slot in row 56 gets this 30 x
                         ' 42 sprite.
                         g.DrawImage(Me.PicSt2_Fbs0_15_Hou00_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 15), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 21)), New Size(30, 42)), New Rectangle(New Point(0, 0), New Size(30, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
@@ -125,6 +133,8 @@ Partial Public Class Form1
                         If jjj >= 44 And jjj <= 46 Then
                             g.DrawImage(Me.PicSt3_Sfs2_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 14), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 22)), New Size(28, 44)), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -151,6 +161,8 @@ Partial Public Class Form1
                         If jjj = 56 Then
                             g.DrawImage(Me.PicSt3_Fbs0_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 17), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 23)), New Size(34, 46)), New Rectangle(New Point(0, 0), New Size(34, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -174,6 +186,8 @@ Partial Public Class Form1
                         If jjj >= 24 And jjj <= 28 Then
                             g.DrawImage(Me.PicSt4_Sfs0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 12), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 18)), New Size(24, 36)), New Rectangle(New Point(0, 0), New Size(24, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -190,6 +204,8 @@ Partial Public Class Form1
                         If jjj >= 29 And jjj <= 34 Then
                             g.DrawImage(Me.PicSt4_Sfs1_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 17), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 32)), New Size(34, 64)), New Rectangle(New Point(0, 0), New Size(34, 64)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -206,6 +222,8 @@ Partial Public Class Form1
                         If jjj = 35 Then
                             g.DrawImage(Me.PicSt4_Sfs2_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 23), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 33)), New Size(46, 66)), New Rectangle(New Point(0, 0), New Size(46, 66)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -222,6 +240,8 @@ Partial Public Class Form1
                         If jjj = 36 Then
                             g.DrawImage(Me.PicSt4_Sfs3_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 24), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 31)), New Size(48, 62)), New Rectangle(New Point(0, 0), New Size(48, 62)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -238,6 +258,8 @@ Partial Public Class Form1
                         If jjj = 37 Then
                             g.DrawImage(Me.PicSt4_Sfs4_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 19), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 30)), New Size(38, 60)), New Rectangle(New Point(0, 0), New Size(38, 60)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
 
                     End If
                 Next
@@ -253,6 +275,8 @@ Partial Public Class Form1
                         g.Transform = matrix1
 
                         g.DrawImage(Me.PicSt4_Fbs0_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(jjj, zzz) - 27), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(jjj, zzz) - 37)), New Size(54, 74)), New Rectangle(New Point(0, 0), New Size(54, 74)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next
             Next
