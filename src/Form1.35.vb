@@ -42,6 +42,8 @@ Partial Public Class Form1
                         If (i >= 45 And i <= 47) Then
                             e2.DrawImage(PicSt1_Sfs7_0_Hou00_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 12.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 21.0)), New Size(24, 42)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
                         End If
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -61,6 +63,8 @@ Partial Public Class Form1
                         If (i >= 30 And i <= 33) Then
                             e2.DrawImage(PicSt2_Sfs1_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 15.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 20.0)), New Size(30, 40)), New Rectangle(New Point(0, 0), New Size(30, 40)), GraphicsUnit.Pixel)
                         End If
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -75,6 +79,8 @@ Partial Public Class Form1
                         If (i >= 39 And i <= 43) Then
                             e2.DrawImage(PicSt2_Sfs2_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 13.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 23.0)), New Size(26, 46)), New Rectangle(New Point(0, 0), New Size(26, 46)), GraphicsUnit.Pixel)
                         End If
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -89,6 +95,8 @@ Partial Public Class Form1
                         Dim e2 As Graphics = Graphics.FromImage(CanvasWork)
                         e2.Transform = WorkMatrix2
                         e2.DrawImage(PicSt2_Fbs0_15_Hou00_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 15.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 21.0)), New Size(30, 42)), New Rectangle(New Point(0, 0), New Size(30, 42)), GraphicsUnit.Pixel)
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -106,6 +114,8 @@ Partial Public Class Form1
                         If (i >= 44 And i <= 46) Then
                             e2.DrawImage(PicSt3_Sfs2_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 14.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 22.0)), New Size(28, 44)), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
                         End If
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -128,6 +138,8 @@ Partial Public Class Form1
                         If (i = 56) Then
                             e2.DrawImage(PicSt3_Fbs0_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 17.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 23.0)), New Size(34, 46)), New Rectangle(New Point(0, 0), New Size(34, 46)), GraphicsUnit.Pixel)
                         End If
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -159,6 +171,8 @@ Partial Public Class Form1
                         If (i = 37) Then
                             e2.DrawImage(PicSt4_Sfs4_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 19.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 30.0)), New Size(38, 60)), New Rectangle(New Point(0, 0), New Size(38, 60)), GraphicsUnit.Pixel)
                         End If
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -171,6 +185,8 @@ Partial Public Class Form1
                         Dim e2 As Graphics = Graphics.FromImage(CanvasWork)
                         e2.Transform = WorkMatrix2
                         e2.DrawImage(PicSt4_Fbs0_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 27.0), CInt(ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 37.0)), New Size(54, 74)), New Rectangle(New Point(0, 0), New Size(54, 74)), GraphicsUnit.Pixel)
+                        e2.Dispose()
+                        WorkMatrix2.Dispose()
                     End If
                 Next
             Next
