@@ -65,6 +65,8 @@ Partial Public Class Form1
 						If i >= 35 And i <= 37 Then
 							gr.DrawImage(PicSt1_Sfs4_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 7, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 17), New Size(14, 34)), New Rectangle(New Point(0, 0), New Size(14, 34)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -85,6 +87,8 @@ Partial Public Class Form1
 						If i >= 45 And i <= 47 Then
 							gr.DrawImage(PicSt1_Sfs7_19_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 6, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 19), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -102,6 +106,8 @@ Partial Public Class Form1
 						' Slot 56 has a single sprite, so no range test is needed. It is drawn
 						' after all other slots of the stage and ends up on top.
 						gr.DrawImage(PicSt1_Fbs0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 17), New Size(16, 34)), New Rectangle(New Point(0, 0), New Size(16, 34)), GraphicsUnit.Pixel)
+						gr.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next 
 			Next 
@@ -128,6 +134,8 @@ Partial Public Class Form1
 						If i >= 14 And i <= 19 Then
 							gr.DrawImage(PicSt2_Sfs0_0_Op0_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 7, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 15), New Size(14, 30)), New Rectangle(New Point(0, 0), New Size(14, 30)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -151,6 +159,8 @@ Partial Public Class Form1
 						If i >= 44 And i <= 53 Then
 							gr.DrawImage(PicSt2_Sfs2_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 5, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 16), New Size(10, 32)), New Rectangle(New Point(0, 0), New Size(10, 32)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -167,6 +177,8 @@ Partial Public Class Form1
 						
 						' A 22x34 sprite is centred with the offsets x - 11, y - 17.
 						gr.DrawImage(PicSt2_Fbs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 11, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 17), New Size(22, 34)), New Rectangle(New Point(0, 0), New Size(22, 34)), GraphicsUnit.Pixel)
+						gr.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next 
 			Next 
@@ -191,6 +203,8 @@ Partial Public Class Form1
 						If i >= 15 And i <= 19 Then
 							gr.DrawImage(PicSt3_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 10, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 17), New Size(20, 34)), New Rectangle(New Point(0, 0), New Size(20, 34)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -208,6 +222,8 @@ Partial Public Class Form1
 						If i >= 24 And i <= 33 Then
 							gr.DrawImage(PicSt3_Sfs1_0_Op0_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 20), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -242,6 +258,8 @@ Partial Public Class Form1
 						If i = 56 Then
 							gr.DrawImage(PicSt3_Fbs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 20), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -263,6 +281,8 @@ Partial Public Class Form1
 						If i >= 0 And i <= 3 Then
 							gr.DrawImage(PicSzak7_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 7, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 23), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -304,6 +324,8 @@ Partial Public Class Form1
 							' Slots 40 and 41 use the same sprite as slot 37.
 							gr.DrawImage(PicSt4_Sfs4_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 7, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 23), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
 						End If
+						gr.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -320,6 +342,8 @@ Partial Public Class Form1
 						
 						' A 28x50 sprite is centred with the offsets x - 14, y - 25.
 						gr.DrawImage(PicSt4_Fbs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 14, ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 25), New Size(28, 50)), New Rectangle(New Point(0, 0), New Size(28, 50)), GraphicsUnit.Pixel)
+						gr.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next 
 			Next 
