@@ -17,6 +17,7 @@ Partial Public Class Form1
             mygra.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_1_Px + 191, ch_Back0_0_1_Py + 180), New Size(258, 180)), New Rectangle(New Point(0, 180), New Size(258, 180)), GraphicsUnit.Pixel)
             mygra.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_1_Px + 191, ch_Back0_0_1_Py + 360), New Size(258, 180)), New Rectangle(New Point(0, 360), New Size(258, 180)), GraphicsUnit.Pixel)
             mygra.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_1_Px + 191, ch_Back0_0_1_Py + 540), New Size(258, 180)), New Rectangle(New Point(0, 540), New Size(258, 180)), GraphicsUnit.Pixel)
+            mygra.Dispose()
         End If
 
     End Sub
@@ -47,6 +48,7 @@ Partial Public Class Form1
             mygra.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_2_Px + 590, ch_Back0_0_2_Py + 180), New Size(100, 180)), New Rectangle(New Point(0, 180), New Size(100, 180)), GraphicsUnit.Pixel)
             mygra.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_2_Px + 590, ch_Back0_0_2_Py + 360), New Size(100, 180)), New Rectangle(New Point(0, 360), New Size(100, 180)), GraphicsUnit.Pixel)
             mygra.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_2_Px + 590, ch_Back0_0_2_Py + 540), New Size(100, 180)), New Rectangle(New Point(0, 540), New Size(100, 180)), GraphicsUnit.Pixel)
+            mygra.Dispose()
         End If
 
     End Sub
@@ -60,6 +62,7 @@ Partial Public Class Form1
         mygra1.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_0_W0_Px, ch_Back0_0_0_W0_Py - 360), New Size(640, 190)), New Rectangle(New Point(0, 0), New Size(640, 190)), GraphicsUnit.Pixel)
         mygra1.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_0_W0_Px, ch_Back0_0_0_W0_Py), New Size(640, 190)), New Rectangle(New Point(0, 0), New Size(640, 190)), GraphicsUnit.Pixel)
         mygra1.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_0_W0_Px, ch_Back0_0_0_W0_Py + 360), New Size(640, 190)), New Rectangle(New Point(0, 0), New Size(640, 190)), GraphicsUnit.Pixel)
+        mygra1.Dispose()
 
     End Sub
 
@@ -73,6 +76,7 @@ Partial Public Class Form1
         mygra1.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_0_W0_Px, ch_Back0_0_0_W0_Py - 360 + 120), New Size(640, 190)), New Rectangle(New Point(0, 0), New Size(640, 190)), GraphicsUnit.Pixel)
         mygra1.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_0_W0_Px, ch_Back0_0_0_W0_Py + 120), New Size(640, 190)), New Rectangle(New Point(0, 0), New Size(640, 190)), GraphicsUnit.Pixel)
         mygra1.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_0_W0_Px, ch_Back0_0_0_W0_Py + 360 + 120), New Size(640, 190)), New Rectangle(New Point(0, 0), New Size(640, 190)), GraphicsUnit.Pixel)
+        mygra1.Dispose()
 
     End Sub
 
