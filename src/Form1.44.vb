@@ -47,6 +47,8 @@ Partial Public Class Form1
                             ' scaling.
                             g.DrawImage(PicSt1_Sfs1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 11), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 17)), New Size(22, 34)), New Rectangle(New Point(0, 0), New Size(22, 34)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -91,6 +93,8 @@ Partial Public Class Form1
                         If (i >= 45 And i <= 47) Then
                             g.DrawImage(PicSt1_Sfs7_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 6), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 16)), New Size(12, 32)), New Rectangle(New Point(0, 0), New Size(12, 32)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -115,6 +119,8 @@ Partial Public Class Form1
                         g.Transform = m
 
                         g.DrawImage(PicSt1_Fbs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 6), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 17)), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -145,6 +151,8 @@ Partial Public Class Form1
                             ' y).
                             g.DrawImage(PicSt2_Sfs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 17), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 20)), New Size(34, 40)), New Rectangle(New Point(0, 0), New Size(34, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -178,6 +186,8 @@ Partial Public Class Form1
                         If (i >= 39 And i <= 53) Then
                             g.DrawImage(PicSt2_Sfs2_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 6), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 18)), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -201,6 +211,8 @@ Partial Public Class Form1
 
                         ' 24 x 36 gives offsets -12, -18 to centre the image.
                         g.DrawImage(PicSt2_Fbs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 12), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 18)), New Size(24, 36)), New Rectangle(New Point(0, 0), New Size(24, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -229,6 +241,8 @@ Partial Public Class Form1
                         If (i >= 44 And i <= 46) Then
                             g.DrawImage(PicSt3_Sfs2_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -254,6 +268,8 @@ Partial Public Class Form1
                         If (i = 53) Then
                             g.DrawImage(PicSt3_Sfs3_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -278,6 +294,8 @@ Partial Public Class Form1
                         If (i = 56) Then
                             g.DrawImage(PicSt3_Fbs0_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -308,6 +326,8 @@ Partial Public Class Form1
                         If (i >= 24 And i <= 28) Then
                             g.DrawImage(PicSt4_Sfs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 10), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 25)), New Size(20, 50)), New Rectangle(New Point(0, 0), New Size(20, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -332,6 +352,8 @@ Partial Public Class Form1
                         If (i >= 29 And i <= 34) Then
                             g.DrawImage(PicSt4_Sfs1_10_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -356,6 +378,8 @@ Partial Public Class Form1
                         If (i = 35) Then
                             g.DrawImage(PicSt4_Sfs2_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 23)), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -380,6 +404,8 @@ Partial Public Class Form1
                         If (i = 36) Then
                             g.DrawImage(PicSt4_Sfs3_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 25)), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -404,6 +430,8 @@ Partial Public Class Form1
                         If (i = 37) Then
                             g.DrawImage(PicSt4_Sfs4_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -427,6 +455,8 @@ Partial Public Class Form1
 
                         ' 14 x 50 gives offsets -7, -25 to centre the image.
                         g.DrawImage(PicSt4_Fbs0_14_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 25)), New Size(14, 50)), New Rectangle(New Point(0, 0), New Size(14, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
 
