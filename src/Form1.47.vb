@@ -45,6 +45,8 @@ Partial Public Class Form1
 						If i >= 45 And i <= 47 Then
 							graph01.DrawImage(PicSt1_Sfs7_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 7, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 18), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
 						End If
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -58,6 +60,8 @@ Partial Public Class Form1
 						graph01 = Graphics.FromImage(CanvasWork)
 						graph01.Transform = matrix01
 						graph01.DrawImage(PicSt1_Fbs0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 8, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 17), New Size(16, 34)), New Rectangle(New Point(0, 0), New Size(16, 34)), GraphicsUnit.Pixel)
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -77,6 +81,8 @@ Partial Public Class Form1
 						If i >= 11 And i <= 13 Then
 							graph01.DrawImage(PicSt2_Sfs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 5, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 17), New Size(10, 34)), New Rectangle(New Point(0, 0), New Size(10, 34)), GraphicsUnit.Pixel)
 						End If
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -90,6 +96,8 @@ Partial Public Class Form1
 						If i >= 30 And i <= 33 Then
 							graph01.DrawImage(PicSt2_Sfs1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 12, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 18), New Size(24, 36)), New Rectangle(New Point(0, 0), New Size(24, 36)), GraphicsUnit.Pixel)
 						End If
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -103,6 +111,8 @@ Partial Public Class Form1
 						If i >= 39 And i <= 43 Then
 							graph01.DrawImage(PicSt2_Sfs2_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 8, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 19), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
 						End If
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -114,6 +124,8 @@ Partial Public Class Form1
 						graph01 = Graphics.FromImage(CanvasWork)
 						graph01.Transform = matrix01
 						graph01.DrawImage(PicSt2_Fbs0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 6, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 22), New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -132,6 +144,8 @@ Partial Public Class Form1
 						If i >= 44 And i <= 46 Then
 							graph01.DrawImage(PicSt3_Sfs2_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 7, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 22), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
 						End If
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -143,6 +157,8 @@ Partial Public Class Form1
 						graph01 = Graphics.FromImage(CanvasWork)
 						graph01.Transform = matrix01
 						graph01.DrawImage(PicSt3_Fbs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 8, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 24), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -172,6 +188,8 @@ Partial Public Class Form1
 						If i = 36 Then
 							graph01.DrawImage(PicSt4_Sfs3_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 9, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 25), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
 						End If
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
@@ -183,6 +201,8 @@ Partial Public Class Form1
 						graph01 = Graphics.FromImage(CanvasWork)
 						graph01.Transform = matrix01
 						graph01.DrawImage(PicSt4_Fbs0_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(i, j) - 7, ch_Teki1_1_C_V2_Val2_0_0_y(i, j) - 28), New Size(14, 56)), New Rectangle(New Point(0, 0), New Size(14, 56)), GraphicsUnit.Pixel)
+						graph01.Dispose()
+						matrix01.Dispose()
 					End If
 				Next 
 			Next 
