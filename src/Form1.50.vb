@@ -42,6 +42,8 @@ Partial Public Class Form1
 							' destination are the same size, so the image is not scaled.
 							obj.DrawImage(PicSt1_Sfs4_0_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 6, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 17), New System.Drawing.Size(12, 34)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(12, 34)), GraphicsUnit.Pixel)
 						End If
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
@@ -62,6 +64,8 @@ Partial Public Class Form1
 						If i0 >= 45 And i0 <= 47 Then
 							obj.DrawImage(PicSt1_Sfs7_21_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 7, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 18), New System.Drawing.Size(14, 36)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 36)), GraphicsUnit.Pixel)
 						End If
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
@@ -80,6 +84,8 @@ Partial Public Class Form1
 						obj.Transform = mtx
 						
 						obj.DrawImage(PicSt1_Fbs0_1_Val02.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 7, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 20), New System.Drawing.Size(14, 40)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 40)), GraphicsUnit.Pixel)
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
@@ -102,6 +108,8 @@ Partial Public Class Form1
 						obj.Transform = mtx
 						
 						obj.DrawImage(PicSt2_Sfs1_2_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 7, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 17), New System.Drawing.Size(14, 34)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 34)), GraphicsUnit.Pixel)
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
@@ -120,6 +128,8 @@ Partial Public Class Form1
 						obj.Transform = mtx
 						
 						obj.DrawImage(PicSt2_Fbs0_8_Val02.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 7, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 23), New System.Drawing.Size(14, 46)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 46)), GraphicsUnit.Pixel)
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
@@ -142,6 +152,8 @@ Partial Public Class Form1
 						obj.Transform = mtx
 						
 						obj.DrawImage(PicSt3_Sfs2_9_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 8, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 22), New System.Drawing.Size(16, 44)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(16, 44)), GraphicsUnit.Pixel)
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
@@ -160,6 +172,8 @@ Partial Public Class Form1
 						obj.Transform = mtx
 						
 						obj.DrawImage(PicSt3_Fbs0_3_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 8, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 21), New System.Drawing.Size(16, 42)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(16, 42)), GraphicsUnit.Pixel)
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
@@ -190,6 +204,8 @@ Partial Public Class Form1
 						If i0 = 36 Then
 							obj.DrawImage(PicSt4_Sfs3_1_Val01.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V2_Val3_0_0_x(i0, i) - 10, ch_Teki1_1_C_V2_Val3_0_0_y(i0, i) - 24), New System.Drawing.Size(20, 48)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(20, 48)), GraphicsUnit.Pixel)
 						End If
+						obj.Dispose()
+						mtx.Dispose()
 						
 					End If
 				Next 
