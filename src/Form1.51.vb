@@ -181,6 +181,9 @@ Partial Public Class Form1
 
                         End If
 
+                        g.Dispose()
+                        M.Dispose()
+
                     End If
                 Next
             Next
@@ -208,6 +211,9 @@ Partial Public Class Form1
                         g.DrawImage(
                         Me.PicSt2_Fbs0_8_Val03.Image,
                         New Rectangle(CInt(ch_Teki1_1_C_V2_Val4_0_0_x(tw1, tw2) - 10), CInt(ch_Teki1_1_C_V2_Val4_0_0_y(tw1, tw2) - 22), 20, 44), New Rectangle(0, 0, 20, 44), GraphicsUnit.Pixel)
+
+                        g.Dispose()
+                        M.Dispose()
 
                     End If
                 Next
@@ -242,6 +248,9 @@ Partial Public Class Form1
                             New Rectangle(CInt(ch_Teki1_1_C_V2_Val4_0_0_x(tw1, tw2) - 31), CInt(ch_Teki1_1_C_V2_Val4_0_0_y(tw1, tw2) - 28), 62, 56), New Rectangle(0, 0, 62, 56), GraphicsUnit.Pixel)
 
                         End If
+
+                        g.Dispose()
+                        M.Dispose()
 
                     End If
                 Next
