@@ -69,6 +69,8 @@ Partial Public Class Form1
                         ' The 16 by 38 destination is offset by half its width and height, so the
                         ' sprite is centred on the rotation pivot.
                         g.DrawImage(PicBo00_p00_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) - 8, ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) - 19), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -81,6 +83,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
                         ' Same centring for the 18 by 36 sprite, with offsets of 9 and 18.
                         g.DrawImage(PicBo1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) - 9, ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) - 18), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -230,6 +234,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
                         ' The 12 by 38 sprite is centred on the pivot with offsets of 6 and 19.
                         g.DrawImage(PicSt3_Sfs2_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) - 6, ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) - 19), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
