@@ -233,6 +233,8 @@ Partial Public Class Form1
                         If j >= 32 And j <= 34 Then
                             Canvas.DrawImage(PicSt1_Sfs3_3_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) - 6, ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) - 18), New System.Drawing.Size(12, 36)), New Rectangle(0, 0, 12, 36), GraphicsUnit.Pixel)
                         End If
+                        Canvas.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
@@ -250,6 +252,8 @@ Partial Public Class Form1
                         Canvas.Transform = matrix
 
                         Canvas.DrawImage(PicSt1_Fbs0_1_Val02.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) - 7, ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) - 20), New System.Drawing.Size(14, 40)), New Rectangle(0, 0, 14, 40), GraphicsUnit.Pixel)
+                        Canvas.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
@@ -275,6 +279,8 @@ Partial Public Class Form1
                         If j >= 0 And j <= 3 Then
                             Canvas.DrawImage(PicSzak7_0_Val02.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) - 7, ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) - 21), New System.Drawing.Size(14, 42)), New Rectangle(0, 0, 14, 42), GraphicsUnit.Pixel)
                         End If
+                        Canvas.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
@@ -295,6 +301,8 @@ Partial Public Class Form1
                         If j = 38 Or j = 39 Then
                             Canvas.DrawImage(PicSzak7_0_Val02.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) - 7, ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) - 21), New System.Drawing.Size(14, 42)), New Rectangle(0, 0, 14, 42), GraphicsUnit.Pixel)
                         End If
+                        Canvas.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
@@ -313,6 +321,8 @@ Partial Public Class Form1
 
                         ' Centred the same way: 16x48 drawn from (x-8, y-24).
                         Canvas.DrawImage(PicSt4_Fbs0_0_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) - 8, ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) - 24), New System.Drawing.Size(16, 48)), New Rectangle(0, 0, 16, 48), GraphicsUnit.Pixel)
+                        Canvas.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
