@@ -33,6 +33,8 @@ Partial Public Class Form1
 								' sprite turns in place without scaling.
 								g.DrawImage(PicSt1_Sfs5_12_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) - 7, ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) - 20), New System.Drawing.Size(14, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 40)), System.Drawing.GraphicsUnit.Pixel)
 							End If
+							g.Dispose()
+							m.Dispose()
 						End If
 					End If
 				Next 
@@ -50,6 +52,8 @@ Partial Public Class Form1
 							If (i >= 39 And i <= 43) Then
 								g.DrawImage(PicSt2_Sfs2_10_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) - 6, ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) - 21), New System.Drawing.Size(12, 42)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(12, 42)), System.Drawing.GraphicsUnit.Pixel)
 							End If
+							g.Dispose()
+							m.Dispose()
 						End If
 					End If
 				Next 
@@ -67,6 +71,8 @@ Partial Public Class Form1
 							If (i >= 20 And i <= 23) Then
 								g.DrawImage(PicSt3_Sfs1_0_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) - 9, ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) - 21), New System.Drawing.Size(18, 42)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(18, 42)), System.Drawing.GraphicsUnit.Pixel)
 							End If
+							g.Dispose()
+							m.Dispose()
 						End If
 					End If
 				Next 
@@ -81,6 +87,8 @@ Partial Public Class Form1
 							g = System.Drawing.Graphics.FromImage(CanvasWork)
 							g.Transform = m
 							g.DrawImage(PicSt3_Fbs0_8_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) - 8, ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) - 22), New System.Drawing.Size(16, 44)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(16, 44)), System.Drawing.GraphicsUnit.Pixel)
+							g.Dispose()
+							m.Dispose()
 						End If
 					End If
 				Next 
@@ -98,6 +106,8 @@ Partial Public Class Form1
 							If (i >= 24 And i <= 28) Then
 								g.DrawImage(PicSt4_Sfs0_4_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) - 8, ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) - 23), New System.Drawing.Size(16, 46)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(16, 46)), System.Drawing.GraphicsUnit.Pixel)
 							End If
+							g.Dispose()
+							m.Dispose()
 						End If
 					End If
 				Next 
@@ -115,6 +125,8 @@ Partial Public Class Form1
 								' on (x, y).
 								g.DrawImage(PicSt4_Sfs3_3_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) - 11, ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) - 28), New System.Drawing.Size(22, 56)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(22, 56)), System.Drawing.GraphicsUnit.Pixel)
 							End If
+							g.Dispose()
+							m.Dispose()
 						End If
 					End If
 				Next 
