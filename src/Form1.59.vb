@@ -42,6 +42,8 @@ Partial Public Class Form1
                             If ch_Teki1_1_CLR_V14_Val0_0_0_SF >= 45 And ch_Teki1_1_CLR_V14_Val0_0_0_SF <= 47 Then
                                 gr_true.DrawImage(Me.PicSt1_Sfs7_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V14_Val0_0_0_x(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 8), CInt(ch_Teki1_1_CLR_V14_Val0_0_0_y(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                             End If
+                            gr_true.Dispose()
+                            Trans1.Dispose()
                         End If
                     End If
                 Next
@@ -56,6 +58,8 @@ Partial Public Class Form1
                             Dim gr_true As Graphics = Graphics.FromImage(CanvasWork)
                             gr_true.Transform = Trans1
                             gr_true.DrawImage(Me.PicSt1_Fbs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V14_Val0_0_0_x(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 8), CInt(ch_Teki1_1_CLR_V14_Val0_0_0_y(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            gr_true.Dispose()
+                            Trans1.Dispose()
                         End If
                     End If
                 Next
@@ -72,6 +76,8 @@ Partial Public Class Form1
                             Dim gr_true As Graphics = Graphics.FromImage(CanvasWork)
                             gr_true.Transform = Trans1
                             gr_true.DrawImage(Me.PicSt2_Fbs0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V14_Val0_0_0_x(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 8), CInt(ch_Teki1_1_CLR_V14_Val0_0_0_y(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            gr_true.Dispose()
+                            Trans1.Dispose()
                         End If
                     End If
                 Next
@@ -92,6 +98,8 @@ Partial Public Class Form1
                                 ' The sprite is 22×46, centred by offsets of 11 and 23.
                                 gr_true.DrawImage(Me.PicSt4_Sfs1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V14_Val0_0_0_x(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 11), CInt(ch_Teki1_1_CLR_V14_Val0_0_0_y(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 23)), New Size(22, 46)), New Rectangle(New Point(0, 0), New Size(22, 46)), GraphicsUnit.Pixel)
                             End If
+                            gr_true.Dispose()
+                            Trans1.Dispose()
                         End If
                     End If
                 Next
@@ -107,6 +115,8 @@ Partial Public Class Form1
                             gr_true.Transform = Trans1
                             ' The sprite is 18×70, centred by offsets of 9 and 35.
                             gr_true.DrawImage(Me.PicSt4_Fbs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V14_Val0_0_0_x(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 9), CInt(ch_Teki1_1_CLR_V14_Val0_0_0_y(ch_Teki1_1_CLR_V14_Val0_0_0_SF, ch_Teki1_1_CLR_V14_Val0_0_0_Num) - 35)), New Size(18, 70)), New Rectangle(New Point(0, 0), New Size(18, 70)), GraphicsUnit.Pixel)
+                            gr_true.Dispose()
+                            Trans1.Dispose()
                         End If
                     End If
                 Next
