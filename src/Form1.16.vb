@@ -10,6 +10,7 @@ Partial Public Class Form1
 	''' alone decides which pattern is drawn.
 	''' </summary>
 	Public Sub DisplayTeki_0_56_St2(ByVal CanvasWork As Bitmap)
+		Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
 		' When m_Back_No is not 2, nothing is drawn and none of the helper routines below runs.
 		If m_Back_No = 2 Then
@@ -35,7 +36,7 @@ Partial Public Class Form1
 						If i >= 0 And i <= 10 Then
 
 							'背骨
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf01.Image, _
+							gWork.DrawImage(PicSzak3_0_Bkf01.Image, _
 							New Rectangle(New Point(ch_Teki1_1_Px(i) + 12, ch_Teki1_1_Py(i) - 15 + 11 - 4 * ch_Teki1_1_BkfCnt1_1(i)), New Size(6, 4 * ch_Teki1_1_BkfCnt1_1(i))), _
 							New Rectangle(New Point(0, 0), New Size(6, 30)), _
 							GraphicsUnit.Pixel)
@@ -44,12 +45,12 @@ Partial Public Class Form1
 							' amount, so the bottom edge stays at Py - 10 while the 10x58 source
 							' is stretched to fit. For BkfCnt1_1 = 4 the height is 28 and the top
 							' is at Py - 38. At 0 the height is zero.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf00.Image, _
+							gWork.DrawImage(PicSzak3_0_Bkf00.Image, _
 							New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 25 - 18, ch_Teki1_1_Py(i) - 15 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(i)), New Size(10, 7 * ch_Teki1_1_BkfCnt1_1(i))), _
 							New Rectangle(New Point(0, 0), New Size(10, 58)), _
 							GraphicsUnit.Pixel)
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf00.Image, _
+							gWork.DrawImage(PicSzak3_0_Bkf00.Image, _
 							New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 25 + 18, ch_Teki1_1_Py(i) - 15 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(i)), New Size(10, 7 * ch_Teki1_1_BkfCnt1_1(i))), _
 							New Rectangle(New Point(0, 0), New Size(10, 58)), _
 							GraphicsUnit.Pixel)
@@ -58,7 +59,7 @@ Partial Public Class Form1
 							' The body is drawn after the backbone parts and covers their lower
 							' ends. A later DrawImage always paints over an earlier one, and every
 							' pattern relies on this back-to-front order.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, _
+							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15), _
 										  CInt(ch_Teki1_1_Py(i) - 15), _
 										  CInt(60), _
@@ -79,7 +80,7 @@ Partial Public Class Form1
 
 							' This is the first part drawn for the slot, so every later part
 							' covers it.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 3), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 30), _
 										  CInt(34), _
@@ -87,13 +88,13 @@ Partial Public Class Form1
 
 							'背骨
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_5_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_5_Bkf00.Image, _
 							New Rectangle(New Point(ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 5 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i)), New Size(28, 7 * ch_Teki1_1_BkfCnt1_1(i))), _
 							New Rectangle(New Point(0, 0), New Size(28, 58)), _
 							GraphicsUnit.Pixel)
 
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, _
+							gWork.DrawImage(PicSzak1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5), _
 										  CInt(ch_Teki1_1_Py(i) - 5), _
 										  CInt(40), _
@@ -101,7 +102,7 @@ Partial Public Class Form1
 
 
 							'肩　腕
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_1.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 30 + 20 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(50), _
@@ -110,7 +111,7 @@ Partial Public Class Form1
 							' The two arms mirror about Px + 15. This 60-px image sits at Px - 45
 							' minus the spread, and the next at Px + 15 plus it. For Rt1_2 = 10
 							' and Rt1_3 = 2 each arm moves 18 px outward (12 + 6).
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_2.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 35), _
 										  CInt(60), _
@@ -119,7 +120,7 @@ Partial Public Class Form1
 							' CInt rounds to the nearest integer, with halves going to even. For
 							' Rt1_2 = 3 the offset 3.6 becomes 4, so fractional factors can step a
 							' part by one pixel as the counters change.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_2.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 35), _
 										  CInt(60), _
@@ -127,20 +128,20 @@ Partial Public Class Form1
 
 							' The claw tops are at Py - 84 - 4 * Rt1_3, so Rt1_3 lifts the claws
 							' while also moving each one outward 2 px per unit.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_3.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 35 + 20 - 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(54), _
 										  CInt(116))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_4.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 40 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(54), _
 										  CInt(116))
 
 							'背骨
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) + 17), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(26), _
@@ -149,19 +150,19 @@ Partial Public Class Form1
 							' The 26-px backbone drawn above starts 17 px into this 60-px head, so
 							' it is centred on it (17 + 13 = 30). It grows upward 14 px per
 							' BkfCnt1_1 from a fixed bottom at Py - 2.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, _
+							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12), _
 										  CInt(60), _
 										  CInt(60))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 17), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(26), _
 										  CInt(14 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, _
+							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12), _
 										  CInt(60), _
@@ -179,7 +180,7 @@ Partial Public Class Form1
 							Teki1_1_Kaihei2_6(i)
 
 							'腕
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 21 - 9 - 0.4 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(18), _
@@ -190,30 +191,30 @@ Partial Public Class Form1
 							' centred at Px + 6 and Px + 24, mirrored about the body centre Px +
 							' 15. They are drawn before the backbone and body, so they appear
 							' behind them.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
+							gWork.DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 21 + 9 + 0.4 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(18), _
 										  CInt(60))
 
 							'背骨
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf01.Image, _
+							gWork.DrawImage(PicSzak3_0_Bkf01.Image, _
 							New Rectangle(New Point(ch_Teki1_1_Px(i) + 12, ch_Teki1_1_Py(i) - 15 + 11 - 4 * ch_Teki1_1_BkfCnt1_1(i)), New Size(6, 4 * ch_Teki1_1_BkfCnt1_1(i))), _
 							New Rectangle(New Point(0, 0), New Size(6, 30)), _
 							GraphicsUnit.Pixel)
 
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf00.Image, _
+							gWork.DrawImage(PicSzak3_0_Bkf00.Image, _
 							New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 25 - 18, ch_Teki1_1_Py(i) - 15 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(i)), New Size(10, 7 * ch_Teki1_1_BkfCnt1_1(i))), _
 							New Rectangle(New Point(0, 0), New Size(10, 58)), _
 							GraphicsUnit.Pixel)
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0_Bkf00.Image, _
+							gWork.DrawImage(PicSzak3_0_Bkf00.Image, _
 							New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 25 + 18, ch_Teki1_1_Py(i) - 15 + 5 - 7 * ch_Teki1_1_BkfCnt1_1(i)), New Size(10, 7 * ch_Teki1_1_BkfCnt1_1(i))), _
 							New Rectangle(New Point(0, 0), New Size(10, 58)), _
 							GraphicsUnit.Pixel)
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, _
+							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15), _
 										  CInt(ch_Teki1_1_Py(i) - 15), _
 										  CInt(60), _
@@ -263,6 +264,8 @@ Partial Public Class Form1
 										  CInt(ch_Teki1_1_Py(i) - 15), _
 										  CInt(60), _
 										  CInt(60))
+							g.Dispose()
+							objMatrix02.Dispose()
 
 						End If
 
@@ -281,7 +284,7 @@ Partial Public Class Form1
 
 
 							'DBシールド 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30), _
 										  CInt(14), _
@@ -292,37 +295,37 @@ Partial Public Class Form1
 							' top. For Rt1_10 = 10 the shifts are 0, 1, 3, 9, 15, 24 and 36, then
 							' 40 for the core. With Rt1_10 = 0 the 14-px segments at Px + 8 and
 							' the 40-px core at Px - 5 share the centre Px + 15.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.1 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 40), _
 										  CInt(14), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.3 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 80), _
 										  CInt(14), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.9 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 120), _
 										  CInt(14), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 1.5 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 160), _
 										  CInt(14), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 2.4 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 200), _
 										  CInt(14), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 3.6 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 240), _
 										  CInt(14), _
@@ -330,7 +333,7 @@ Partial Public Class Form1
 
 							'DBシールド中核
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, _
+							gWork.DrawImage(PicSzak1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 4 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 280), _
 										  CInt(40), _
@@ -341,7 +344,7 @@ Partial Public Class Form1
 
 							'上獅子 Ｇ
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_3.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29), _
 										  CInt(216), _
@@ -351,7 +354,7 @@ Partial Public Class Form1
 							' Each lion image is 216 px wide. The left one sits at Px - 201 minus
 							' the spread and the right at Px + 15 plus it, so their centres, Px -
 							' 93 and Px + 123, are symmetric about Px + 15.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_4.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29), _
 										  CInt(216), _
@@ -359,12 +362,12 @@ Partial Public Class Form1
 
 							'回転軸
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_0.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.9 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(40), _
 										  CInt(40))
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_0.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.9 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(40), _
@@ -372,7 +375,7 @@ Partial Public Class Form1
 
 							'基本
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, _
+							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10), _
 										  CInt(ch_Teki1_1_Py(i) - 10), _
 										  CInt(50), _
@@ -381,13 +384,13 @@ Partial Public Class Form1
 
 							'上腕Ｒ
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(i) + 43), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(6), _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, _
+							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24), _
 										  CInt(50), _
@@ -395,13 +398,13 @@ Partial Public Class Form1
 
 							'上腕Ｌ
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(i) + 1), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(6), _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, _
+							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24), _
 										  CInt(50), _
@@ -419,7 +422,7 @@ Partial Public Class Form1
 
 							' Each Graphics.FromImage call returns a new object with an identity
 							' transform. This rotation therefore reaches only the draws made
-							' through g, and every Graphics.FromImage draw after it is placed
+							' through g, and every draw through gWork after it is placed
 							' unrotated.
 							g = Graphics.FromImage(CanvasWork)
 
@@ -431,14 +434,16 @@ Partial Public Class Form1
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 22 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(10), _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
+							g.Dispose()
+							objMatrix01.Dispose()
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(10), _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_1.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41), _
 										  CInt(60), _
@@ -463,42 +468,44 @@ Partial Public Class Form1
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(10), _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
+							h.Dispose()
+							objMatrix03.Dispose()
 
 							' This uses the same coordinates as the copy drawn through h, so the
 							' straight and turned copies overlap around the pivot.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(10), _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_1.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41), _
 										  CInt(60), _
 										  CInt(120))
 
 							'手Ｒ
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 - 26 - 1.1 * ch_Teki1_1_Rt1_2(i) - 0.5 * ch_Teki1_1_Rt1_3(i) + 13), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(26), _
 										  CInt(18 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_2.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 - 26 - 1.1 * ch_Teki1_1_Rt1_2(i) - 0.5 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(52), _
 										  CInt(120))
 
 							'手Ｌ
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 + 26 + 1.1 * ch_Teki1_1_Rt1_2(i) + 0.5 * ch_Teki1_1_Rt1_3(i) + 13), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(26), _
 										  CInt(18 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_2.Image, _
+							gWork.DrawImage(PicSt2_Sfs1_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 + 26 + 1.1 * ch_Teki1_1_Rt1_2(i) + 0.5 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(52), _
@@ -543,6 +550,8 @@ Partial Public Class Form1
 											  CInt(36), _
 											  CInt(50))
 							End If
+							j.Dispose()
+							objMatrix07.Dispose()
 
 							'シールドアームＬ
 
@@ -579,6 +588,8 @@ Partial Public Class Form1
 											  CInt(50))
 
 							End If
+							k.Dispose()
+							objMatrix04.Dispose()
 
 
 						End If
@@ -587,14 +598,14 @@ Partial Public Class Form1
 
 						If i >= 34 And i <= 38 Or i >= 44 And i <= 53 Then
 							'体
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0_Bkf00.Image, _
+							gWork.DrawImage(PicSzak4_0_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 14), _
 										  CInt(ch_Teki1_1_Py(i) - 20 + 19 - 9 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(58), _
 										  CInt(9 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							'首
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0_Bkf01.Image, _
+							gWork.DrawImage(PicSzak4_0_Bkf01.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 10), _
 										  CInt(ch_Teki1_1_Py(i) - 20 + 13 - 4 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(10), _
@@ -603,7 +614,7 @@ Partial Public Class Form1
 							' This 70-px body at Px - 20 covers the lower ends of the neck and
 							' body parts drawn before it. With BkfCnt1_1 = 0 only this image
 							' shows.
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, _
+							gWork.DrawImage(PicSzak4_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20), _
 										  CInt(ch_Teki1_1_Py(i) - 20), _
 										  CInt(70), _
@@ -625,62 +636,62 @@ Partial Public Class Form1
 							'ティンバー
 							Enkei1_1_KakuDo2(i)
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_1.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 2.3 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14), _
 										  CInt(50), _
 										  CInt(90))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_2.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 2.3 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14), _
 										  CInt(50), _
 										  CInt(90))
 
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_0.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(40), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_0.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(40), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_12_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_12_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 11), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 9 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(8), _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, _
+							gWork.DrawImage(PicSzak1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5), _
 										  CInt(ch_Teki1_1_Py(i) - 5), _
 										  CInt(40), _
 										  CInt(40))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_13_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_13_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 44), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(4), _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, _
+							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25), _
 										  CInt(50), _
 										  CInt(50))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_14_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_14_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(4), _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, _
+							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25), _
 										  CInt(50), _
@@ -688,13 +699,13 @@ Partial Public Class Form1
 
 							'上腕Ｒ＆Ｌ
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_7.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_7.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20), _
 										  CInt(120), _
 										  CInt(60))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_8.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_8.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20), _
 										  CInt(120), _
@@ -703,13 +714,13 @@ Partial Public Class Form1
 
 							'前腕Ｒ＆Ｌ
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_3.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42), _
 										  CInt(60), _
 										  CInt(120))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_3.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42), _
 										  CInt(60), _
@@ -717,38 +728,38 @@ Partial Public Class Form1
 
 
 							'メインＧ
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_5.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 34 - 49 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 3 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197), _
 										  CInt(98), _
 										  CInt(232))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_6.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_6.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 34 + 49 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 3 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197), _
 										  CInt(98), _
 										  CInt(232))
 
 							'拳Ｇ
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i) + 20), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(30), _
 										  CInt(20 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_4.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(70), _
 										  CInt(140))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i) + 20), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(30), _
 										  CInt(20 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_4.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(70), _
@@ -777,6 +788,8 @@ Partial Public Class Form1
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85), _
 										  CInt(50), _
 										  CInt(240))
+							h.Dispose()
+							objMatrix03.Dispose()
 							'ダブルシールド
 							Dim h2 As Graphics
 
@@ -795,6 +808,8 @@ Partial Public Class Form1
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85), _
 										  CInt(50), _
 										  CInt(240))
+							h2.Dispose()
+							objMatrix04.Dispose()
 
 							'シールド拳
 
@@ -818,14 +833,16 @@ Partial Public Class Form1
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(40), _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
+							j.Dispose()
+							objMatrix05.Dispose()
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(40), _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_9.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_9.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45), _
 										  CInt(100), _
@@ -849,14 +866,16 @@ Partial Public Class Form1
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(40), _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
+							k.Dispose()
+							objMatrix06.Dispose()
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
 										  CInt(40), _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
 
-							Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs2_9.Image, _
+							gWork.DrawImage(PicSt2_Sfs2_9.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45), _
 										  CInt(100), _
@@ -899,6 +918,8 @@ Partial Public Class Form1
 											  CInt(34), _
 											  CInt(64))
 							End If
+							l2.Dispose()
+							objMatrix07.Dispose()
 							Dim m As Graphics
 
 
@@ -932,6 +953,8 @@ Partial Public Class Form1
 											  CInt(34), _
 											  CInt(64))
 							End If
+							m.Dispose()
+							objMatrix08.Dispose()
 						End If
 
 						'<< ボーナスボーン開始>>
@@ -967,6 +990,7 @@ Partial Public Class Form1
 			Next i
 
 		End If
+		End Using
 	End Sub
 
 

@@ -14,6 +14,7 @@ Partial Public Class Form1
     ' 画像を適切なサイズ・位置・回転角で出力したりします。
     '
     Public Sub DisplayTeki_0_56_St3(ByVal CanvasWork As System.Drawing.Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' （ステージ３）
 
@@ -51,6 +52,7 @@ Partial Public Class Form1
                                 ' pixels.
                                 .DrawImage(PicSt3_S_Hou0_0_BKf00.Image, ch_Teki1_1_Px(e) - 3, ch_Teki1_1_Py(e) - 42 + 12 - 6 * ch_Teki1_1_BkfCnt1_1(e), 36, 6 * ch_Teki1_1_BkfCnt1_1(e))
 
+                                .Dispose()
                             End With
 
                             ' 機体
@@ -61,6 +63,7 @@ Partial Public Class Form1
                                 ' cannon at Px - 35 and the 36-wide flame at Px - 3.
                                 .DrawImage(PicSt3_S_Hou0_0.Image, ch_Teki1_1_Px(e) - 25, ch_Teki1_1_Py(e) - 42, 80, 114)
 
+                                .Dispose()
                             End With
 
                             'キャノン
@@ -78,8 +81,8 @@ Partial Public Class Form1
                             Matrix1_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(e), New Point(ch_Teki1_1_Px(e) - 35 + 50, ch_Teki1_1_Py(e) - 10 + 25))
 
                             ' The transform is set on a Graphics of its own, so only what is drawn
-                            ' through GraphTmp1 turns. Parts painted through the other FromImage
-                            ' calls stay upright.
+                            ' through GraphTmp1 turns. Parts painted through gWork or the other
+                            ' FromImage calls stay upright.
                             GraphTmp1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             GraphTmp1.Transform = Matrix1_1
 
@@ -97,6 +100,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp1.DrawImage(PicSt3_S_Hou0_2.Image, ch_Teki1_1_Px(e) - 6, ch_Teki1_1_Py(e) - 10 + 38, 42, 62)
                             End If
+                            GraphTmp1.Dispose()
+                            Matrix1_1.Dispose()
 
                         End If
 
@@ -119,6 +124,7 @@ Partial Public Class Form1
                                     ' 4_1 OP
                                     .DrawImage(PicSt3_Sfs1_0_Op0_0.Image, ch_Teki1_1_Px(e) - 25 + 18, ch_Teki1_1_Py(e) - 25 + 55 - 20 + 2 * ch_Teki1_1_Rt1_2(e), 44, 120)
 
+                                    .Dispose()
                                 End With
 
                             End If
@@ -138,11 +144,13 @@ Partial Public Class Form1
                             GraphTmp1.Transform = Matrix1_1
 
                             GraphTmp1.DrawImage(PicSzak5_0_Bkf01.Image, ch_Teki1_1_Px(e) - 25 + 34 - 13, ch_Teki1_1_Py(e) - 25 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(e), 12, 8 * ch_Teki1_1_BkfCnt1_1(e))
+                            GraphTmp1.Dispose()
+                            Matrix1_1.Dispose()
 
                             ' This paints the same rectangle again without rotation, so the swung
                             ' flame and the straight flame both appear. When Rt1_10 is 0 the two
                             ' coincide.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak5_0_Bkf01.Image, ch_Teki1_1_Px(e) - 25 + 34 - 13, ch_Teki1_1_Py(e) - 25 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(e), 12, 8 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSzak5_0_Bkf01.Image, ch_Teki1_1_Px(e) - 25 + 34 - 13, ch_Teki1_1_Py(e) - 25 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(e), 12, 8 * ch_Teki1_1_BkfCnt1_1(e))
 
                             Dim GraphTmp2 As System.Drawing.Graphics
 
@@ -156,17 +164,20 @@ Partial Public Class Form1
                             GraphTmp2.Transform = Matrix2_1
 
                             GraphTmp2.DrawImage(PicSzak5_0_Bkf01.Image, ch_Teki1_1_Px(e) - 25 + 34 + 13, ch_Teki1_1_Py(e) - 25 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(e), 12, 8 * ch_Teki1_1_BkfCnt1_1(e))
+                            GraphTmp2.Dispose()
+                            Matrix2_1.Dispose()
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak5_0_Bkf01.Image, ch_Teki1_1_Px(e) - 25 + 34 + 13, ch_Teki1_1_Py(e) - 25 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(e), 12, 8 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSzak5_0_Bkf01.Image, ch_Teki1_1_Px(e) - 25 + 34 + 13, ch_Teki1_1_Py(e) - 25 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(e), 12, 8 * ch_Teki1_1_BkfCnt1_1(e))
                             ' The centre flame is 14 wide at Px + 8, which centres it on Px + 15.
                             ' Its bottom edge stays at Py - 18 as it grows.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak5_0_Bkf00.Image, ch_Teki1_1_Px(e) + 8, ch_Teki1_1_Py(e) - 25 + 7 - 4 * ch_Teki1_1_BkfCnt1_1(e), 14, 4 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSzak5_0_Bkf00.Image, ch_Teki1_1_Px(e) + 8, ch_Teki1_1_Py(e) - 25 + 7 - 4 * ch_Teki1_1_BkfCnt1_1(e), 14, 4 * ch_Teki1_1_BkfCnt1_1(e))
 
                             With System.Drawing.Graphics.FromImage(CanvasWork)
 
                                 ' 5_0 機体
                                 .DrawImage(PicSzak5_0.Image, ch_Teki1_1_Px(e) - 25, ch_Teki1_1_Py(e) - 25, 80, 80)
 
+                                .Dispose()
                             End With
 
                         End If
@@ -180,34 +191,34 @@ Partial Public Class Form1
 
                             ' 1st
                             ' 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 20, 9 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 20, 9 * 2, 20 * 2)
 
                             ' バックファイア
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 10 - 7 * ch_Teki1_1_BkfCnt1_1(e), 9 * 2, 7 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 10 - 7 * ch_Teki1_1_BkfCnt1_1(e), 9 * 2, 7 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' 弾
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
 
                             ' 左
                             ' 中ボス タコ メイン 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
+                            gWork.DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
 
                             ' バックファイア
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' 弾
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
+                            gWork.DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
 
 
                             ' 右
                             ' 中ボス タコ メイン 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
+                            gWork.DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
 
                             ' バックファイア
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' 弾
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
+                            gWork.DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
 
                         End If
 
@@ -221,57 +232,57 @@ Partial Public Class Form1
 
                             ' 1st
                             ' 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_0.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 20, 9 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_0.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 20, 9 * 2, 20 * 2)
 
                             ' バックファイア
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 10 - 7 * ch_Teki1_1_BkfCnt1_1(e), 9 * 2, 7 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(e) + 6, ch_Teki1_1_Py(e) - 5 + 10 - 7 * ch_Teki1_1_BkfCnt1_1(e), 9 * 2, 7 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' 弾
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
 
                             ' 左 中
                             ' 中ボス タコ メイン 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_0.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 15 + 11, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 70 - 30 + 3 * ch_Teki1_1_Rt1_4(e), 9 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_0.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 15 + 11, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 70 - 30 + 3 * ch_Teki1_1_Rt1_4(e), 9 * 2, 80 * 2)
 
                             ' 中ボス タコ メイン 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
+                            gWork.DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
 
                             ' バックファイア
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' 左 おとり
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_1.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) - 84, ch_Teki1_1_Py(e) - 5 - 26 - 77, 56 * 2, 56 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_1.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) - 84, ch_Teki1_1_Py(e) - 5 - 26 - 77, 56 * 2, 56 * 2)
 
                             ' The decoy pieces follow Rt1_2 sideways but have no Rt1_3 term, so
                             ' they do not bob with the pod beside them.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_3.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) - 38, ch_Teki1_1_Py(e) - 5 - 26 - 138, 32 * 2, 77 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_3.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) - 38, ch_Teki1_1_Py(e) - 5 - 26 - 138, 32 * 2, 77 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 51, ch_Teki1_1_Py(e) - 5 - 26 - 109, 13 * 2, 56 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_5.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e) + 51, ch_Teki1_1_Py(e) - 5 - 26 - 109, 13 * 2, 56 * 2)
 
 
                             ' 弾
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
+                            gWork.DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 - 35 - ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
 
 
                             ' 右 中
                             ' 中ボス タコ メイン 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_0.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 15 + 11, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 70 - 30 + 3 * ch_Teki1_1_Rt1_4(e), 9 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_0.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 15 + 11, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 70 - 30 + 3 * ch_Teki1_1_Rt1_4(e), 9 * 2, 80 * 2)
 
                             ' 中ボス タコ メイン 機体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
+                            gWork.DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 15, ch_Teki1_1_Py(e) - 5 - 26 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 40, 80)
 
                             ' バックファイア
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs0_3_Bkf00.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 21, ch_Teki1_1_Py(e) - 5 - 26 + 28 - 15 * ch_Teki1_1_BkfCnt1_1(e), 14 * 2, 15 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' 右 おとり
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_2.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 46, ch_Teki1_1_Py(e) - 5 - 26 - 77, 56 * 2, 56 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_2.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 46, ch_Teki1_1_Py(e) - 5 - 26 - 77, 56 * 2, 56 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_4.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 46, ch_Teki1_1_Py(e) - 5 - 26 - 138, 32 * 2, 77 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_4.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) + 46, ch_Teki1_1_Py(e) - 5 - 26 - 138, 32 * 2, 77 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) - 6, ch_Teki1_1_Py(e) - 5 - 26 - 109, 13 * 2, 56 * 2)
+                            gWork.DrawImage(PicSt3_Sfs1_6.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e) - 6, ch_Teki1_1_Py(e) - 5 - 26 - 109, 13 * 2, 56 * 2)
 
                             ' 弾
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
+                            gWork.DrawImage(PicSzak4_0.Image, ch_Teki1_1_Px(e) - 20 + 35 + ch_Teki1_1_Rt1_2(e), ch_Teki1_1_Py(e) - 5 - 26, 35 * 2, 35 * 2)
 
                         End If
 
@@ -291,6 +302,7 @@ Partial Public Class Form1
                                 ' body, drawn next from Py - 61, covers its lower 24 pixels.
                                 .DrawImage(PicSt3_S_Hou1_0_BKf00.Image, ch_Teki1_1_Px(e) - 19, ch_Teki1_1_Py(e) - 61 + 24 - 10 * ch_Teki1_1_BkfCnt1_1(e), 68, 10 * ch_Teki1_1_BkfCnt1_1(e))
 
+                                .Dispose()
                             End With
 
                             ' 機体
@@ -298,6 +310,7 @@ Partial Public Class Form1
 
                                 .DrawImage(PicSt3_S_Hou1_0.Image, ch_Teki1_1_Px(e) - 30, ch_Teki1_1_Py(e) - 61, 90, 142)
 
+                                .Dispose()
                             End With
 
                             Dim GraphTmp1 As System.Drawing.Graphics
@@ -318,6 +331,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp1.DrawImage(PicSt3_S_Hou1_2.Image, ch_Teki1_1_Px(e) - 11, ch_Teki1_1_Py(e) - 61 + 36 + 52, 52, 88)
                             End If
+                            GraphTmp1.Dispose()
+                            Matrix1_1.Dispose()
 
                         End If
 
@@ -335,52 +350,52 @@ Partial Public Class Form1
                             ' 0.9, 1.5, 2.4, 3.6 and then 4 times Rt1_10. With Rt1_10 = 10 the
                             ' offsets are 0, 1, 3, 9, 15, 24, 36 and 40 pixels, which bends the
                             ' chain.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, ch_Teki1_1_Px(e) + 8, ch_Teki1_1_Py(e) - 5 + 26 + 45, 7 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, ch_Teki1_1_Px(e) + 8, ch_Teki1_1_Py(e) - 5 + 26 + 45, 7 * 2, 20 * 2)
 
                             ' CInt is needed because the fractional factor makes x a Double. CInt
                             ' rounds halves to even, so 8.5 becomes 8 and 9.5 becomes 10.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 0.1 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 40, 7 * 2, 20 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 0.3 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 80, 7 * 2, 20 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 0.9 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 120, 7 * 2, 20 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 1.5 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 160, 7 * 2, 20 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 2.4 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 200, 7 * 2, 20 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 3.6 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 240, 7 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 0.1 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 40, 7 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 0.3 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 80, 7 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 0.9 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 120, 7 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 1.5 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 160, 7 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 2.4 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 200, 7 * 2, 20 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(e) + 8 + 3.6 * ch_Teki1_1_Rt1_10(e)), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 240, 7 * 2, 20 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5 + 4 * ch_Teki1_1_Rt1_10(e), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 280, 40, 40)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5 + 4 * ch_Teki1_1_Rt1_10(e), ch_Teki1_1_Py(e) - 5 + 26 + 45 + 280, 40, 40)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0.Image, ch_Teki1_1_Px(e) - 10, ch_Teki1_1_Py(e) - 5 + 26, 50, 50)
+                            gWork.DrawImage(PicSt3_Sfs2_0.Image, ch_Teki1_1_Px(e) - 10, ch_Teki1_1_Py(e) - 5 + 26, 50, 50)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(e) + 2, ch_Teki1_1_Py(e) - 5 - 50 - 64 + 30 - 3 * ch_Teki1_1_Rt1_3(e), 13 * 2, 49 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_3.Image, ch_Teki1_1_Px(e) + 2, ch_Teki1_1_Py(e) - 5 - 50 - 64 + 30 - 3 * ch_Teki1_1_Rt1_3(e), 13 * 2, 49 * 2)
 
 
                             ' 左
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_2.Image, ch_Teki1_1_Px(e) - 15, ch_Teki1_1_Py(e) - 5 - 50, 30 * 2, 30 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_2.Image, ch_Teki1_1_Px(e) - 15, ch_Teki1_1_Py(e) - 5 - 50, 30 * 2, 30 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
 
                             ' The two turrets move apart by 0.8 pixels per unit of Rt1_2 on each
                             ' side, and stay mirrored about Px + 15.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 23, 25 * 2, 25 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 23, 25 * 2, 25 * 2)
+                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 23, 25 * 2, 25 * 2)
+                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 23, 25 * 2, 25 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak5_0.Image, CInt(ch_Teki1_1_Px(e) - 25 - 40 - 1 * 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53, 40 + 40, 40 + 40)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak5_0.Image, CInt(ch_Teki1_1_Px(e) - 25 + 40 + 1 * 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53, 40 + 40, 40 + 40)
+                            gWork.DrawImage(PicSzak5_0.Image, CInt(ch_Teki1_1_Px(e) - 25 - 40 - 1 * 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53, 40 + 40, 40 + 40)
+                            gWork.DrawImage(PicSzak5_0.Image, CInt(ch_Teki1_1_Px(e) - 25 + 40 + 1 * 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53, 40 + 40, 40 + 40)
 
                             ' Unlike the upper flames, this one starts 56 pixels below the pod's
                             ' top and grows downward by 16 pixels per BkfCnt1_1. Its x is the
                             ' pod's left edge plus 30, which centres the 30-wide flame in the
                             ' 90-wide pod. It is drawn before the pod, which overlaps it.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_1_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(e) + 60 / 2), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 56, 30, 16 * ch_Teki1_1_BkfCnt1_1(e))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_1.Image, CInt(ch_Teki1_1_Px(e) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 30 * 3, 30 * 3)
+                            gWork.DrawImage(PicSt3_Sfs2_1_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(e) + 60 / 2), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 56, 30, 16 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs2_1.Image, CInt(ch_Teki1_1_Px(e) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 30 * 3, 30 * 3)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_1_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(e) + 60 / 2), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 56, 30, 16 * ch_Teki1_1_BkfCnt1_1(e))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_1.Image, CInt(ch_Teki1_1_Px(e) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 30 * 3, 30 * 3)
+                            gWork.DrawImage(PicSt3_Sfs2_1_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(e) + 60 / 2), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e) + 56, 30, 16 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs2_1.Image, CInt(ch_Teki1_1_Px(e) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 26 + 5 - 30 + 3 * ch_Teki1_1_Rt1_3(e), 30 * 3, 30 * 3)
 
                             ' The arms are 210 wide, so the left centre is Px - 90 - s and the
                             ' right centre is Px + 120 + s, where s = 0.8 * Rt1_2 + 2.2 * Rt1_3 +
                             ' 5.3 * Rt1_4. Both stay mirrored about Px + 15 as s spreads them.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_4.Image, CInt(ch_Teki1_1_Px(e) - 90 - 105 - 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e) - 5.3 * ch_Teki1_1_Rt1_4(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26, 210, 77 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(e) - 90 + 105 + 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e) + 5.3 * ch_Teki1_1_Rt1_4(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26, 210, 77 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_4.Image, CInt(ch_Teki1_1_Px(e) - 90 - 105 - 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e) - 5.3 * ch_Teki1_1_Rt1_4(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26, 210, 77 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(e) - 90 + 105 + 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e) + 5.3 * ch_Teki1_1_Rt1_4(e)), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26, 210, 77 * 2)
 
                             '--------------------------------------------------<<<<<
                             ' 左
@@ -406,6 +421,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(e) - 90 - 105 - 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e) - 5.3 * ch_Teki1_1_Rt1_4(e) + 118 + 8), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54 + 39, 17 * 2, 28 * 2)
                             End If
+                            GraphTmp1.Dispose()
+                            Matrix1_1.Dispose()
 
                             '--------------------------------------------------<<<<<
                             ' 右
@@ -430,6 +447,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp2.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(e) - 90 + 105 + 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e) + 5.3 * ch_Teki1_1_Rt1_4(e) + 210 - 118 - 50 + 8), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54 + 39, 17 * 2, 28 * 2)
                             End If
+                            GraphTmp2.Dispose()
+                            Matrix2_1.Dispose()
 
                         End If
 
@@ -445,22 +464,22 @@ Partial Public Class Form1
                             ' The wings spread 0.6 pixels per unit of Rt1_2 on each side. The
                             ' pieces at 376 and 377 spread 3.1 per unit, so they move out faster
                             ' than the wings.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(e) + 10), ch_Teki1_1_Py(e) - 30 + 66 + 12, 15 * 2, 30 * 5)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(e) + 10), ch_Teki1_1_Py(e) - 30 + 66 + 12, 15 * 2, 30 * 5) ' 羽
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 66, 25 * 2, 25 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 66, 25 * 2, 25 * 2) ' 羽
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_2.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 17, 25 * 2, 25 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_3.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 17, 25 * 2, 25 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(e) + 10), ch_Teki1_1_Py(e) - 30 + 66 + 12, 15 * 2, 30 * 5)
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(e) + 10), ch_Teki1_1_Py(e) - 30 + 66 + 12, 15 * 2, 30 * 5) ' 羽
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 66, 25 * 2, 25 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 66, 25 * 2, 25 * 2) ' 羽
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_2.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 3.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 17, 25 * 2, 25 * 2)
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_3.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 3.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 17, 25 * 2, 25 * 2)
 
                             ' This flame and the next both keep their bottom edge at Py - 12,
                             ' because each is raised by its own height (4 and 7 pixels per
                             ' BkfCnt1_1).
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_6_Bkf00.Image, ch_Teki1_1_Px(e) + 10, ch_Teki1_1_Py(e) - 30 + 18 - 4 * ch_Teki1_1_BkfCnt1_1(e), 5 * 2, 2 * 2 * ch_Teki1_1_BkfCnt1_1(e))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_0_Op0_5_Bkf00.Image, ch_Teki1_1_Px(e) - 19, ch_Teki1_1_Py(e) - 30 + 18 - 7 * ch_Teki1_1_BkfCnt1_1(e), 34 * 2, 7 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_6_Bkf00.Image, ch_Teki1_1_Px(e) + 10, ch_Teki1_1_Py(e) - 30 + 18 - 4 * ch_Teki1_1_BkfCnt1_1(e), 5 * 2, 2 * 2 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs2_0_Op0_5_Bkf00.Image, ch_Teki1_1_Px(e) - 19, ch_Teki1_1_Py(e) - 30 + 18 - 7 * ch_Teki1_1_BkfCnt1_1(e), 34 * 2, 7 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' The body is 90 wide at Px - 30, centred on Px + 15. It is drawn
                             ' after the wings and flames, so it covers them.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(e) - 30, ch_Teki1_1_Py(e) - 30, 45 * 2, 45 * 2)
+                            gWork.DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(e) - 30, ch_Teki1_1_Py(e) - 30, 45 * 2, 45 * 2)
 
                             Dim Matrix1_1 As New System.Drawing.Drawing2D.Matrix()
 
@@ -479,6 +498,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs2_0_Op0_4.Image, ch_Teki1_1_Px(e) - 7, ch_Teki1_1_Py(e) - 30 + 50 + 30, 44, 70)
                             End If
+                            GraphTmp1.Dispose()
+                            Matrix1_1.Dispose()
 
                         End If
 
@@ -493,38 +514,38 @@ Partial Public Class Form1
 
                             ' This part is drawn first, so everything after it paints over it. Its
                             ' y moves 4 pixels per unit of Rt1_3.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_2.Image, ch_Teki1_1_Px(e) - 23, ch_Teki1_1_Py(e) - 5 + 15 + 16 - 40 + 4 * ch_Teki1_1_Rt1_3(e), 38 * 2, 160 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_2.Image, ch_Teki1_1_Px(e) - 23, ch_Teki1_1_Py(e) - 5 + 15 + 16 - 40 + 4 * ch_Teki1_1_Rt1_3(e), 38 * 2, 160 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_1.Image, CInt(ch_Teki1_1_Px(e) - 13 - 28 - 0.7 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 15 + 44, 28 * 2, 80 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_1.Image, CInt(ch_Teki1_1_Px(e) - 13 + 28 + 0.7 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 15 + 44, 28 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_1.Image, CInt(ch_Teki1_1_Px(e) - 13 - 28 - 0.7 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 15 + 44, 28 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_1.Image, CInt(ch_Teki1_1_Px(e) - 13 + 28 + 0.7 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 + 15 + 44, 28 * 2, 80 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_0.Image, ch_Teki1_1_Px(e) - 25, ch_Teki1_1_Py(e) - 5 + 15, 40 * 2, 40 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_0.Image, ch_Teki1_1_Px(e) - 25, ch_Teki1_1_Py(e) - 5 + 15, 40 * 2, 40 * 2)
 
                             ' The bottom edge stays at Py + 7 while the flame grows up 6 pixels
                             ' per BkfCnt1_1.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_8_Bkf00.Image, ch_Teki1_1_Px(e) + 10, ch_Teki1_1_Py(e) - 5 + 12 - 6 * ch_Teki1_1_BkfCnt1_1(e), 5 * 2, 3 * 2 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs3_8_Bkf00.Image, ch_Teki1_1_Px(e) + 10, ch_Teki1_1_Py(e) - 5 + 12 - 6 * ch_Teki1_1_BkfCnt1_1(e), 5 * 2, 3 * 2 * ch_Teki1_1_BkfCnt1_1(e))
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
+                            gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(e) - 5, ch_Teki1_1_Py(e) - 5, 40, 40)
 
                             ' These flames end 51 pixels below the top of the parts drawn at 425.
                             ' They are drawn first, so those parts cover their base. The 22-wide
                             ' flame is centred in the 60-wide part.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_6_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(e) + 19), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e) + 51 - 16 * ch_Teki1_1_BkfCnt1_1(e), 11 * 2, 8 * 2 * ch_Teki1_1_BkfCnt1_1(e))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_6_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(e) + 19), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e) + 51 - 16 * ch_Teki1_1_BkfCnt1_1(e), 11 * 2, 8 * 2 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs3_6_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(e) + 19), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e) + 51 - 16 * ch_Teki1_1_BkfCnt1_1(e), 11 * 2, 8 * 2 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs3_6_Bkf00.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(e) + 19), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e) + 51 - 16 * ch_Teki1_1_BkfCnt1_1(e), 11 * 2, 8 * 2 * ch_Teki1_1_BkfCnt1_1(e))
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_6.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e), 30 * 2, 80 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_6.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e), 30 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_6.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e), 30 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_6.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22 - 150 + 20 - 2 * ch_Teki1_1_Rt1_3(e), 30 * 2, 80 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22, 25 * 2, 25 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22, 25 * 2, 25 * 2)
+                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22, 25 * 2, 25 * 2)
+                            gWork.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 5 - 22, 25 * 2, 25 * 2)
 
                             ' The two Rt1_3 terms add up to 4.9 pixels per unit, against 3.7 for
                             ' the parts at 434, so these outer pieces slide out further.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_4.Image, CInt(ch_Teki1_1_Px(e) - 32 - 47 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e) - 1.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40 - 196, 47 * 2, 115 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_5.Image, CInt(ch_Teki1_1_Px(e) - 32 + 47 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e) + 1.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40 - 196, 47 * 2, 115 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_4.Image, CInt(ch_Teki1_1_Px(e) - 32 - 47 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e) - 1.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40 - 196, 47 * 2, 115 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_5.Image, CInt(ch_Teki1_1_Px(e) - 32 + 47 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e) + 1.2 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40 - 196, 47 * 2, 115 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_3.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40, 30 * 2, 60 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_3.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40, 30 * 2, 60 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_3.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40, 30 * 2, 60 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_3.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e)), ch_Teki1_1_Py(e) - 5 - 22 - 40, 30 * 2, 60 * 2)
 
                             Dim GraphTmp1 As System.Drawing.Graphics
 
@@ -544,6 +565,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs3_7.Image, ch_Teki1_1_Px(e), ch_Teki1_1_Py(e) - 5 + 15 + 65 + 40, 15 * 2, 28 * 2)
                             End If
+                            GraphTmp1.Dispose()
+                            Matrix1_1.Dispose()
 
 
                             Dim GraphTmp2 As System.Drawing.Graphics
@@ -565,6 +588,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp2.DrawImage(PicSt3_Sfs3_7.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e) + 5 + 10), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23 + 40, 15 * 2, 28 * 2)
                             End If
+                            GraphTmp2.Dispose()
+                            Matrix2_1.Dispose()
 
                             Dim GraphTmp3 As System.Drawing.Graphics
 
@@ -582,6 +607,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp3.DrawImage(PicSt3_Sfs3_7.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e) + 5 + 10), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23 + 40, 15 * 2, 28 * 2)
                             End If
+                            GraphTmp3.Dispose()
+                            Matrix3_1.Dispose()
 
                         End If
 
@@ -594,16 +621,16 @@ Partial Public Class Form1
 
                             ' This flame and the next keep their bottom edges fixed at Py - 17 and
                             ' Py - 8 as they grow by 5 and 12 pixels per BkfCnt1_1.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_0_Op0_3_Bkf00.Image, ch_Teki1_1_Px(e) + 10, ch_Teki1_1_Py(e) - 30 + 13 - 5 * ch_Teki1_1_BkfCnt1_1(e), 5 * 2, 5 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs3_0_Op0_3_Bkf00.Image, ch_Teki1_1_Px(e) + 10, ch_Teki1_1_Py(e) - 30 + 13 - 5 * ch_Teki1_1_BkfCnt1_1(e), 5 * 2, 5 * ch_Teki1_1_BkfCnt1_1(e))
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_0_Op0_2_Bkf00.Image, ch_Teki1_1_Px(e) - 20, ch_Teki1_1_Py(e) - 30 + 22 - 12 * ch_Teki1_1_BkfCnt1_1(e), 70, 6 * 2 * ch_Teki1_1_BkfCnt1_1(e))
+                            gWork.DrawImage(PicSt3_Sfs3_0_Op0_2_Bkf00.Image, ch_Teki1_1_Px(e) - 20, ch_Teki1_1_Py(e) - 30 + 22 - 12 * ch_Teki1_1_BkfCnt1_1(e), 70, 6 * 2 * ch_Teki1_1_BkfCnt1_1(e))
 
                             ' The body is drawn after both flames, so it covers their bottom
                             ' parts.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(e) - 30, ch_Teki1_1_Py(e) - 30, 45 * 2, 45 * 2)
+                            gWork.DrawImage(PicSzak6_0.Image, ch_Teki1_1_Px(e) - 30, ch_Teki1_1_Py(e) - 30, 45 * 2, 45 * 2)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 23 - 38 - 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 51, 38 * 2, 80 * 2)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs3_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 23 + 38 + 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 51, 38 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 23 - 38 - 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 51, 38 * 2, 80 * 2)
+                            gWork.DrawImage(PicSt3_Sfs3_0_Op0_0.Image, CInt(ch_Teki1_1_Px(e) - 23 + 38 + 0.6 * ch_Teki1_1_Rt1_2(e)), ch_Teki1_1_Py(e) - 30 + 51, 38 * 2, 80 * 2)
 
                             Dim GraphTmp1 As System.Drawing.Graphics
 
@@ -624,6 +651,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs3_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 23 - 38 - 0.6 * ch_Teki1_1_Rt1_2(e) + 18 + 9), ch_Teki1_1_Py(e) - 30 + 51 + 20 + 26, 11 * 2, 17 * 2)
                             End If
+                            GraphTmp1.Dispose()
+                            Matrix1_1.Dispose()
 
                             Dim GraphTmp2 As System.Drawing.Graphics
 
@@ -640,6 +669,8 @@ Partial Public Class Form1
                             Else
                                 GraphTmp2.DrawImage(PicSt3_Sfs3_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 23 + 38 + 0.6 * ch_Teki1_1_Rt1_2(e) + 18 + 9), ch_Teki1_1_Py(e) - 30 + 51 + 20 + 26, 11 * 2, 17 * 2)
                             End If
+                            GraphTmp2.Dispose()
+                            Matrix2_1.Dispose()
 
                         End If
 
@@ -674,6 +705,7 @@ Partial Public Class Form1
                 End If
             Next
         End If
+        End Using
     End Sub
 
 

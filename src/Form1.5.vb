@@ -9,6 +9,7 @@ Partial Public Class Form1
     'Display_Jiki1_1（作業中キャンバスに自機を描画）
     '------------------------------
     Sub Display_Jiki1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' m_Jiki_No is checked by three separate Ifs, so any value other than 1, 2 or 3 draws
         ' nothing. Draw order sets the layering: trails are drawn first and the body last, so the
@@ -35,21 +36,21 @@ Partial Public Class Form1
 
                 'オプション（背景色の黒色を白色に変換　結果は白い影となる）
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf00.Image,
+                gWork.DrawImage(PicJiki1_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 / 2 + 6.5 + 4), CInt(ch_Jiki1_1_Py + ch_Jiki1_1_Sy1_1 / 2 + 47)), New Size(CInt(12 + ch_Jiki1_1_Sx1_1 / 4), 6 + ch_Jiki1_1_Sy1_1 + 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(12, 66)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf00.Image,
+                gWork.DrawImage(PicJiki1_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 6.5 - 4 + ch_Jiki1_1_Sx1_2 / 8), CInt(ch_Jiki1_1_Py + ch_Jiki1_1_Sy1_2 / 2 + 47)), New Size(CInt(12 + ch_Jiki1_1_Sx1_2 / 4), 6 + ch_Jiki1_1_Sy1_2 + 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(12, 66)), GraphicsUnit.Pixel)
 
                 'メイン（画像の切り抜きはオプションの切り抜きと異なり左逆右メイン）
                 'メイン1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1.Image,
+                gWork.DrawImage(PicJiki1.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5)), New Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
                 'メイン2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1.Image,
+                gWork.DrawImage(PicJiki1.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px + 25, CInt(ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5)), New Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(25, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
 
@@ -59,16 +60,16 @@ Partial Public Class Form1
 
                 'オプション（背景色である黒色を白色に変換 結果は白い影となる）
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf00.Image,
+                gWork.DrawImage(PicJiki1_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 6.5 + 4), ch_Jiki1_1_Py + 49), New Size(12, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(12, 66)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf00.Image,
+                gWork.DrawImage(PicJiki1_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 6.5 - 4), ch_Jiki1_1_Py + 49), New Size(12, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(12, 66)), GraphicsUnit.Pixel)
 
                 'メイン
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1.Image,
+                gWork.DrawImage(PicJiki1.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New Size(50, 60)),
                 New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(50, 60)), GraphicsUnit.Pixel)
 
@@ -93,15 +94,15 @@ Partial Public Class Form1
                 'オプションショットは塗りつぶされた白いビットマップを描画
                 'ショットは白いためオプションと自機の影と色が区別できるように工夫する必要がある
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10 + 4, ch_Jiki1_1_Op1_1_Py(0) - 20 + 35), New Size(12, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(12, 46)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10 + 4, ch_Jiki1_1_Op1_1_Py(1) - 20 + 35), New Size(12, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(12, 46)), GraphicsUnit.Pixel)
                 'オプション
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10 - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Op1_1_Py(0) - ch_Jiki1_1_Sy1_1 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_1, 40 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the right half of pod 0, source x 10 to 20, drawn from OpPx to the
@@ -109,35 +110,35 @@ Partial Public Class Form1
                 ' (OpPx, OpPy). The halves use the same Sx1_1/Sy1_1 and Sx1_2/Sy1_2 as the body
                 ' halves, so pods stretch together with the ship. For example, Sx1_2=6 and Sy1_2=4
                 ' give x=OpPx, y=OpPy-22, size 16x44.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10 + 10, CInt(ch_Jiki1_1_Op1_1_Py(0) - ch_Jiki1_1_Sy1_2 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_2, 40 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(10, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the left half of pod 1, laid out the same way as pod 0.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10 - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Op1_1_Py(1) - ch_Jiki1_1_Sy1_1 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_1, 40 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the right half of pod 1. It starts at OpPx(1) and grows right by Sx1_2.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10 + 10, CInt(ch_Jiki1_1_Op1_1_Py(1) - ch_Jiki1_1_Sy1_2 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_2, 40 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(10, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
 
                 'オプション（背景色の黒色を白色に変換　結果は白い影となる）
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 / 2 + 5.5 + 2), CInt(ch_Jiki1_1_Py + ch_Jiki1_1_Sy1_1 / 2 + 47)), New Size(CInt(14 + ch_Jiki1_1_Sx1_1 / 4), 3 + ch_Jiki1_1_Sy1_1 + 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(14, 64)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 5.5 - 2 + ch_Jiki1_1_Sx1_2 / 8), CInt(ch_Jiki1_1_Py + ch_Jiki1_1_Sy1_2 / 2 + 47)), New Size(CInt(14 + ch_Jiki1_1_Sx1_2 / 4), 3 + ch_Jiki1_1_Sy1_2 + 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(14, 64)), GraphicsUnit.Pixel)
 
                 'メイン（画像の切り抜きはオプションの切り抜きと異なり左逆右メイン）
                 'メイン1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2.Image,
+                gWork.DrawImage(PicJiki2.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5)), New Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
                 'メイン2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2.Image,
+                gWork.DrawImage(PicJiki2.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px + 25, CInt(ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5)), New Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(25, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
 
@@ -147,35 +148,35 @@ Partial Public Class Form1
                 'オプションショットは塗りつぶされた白いビットマップを描画
                 'ショットは白いためオプションと自機の影と色が区別できるように工夫する必要がある
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10 + 4, ch_Jiki1_1_Op1_1_Py(0) - 20 + 35), New Size(12, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(12, 46)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10 + 4, ch_Jiki1_1_Op1_1_Py(1) - 20 + 35), New Size(12, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(12, 46)), GraphicsUnit.Pixel)
                 'オプション
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10, ch_Jiki1_1_Op1_1_Py(0) - 20), New Size(20, 40)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(20, 40)), GraphicsUnit.Pixel)
                 ' In flat mode pod 1 is the whole 20x40 frame centred on (OpPx(1), OpPy(1)).
                 ' Source and destination sizes match, so nothing is scaled.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10, ch_Jiki1_1_Op1_1_Py(1) - 20), New Size(20, 40)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(20, 40)), GraphicsUnit.Pixel)
 
                 'オプション（背景色である黒色を白色に変換 結果は白い影となる）
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 5.5 + 2), ch_Jiki1_1_Py + 49), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(14, 64)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf00.Image,
+                gWork.DrawImage(PicJiki2_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 5.5 - 2), ch_Jiki1_1_Py + 49), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(14, 64)), GraphicsUnit.Pixel)
 
                 'メイン
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2.Image,
+                gWork.DrawImage(PicJiki2.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New Size(50, 60)),
                 New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(50, 60)), GraphicsUnit.Pixel)
 
@@ -196,76 +197,76 @@ Partial Public Class Form1
                 'オプションショットも塗りつぶされた白いビットマップを描画
                 'ショットは白いためオプションと自機の影と色が区別できるように工夫する必要がある
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 7, ch_Jiki1_1_Op1_1_Py(0) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 7, ch_Jiki1_1_Op1_1_Py(1) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
                 'オプション3
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(2) - 7, ch_Jiki1_1_Op1_1_Py(2) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
                 'オプション4
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(3) - 7, ch_Jiki1_1_Op1_1_Py(3) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
 
                 'オプション
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10 - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Op1_1_Py(0) - ch_Jiki1_1_Sy1_1 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_1, 40 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the right half of pod 0. Type 3 draws all four pod bodies from the type
                 ' 2 pod image PicJiki2_Op0. Its pod trails above come from PicJiki3_Op0_Bkf00, 14
                 ' wide, with the left edge at OpPx-7.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10 + 10, CInt(ch_Jiki1_1_Op1_1_Py(0) - ch_Jiki1_1_Sy1_2 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_2, 40 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(10, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the left half of pod 1. Its right edge stays at OpPx(1).
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10 - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Op1_1_Py(1) - ch_Jiki1_1_Sy1_1 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_1, 40 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the right half of pod 1.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10 + 10, CInt(ch_Jiki1_1_Op1_1_Py(1) - ch_Jiki1_1_Sy1_2 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_2, 40 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(10, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' Pods at indices 2 and 3 exist only for type 3, so both position arrays must
                 ' reach index 3 here.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(2) - 10 - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Op1_1_Py(2) - ch_Jiki1_1_Sy1_1 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_1, 40 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the right half of pod 2.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(2) - 10 + 10, CInt(ch_Jiki1_1_Op1_1_Py(2) - ch_Jiki1_1_Sy1_2 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_2, 40 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(10, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the left half of pod 3.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                  New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(3) - 10 - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Op1_1_Py(3) - ch_Jiki1_1_Sy1_1 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_1, 40 + ch_Jiki1_1_Sy1_1)),
                  New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
                 ' This is the last pod half. The body trails that follow start at Py+Sy/2+49, not
                 ' +47 as in types 1 and 2, and they are 16 + Sx/4 wide.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(3) - 10 + 10, CInt(ch_Jiki1_1_Op1_1_Py(3) - ch_Jiki1_1_Sy1_2 / 2 - 20)), New Size(10 + ch_Jiki1_1_Sx1_2, 40 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(10, 40 * ch_Jiki1_1_Acn), New Size(10, 40)), GraphicsUnit.Pixel)
 
                 'オプション（背景色の黒色を白色に変換　結果は白い影となる）
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 / 2 + 4.5 + 2), CInt(ch_Jiki1_1_Py + ch_Jiki1_1_Sy1_1 / 2 + 49)), New Size(CInt(16 + ch_Jiki1_1_Sx1_1 / 4), 4 + ch_Jiki1_1_Sy1_1 + 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(16, 66)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 4.5 - 2 + ch_Jiki1_1_Sx1_2 / 8), CInt(ch_Jiki1_1_Py + ch_Jiki1_1_Sy1_2 / 2 + 49)), New Size(CInt(16 + ch_Jiki1_1_Sx1_2 / 4), 4 + ch_Jiki1_1_Sy1_2 + 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(16, 66)), GraphicsUnit.Pixel)
 
                 'メイン
                 'メイン1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3.Image,
+                gWork.DrawImage(PicJiki3.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, CInt(ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5)), New Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)),
                 New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
                 'メイン2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3.Image,
+                gWork.DrawImage(PicJiki3.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px + 25, CInt(ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5)), New Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)),
                 New Rectangle(New Point(25, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
 
@@ -275,7 +276,7 @@ Partial Public Class Form1
                 '自機オプション
                 'オプションショットは塗りつぶされた白いビットマップを描画
                 'ショットは白いため自機の輪郭が作成できるため影を作る必要なし
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 7, ch_Jiki1_1_Op1_1_Py(0) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
                 ' The flat type 3 branch interleaves each pod's trail and body. Each pod covers
@@ -283,48 +284,48 @@ Partial Public Class Form1
                 ' they overlap. The stretched branch draws all four trails before any pod. A pod
                 ' trail starts at OpPy+10 and an unstretched pod ends at OpPy+20, so 10 pixels of
                 ' trail sit under the pod.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(0) - 10, ch_Jiki1_1_Op1_1_Py(0) - 20), New Size(20, 40)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(20, 40)), GraphicsUnit.Pixel)
                 ' This is the trail of pod 1, drawn over pod 0 wherever they overlap.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 7, ch_Jiki1_1_Op1_1_Py(1) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
                 ' This is pod 1, covering the top of its own trail.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(1) - 10, ch_Jiki1_1_Op1_1_Py(1) - 20), New Size(20, 40)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(20, 40)), GraphicsUnit.Pixel)
                 ' This is the trail of pod 2.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(2) - 7, ch_Jiki1_1_Op1_1_Py(2) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
                 ' This is pod 2.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(2) - 10, ch_Jiki1_1_Op1_1_Py(2) - 20), New Size(20, 40)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(20, 40)), GraphicsUnit.Pixel)
                 ' This is the trail of pod 3.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Op0_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Op0_Bkf00.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(3) - 7, ch_Jiki1_1_Op1_1_Py(3) - 20 + 30), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)),
                  New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(14, 56)), GraphicsUnit.Pixel)
                 ' This is the last pod. The body trails that follow grow 7 pixels per BkfCnt
                 ' instead of 6. For example, BkfCnt=4 gives 28 pixels, where the other ship types
                 ' give 24.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Op0.Image,
+                gWork.DrawImage(PicJiki2_Op0.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Op1_1_Px(3) - 10, ch_Jiki1_1_Op1_1_Py(3) - 20), New Size(20, 40)),
                 New Rectangle(New Point(0, 40 * ch_Jiki1_1_Acn), New Size(20, 40)), GraphicsUnit.Pixel)
 
                 'オプション（背景色である黒色を白色に変換 結果は白い影となる）
                 'オプション1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Bkf00.Image,
                 New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 4.5 + 2), ch_Jiki1_1_Py + 49), New Size(16, 7 * ch_Jiki1_1_BkfCnt1_1)),
                 New Rectangle(New Point(0, 0), New Size(16, 66)), GraphicsUnit.Pixel)
                 'オプション2
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf00.Image,
+                gWork.DrawImage(PicJiki3_Bkf00.Image,
                  New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 4.5 - 2), ch_Jiki1_1_Py + 49), New Size(16, 7 * ch_Jiki1_1_BkfCnt1_1)),
                  New Rectangle(New Point(0, 0), New Size(16, 66)), GraphicsUnit.Pixel)
 
                 'メイン
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3.Image,
+                gWork.DrawImage(PicJiki3.Image,
                 New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New Size(50, 60)),
                 New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(50, 60)), GraphicsUnit.Pixel)
 
@@ -332,6 +333,7 @@ Partial Public Class Form1
 
         End If
 
+        End Using
     End Sub
 #End Region
 

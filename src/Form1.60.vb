@@ -166,6 +166,8 @@ Partial Public Class Form1
                                                                                      New Size(16, 46)), _
                                                          New Rectangle(New Point(0, 0), New Size(16, 46)), Drawing.GraphicsUnit.Pixel)
                         End If
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -187,6 +189,8 @@ Partial Public Class Form1
                                                     CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) - 21)), _
                                                                                  New Size(28, 42)), _
                                                      New Rectangle(New Point(0, 0), New Size(28, 42)), Drawing.GraphicsUnit.Pixel)
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -217,6 +221,8 @@ Partial Public Class Form1
                                                                                      New Size(32, 38)), _
                                                          New Rectangle(New Point(0, 0), New Size(32, 38)), Drawing.GraphicsUnit.Pixel)
                         End If
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -236,6 +242,8 @@ Partial Public Class Form1
                                                                                      New Size(16, 44)), _
                                                          New Rectangle(New Point(0, 0), New Size(16, 44)), Drawing.GraphicsUnit.Pixel)
                         End If
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -255,6 +263,8 @@ Partial Public Class Form1
                                                     CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) - 22)), _
                                                                                  New Size(34, 44)), _
                                                      New Rectangle(New Point(0, 0), New Size(34, 44)), Drawing.GraphicsUnit.Pixel)
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -276,6 +286,8 @@ Partial Public Class Form1
                                                                                      New Size(36, 50)), _
                                                          New Rectangle(New Point(0, 0), New Size(36, 50)), Drawing.GraphicsUnit.Pixel)
                         End If
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -295,6 +307,8 @@ Partial Public Class Form1
                                                                                      New Size(52, 60)), _
                                                          New Rectangle(New Point(0, 0), New Size(52, 60)), Drawing.GraphicsUnit.Pixel)
                         End If
+                        myGraphics.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next

@@ -28,6 +28,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt2_Fbs0_3_Val02.Image,
                             New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val1_0_0_x(r, r1) - 7), CInt(ch_Teki1_1_YW_V2_Val1_0_0_y(r, r1) - 22)), New Size(14, 44)),
                             New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next

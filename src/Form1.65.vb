@@ -66,6 +66,8 @@ Partial Public Class Form1
                         If i >= 42 And i <= 44 Then
                             tgt.DrawImage(PicSt1_Sfs6_1_Val01.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 7), CInt(V36_y(i, j) - 17)), New Size(14, 34)), New Rectangle(New Point(0, 0), New Size(14, 34)), GraphicsUnit.Pixel)
                         End If
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -94,6 +96,8 @@ Partial Public Class Form1
                         If i = 15 Or i = 17 Or i = 19 Then
                             tgt.DrawImage(PicSt2_Sfs0_0_Op0_0_Val02.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 6), CInt(V36_y(i, j) - 16)), New Size(12, 32)), New Rectangle(New Point(0, 0), New Size(12, 32)), GraphicsUnit.Pixel)
                         End If
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -115,6 +119,8 @@ Partial Public Class Form1
                         If i >= 39 And i <= 53 Then
                             tgt.DrawImage(PicSt2_Sfs2_3_Val01.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 8), CInt(V36_y(i, j) - 19)), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
                         End If
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -130,6 +136,8 @@ Partial Public Class Form1
                         tgt.Transform = mtx
 
                         tgt.DrawImage(PicSt2_Fbs0_2_Val01.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 7), CInt(V36_y(i, j) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -158,6 +166,8 @@ Partial Public Class Form1
                         If i >= 24 And i <= 33 Then
                             tgt.DrawImage(PicSt3_Sfs1_0_Op0_0_Val03.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 13), CInt(V36_y(i, j) - 21)), New Size(26, 42)), New Rectangle(New Point(0, 0), New Size(26, 42)), GraphicsUnit.Pixel)
                         End If
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -187,6 +197,8 @@ Partial Public Class Form1
                         If i = 56 Then
                             tgt.DrawImage(PicSt3_Fbs0_7_Val00.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 7), CInt(V36_y(i, j) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
                         End If
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -208,6 +220,8 @@ Partial Public Class Form1
                         If i >= 0 And i <= 3 Then
                             tgt.DrawImage(PicSzak7_0_Val03.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 8), CInt(V36_y(i, j) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
                         End If
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -245,6 +259,8 @@ Partial Public Class Form1
                         If i = 40 Or i = 41 Then
                             tgt.DrawImage(PicSt3_Sfs3_3_Val00.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 8), CInt(V36_y(i, j) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                         End If
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -259,6 +275,8 @@ Partial Public Class Form1
 
                         ' This sprite is 16x52, so it is centred with offsets of -8 and -26.
                         tgt.DrawImage(PicSt4_Fbs0_1_Val00.Image, New Rectangle(New Point(CInt(V36_x(i, j) - 8), CInt(V36_y(i, j) - 26)), New Size(16, 52)), New Rectangle(New Point(0, 0), New Size(16, 52)), GraphicsUnit.Pixel)
+                        tgt.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next

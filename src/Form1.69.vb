@@ -87,6 +87,8 @@ Partial Public Class Form1
                                         ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (48 \ 2)), New Size(16, 48)), _
                                         New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -103,6 +105,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt1_Fbs0_6_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(j, ipos) - (18 \ 2), _
                         ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (48 \ 2)), New Size(18, 48)), _
         New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -133,6 +137,8 @@ Partial Public Class Form1
                                         ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (36 \ 2)), New Size(14, 36)), _
                                         New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -163,6 +169,8 @@ Partial Public Class Form1
                                         ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (42 \ 2)), New Size(28, 42)), _
                                         New Rectangle(New Point(0, 0), New Size(28, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -176,6 +184,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt2_Fbs0_8_Val01.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(j, ipos) - (32 \ 2), _
                                 ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (50 \ 2)), New Size(32, 50)), _
                                 New Rectangle(New Point(0, 0), New Size(32, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -211,6 +221,8 @@ Partial Public Class Form1
                                         ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (40 \ 2)), New Size(24, 40)), _
                                         New Rectangle(New Point(0, 0), New Size(24, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -228,6 +240,8 @@ Partial Public Class Form1
                                         ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (50 \ 2)), New Size(36, 50)), _
                                         New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -257,6 +271,8 @@ Partial Public Class Form1
                             ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (54 \ 2)), New Size(42, 54)), _
                             New Rectangle(New Point(0, 0), New Size(42, 54)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -333,6 +349,8 @@ Partial Public Class Form1
                             ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (44 \ 2)), New Size(18, 44)), _
             New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next
@@ -349,6 +367,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt4_Fbs0_1_Val01.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(j, ipos) - (44 \ 2), _
                         ch_Teki1_1_BW_V2_Val0_0_0_y(j, ipos) - (60 \ 2)), New Size(44, 60)), _
         New Rectangle(New Point(0, 0), New Size(44, 60)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m_New_Matrix.Dispose()
                     End If
                 Next
             Next

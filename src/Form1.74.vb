@@ -54,6 +54,8 @@ Partial Public Class Form1
 							If (i >= 38 And i <= 41) Then g.DrawImage(PicSt1_Sfs5_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 20)), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
 							If (i >= 42 And i <= 44) Then g.DrawImage(PicSt1_Sfs6_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 22)), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
 							If (i >= 45 And i <= 47) Then g.DrawImage(PicSt1_Sfs7_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -72,6 +74,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							g.DrawImage(PicSt1_Fbs0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -95,6 +99,8 @@ Partial Public Class Form1
 							' The If ranges must stay in step with the loop bounds. A row the loop
 							' visits but no If covers is skipped without drawing anything.
 							If (i >= 11 And i <= 13) Then g.DrawImage(PicSt2_Sfs0_2_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -111,6 +117,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							If (i >= 30 And i <= 33) Then g.DrawImage(PicSt2_Sfs1_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 11), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 18)), New Size(22, 36)), New Rectangle(New Point(0, 0), New Size(22, 36)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -127,6 +135,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							If (i >= 39 And i <= 43) Then g.DrawImage(PicSt2_Sfs2_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 14), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 21)), New Size(28, 42)), New Rectangle(New Point(0, 0), New Size(28, 42)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -143,6 +153,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							g.DrawImage(PicSt2_Fbs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 16), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 23)), New Size(32, 46)), New Rectangle(New Point(0, 0), New Size(32, 46)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -163,6 +175,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							If (i >= 20 And i <= 23) Then g.DrawImage(PicSt3_Sfs1_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -179,6 +193,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							If (i >= 44 And i <= 46) Then g.DrawImage(PicSt3_Sfs2_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 14), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 22)), New Size(28, 44)), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -197,6 +213,8 @@ Partial Public Class Form1
 							' When a loop spans several rows, each row can have its own sprite
 							' size. That is why the offsets change between branches.
 							If i = 53 Then g.DrawImage(PicSt3_Sfs3_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 26)), New Size(18, 52)), New Rectangle(New Point(0, 0), New Size(18, 52)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -213,6 +231,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							g.DrawImage(PicSt3_Fbs0_9_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 14), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 22)), New Size(28, 44)), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -233,6 +253,8 @@ Partial Public Class Form1
 							Dim g As Graphics = Graphics.FromImage(CanvasWork)
 							g.Transform = Matrix
 							If (i >= 0 And i <= 3) Then g.DrawImage(PicSzak7_0_Val05.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -251,6 +273,8 @@ Partial Public Class Form1
 							' 28 x 56 is centred with -14 and -28.
 							If (i >= 24 And i <= 28) Then g.DrawImage(PicSt4_Sfs0_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 14), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 28)), New Size(28, 56)), New Rectangle(New Point(0, 0), New Size(28, 56)), GraphicsUnit.Pixel)
 							If (i >= 29 And i <= 34) Then g.DrawImage(PicSt4_Sfs1_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 12), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 25)), New Size(24, 50)), New Rectangle(New Point(0, 0), New Size(24, 50)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -269,6 +293,8 @@ Partial Public Class Form1
 							' Rows 36 and 37 share one loop but use different images and sizes.
 							If i = 36 Then g.DrawImage(PicSt4_Sfs3_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 22), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 28)), New Size(44, 56)), New Rectangle(New Point(0, 0), New Size(44, 56)), GraphicsUnit.Pixel)
 							If i = 37 Then g.DrawImage(PicSt4_Sfs4_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 27)), New Size(18, 54)), New Rectangle(New Point(0, 0), New Size(18, 54)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next
@@ -286,6 +312,8 @@ Partial Public Class Form1
 							g.Transform = Matrix
 							' The largest sprite here is 44 x 62, centred with -22 and -31.
 							g.DrawImage(PicSt4_Fbs0_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 22), CInt(ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 31)), New Size(44, 62)), New Rectangle(New Point(0, 0), New Size(44, 62)), GraphicsUnit.Pixel)
+							g.Dispose()
+							Matrix.Dispose()
 						End If
 					Next
 				Next

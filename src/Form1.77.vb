@@ -340,6 +340,8 @@ Partial Public Class Form1
                             ' rotation point.
                             CanvasWorkg.DrawImage(Me.PicSt1_Sfs7_8_Val00.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) - 16 / 2), CInt(Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) - 48 / 2)), New Size((16), (48))), New Rectangle(New Point((0), (0)), New Size((16), (48))), GraphicsUnit.Pixel)
                         End If
+                        CanvasWorkg.Dispose()
+                        g.Dispose()
 
                     End If
 
@@ -374,6 +376,8 @@ Partial Public Class Form1
                             ' The stage 2 sprite is 16x34, also centred on the rotation point.
                             CanvasWorkg.DrawImage(Me.PicSt2_Sfs1_10_Val01.Image, New Rectangle(New Point(CInt(Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) - 16 / 2), CInt(Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) - 34 / 2)), New Size((16), (34))), New Rectangle(New Point((0), (0)), New Size((16), (34))), GraphicsUnit.Pixel)
                         End If
+                        CanvasWorkg.Dispose()
+                        g.Dispose()
 
                     End If
 

@@ -9,6 +9,7 @@ Partial Public Class Form1
     ''' flashes and bursts are drawn per shot.
     ''' </summary>
     Public Sub DisplayJiki1_1Shot1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         Dim j As Integer
         Dim k As Integer
@@ -35,11 +36,11 @@ Partial Public Class Form1
                         If j >= 0 And j <= 19 Then g1_1.DrawImage(PicJ1_Shot0_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 21), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 24), 42, 48)
                         If j >= 20 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g1_1.DrawImage(PicJ1_Shot0_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g1_1.DrawImage(PicJ1_Shot0_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 10, 40)
-                        ' The flash uses a fresh Graphics with no transform, so it stays upright
+                        ' The flash goes through gWork, which has no transform, so it stays upright
                         ' at the ship's position rather than the shot's. Clearing Stf straight
                         ' after means it shows for a single frame only.
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ1_Shot0_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
+                            gWork.DrawImage(PicJ1_Shot0_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
@@ -48,7 +49,7 @@ Partial Public Class Form1
                         If j >= 20 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g1_1.DrawImage(PicJ1_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g1_1.DrawImage(PicJ1_Shot1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 10, 40)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ1_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
+                            gWork.DrawImage(PicJ1_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
@@ -57,10 +58,12 @@ Partial Public Class Form1
                         If j >= 20 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g1_1.DrawImage(PicJ1_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g1_1.DrawImage(PicJ1_Shot2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 10, 40)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ1_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
+                            gWork.DrawImage(PicJ1_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
+                    g1_1.Dispose()
+                    myMatrix1_1.Dispose()
 
 
                 End If
@@ -82,9 +85,9 @@ Partial Public Class Form1
                         ' Ship 2 flashes at option positions 0 and 1 as well as at the ship. Those
                         ' option arrays must hold at least two entries.
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 19, ch_Jiki1_1_Op1_1_Py(0) - 52, 38, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 19, ch_Jiki1_1_Op1_1_Py(1) - 52, 38, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot0_0_Stf00.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 30, 66, 46)
+                            gWork.DrawImage(PicJ2_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 19, ch_Jiki1_1_Op1_1_Py(0) - 52, 38, 50)
+                            gWork.DrawImage(PicJ2_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 19, ch_Jiki1_1_Op1_1_Py(1) - 52, 38, 50)
+                            gWork.DrawImage(PicJ2_Shot0_0_Stf00.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 30, 66, 46)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
@@ -95,9 +98,9 @@ Partial Public Class Form1
                         End If
                         If j >= 20 And j <= ch_Jiki1_1_Shot1_1_MAX Then g2_1.DrawImage(PicJ2_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 19), 18, 38)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 19, ch_Jiki1_1_Op1_1_Py(0) - 52, 38, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 19, ch_Jiki1_1_Op1_1_Py(1) - 52, 38, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 30, 66, 46)
+                            gWork.DrawImage(PicJ2_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 19, ch_Jiki1_1_Op1_1_Py(0) - 52, 38, 50)
+                            gWork.DrawImage(PicJ2_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 19, ch_Jiki1_1_Op1_1_Py(1) - 52, 38, 50)
+                            gWork.DrawImage(PicJ2_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 30, 66, 46)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
@@ -108,12 +111,14 @@ Partial Public Class Form1
                         End If
                         If j >= 20 And j <= ch_Jiki1_1_Shot1_1_MAX Then g2_1.DrawImage(PicJ2_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 19), 18, 38)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 19, ch_Jiki1_1_Op1_1_Py(0) - 52, 38, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 19, ch_Jiki1_1_Op1_1_Py(1) - 52, 38, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ2_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 30, 66, 46)
+                            gWork.DrawImage(PicJ2_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 19, ch_Jiki1_1_Op1_1_Py(0) - 52, 38, 50)
+                            gWork.DrawImage(PicJ2_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 19, ch_Jiki1_1_Op1_1_Py(1) - 52, 38, 50)
+                            gWork.DrawImage(PicJ2_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 30, 66, 46)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
+                    g2_1.Dispose()
+                    myMatrix2_1.Dispose()
 
                 End If
 
@@ -133,11 +138,11 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
                             ' Ship 3 flashes at option positions 0 to 3, so the option arrays need
                             ' at least four entries.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 17, ch_Jiki1_1_Op1_1_Py(1) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 17, ch_Jiki1_1_Op1_1_Py(2) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 17, ch_Jiki1_1_Op1_1_Py(3) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot0_0_Stf00.Image, ch_Jiki1_1_Px - 16, ch_Jiki1_1_Py - 38, 82, 54)
+                            gWork.DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 17, ch_Jiki1_1_Op1_1_Py(1) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 17, ch_Jiki1_1_Op1_1_Py(2) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot0_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 17, ch_Jiki1_1_Op1_1_Py(3) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot0_0_Stf00.Image, ch_Jiki1_1_Px - 16, ch_Jiki1_1_Py - 38, 82, 54)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
@@ -147,11 +152,11 @@ Partial Public Class Form1
                         If j >= 60 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g3_1.DrawImage(PicJ3_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g3_1.DrawImage(PicJ3_Shot1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 17, ch_Jiki1_1_Op1_1_Py(1) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 17, ch_Jiki1_1_Op1_1_Py(2) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 17, ch_Jiki1_1_Op1_1_Py(3) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 16, ch_Jiki1_1_Py - 38, 82, 54)
+                            gWork.DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 17, ch_Jiki1_1_Op1_1_Py(1) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 17, ch_Jiki1_1_Op1_1_Py(2) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 17, ch_Jiki1_1_Op1_1_Py(3) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 16, ch_Jiki1_1_Py - 38, 82, 54)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
@@ -161,14 +166,16 @@ Partial Public Class Form1
                         If j >= 60 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g3_1.DrawImage(PicJ3_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g3_1.DrawImage(PicJ3_Shot2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 17, ch_Jiki1_1_Op1_1_Py(1) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 17, ch_Jiki1_1_Op1_1_Py(2) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 17, ch_Jiki1_1_Op1_1_Py(3) - 62, 34, 52)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicJ3_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 16, ch_Jiki1_1_Py - 38, 82, 54)
+                            gWork.DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(1) - 17, ch_Jiki1_1_Op1_1_Py(1) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(2) - 17, ch_Jiki1_1_Op1_1_Py(2) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(3) - 17, ch_Jiki1_1_Op1_1_Py(3) - 62, 34, 52)
+                            gWork.DrawImage(PicJ3_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 16, ch_Jiki1_1_Py - 38, 82, 54)
                             ch_Jiki1_1_Shot1_1_Stf(j) = 0
                         End If
                     End If
+                    g3_1.Dispose()
+                    myMatrix3_1.Dispose()
 
                 End If
 
@@ -197,6 +204,8 @@ Partial Public Class Form1
                             g1_1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) + 24 - 12), ch_Teki1_1_Py(k) + 30, 24, 38)
                             g1_1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 12 - 12), ch_Teki1_1_Py(k) + 20, 24, 38)
                             g1_1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) + 12 - 12), ch_Teki1_1_Py(k) + 20, 24, 38)
+                            g1_1.Dispose()
+                            myMatrix1_1.Dispose()
                             ' The shot vanishes but the k loop keeps going. A shot flagged for
                             ' several enemies can burst on more than one in the same frame.
                             ch_Jiki1_1_Shot1_1_Active(j) = 0
@@ -212,6 +221,7 @@ Partial Public Class Form1
 
         Next j
 
+        End Using
     End Sub
 
     ''' <summary>

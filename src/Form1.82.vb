@@ -279,21 +279,23 @@ Partial Public Class Form1
     ''' enemies appear during the shrink. Stage 5 gets no banner here.
     ''' </summary>
     Sub DisplayStageNo1_1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         ' VB "And" evaluates both sides. Limiting m_Back_No to 1..4 keeps the source strip
         ' inside the four rows of the sheet.
         If m_Back_No >= 1 And m_Back_No <= 4 Then
             ' With k = m_GameTime - 461 (0 to 39), the size is 6k by 2k, centred on (320 + WG,
             ' 360). At k = 39 that gives 234×78. That centre matches the hold position only
             ' when B270 is 640 and B480 is 720.
-            If m_GameTime >= 461 And m_GameTime <= 500 Then Graphics.FromImage(CanvasWork).DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            If m_GameTime >= 461 And m_GameTime <= 500 Then gWork.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
             ' Full 240×80, centred in a B270 by B480 area. Under Option Strict Off the Double
             ' result is rounded to even when converted for Point. For example, B270 = 271
             ' gives 15.5 plus WG, which lands on 16 plus WG.
-            If m_GameTime >= 501 And m_GameTime <= 570 Then Graphics.FromImage(CanvasWork).DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            If m_GameTime >= 501 And m_GameTime <= 570 Then gWork.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
             ' With k = m_GameTime - 571, the left edge moves right 3k and the width drops by
             ' 6k, so the centre stays put. At k = 39 the banner is 6×2.
-            If m_GameTime >= 571 And m_GameTime <= 610 Then Graphics.FromImage(CanvasWork).DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            If m_GameTime >= 571 And m_GameTime <= 610 Then gWork.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
         End If
+        End Using
     End Sub
 
 End Class

@@ -10,6 +10,7 @@ Partial Public Class Form1
     Public ch_StaffRoll1_1_Dy As Integer
 
     Public Sub DrawPtnStaffRoll1_1_1(ByVal CanvasWork As Bitmap, ByVal Cl_01 As Color)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         Dim Font1 As New Font("Geneva", 11, FontStyle.Bold)
         Dim Font2 As New Font("Geneva", 12, FontStyle.Bold)
         Dim Brush_01 As New SolidBrush(Cl_01)
@@ -22,96 +23,97 @@ Partial Public Class Form1
             ' Rnd.Next(10) - Rnd.Next(10) uses the form-level Rnd, which must already be assigned
             ' before the roll starts.
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Font1, Brush_01, myPoint)
+            gWork.DrawString("STAFF ROLL", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-            Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Font1, Brush_01, myPoint)
+            gWork.DrawString("STAFF ROLL", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= 0 * 160 And ch_StaffRoll1_1_Py <= 1 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Font1, Brush_01, myPoint)
+            gWork.DrawString("Programing   T. Norsatix", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Font1, Brush_01, myPoint)
+            gWork.DrawString("Programing   T. Norsatix", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -1 * 160 And ch_StaffRoll1_1_Py <= 0 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 2 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Font1, Brush_01, myPoint)
+            gWork.DrawString("CG   Weltevik Norsatix", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Font1, Brush_01, myPoint)
+            gWork.DrawString("CG   Weltevik Norsatix", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -2 * 160 And ch_StaffRoll1_1_Py <= -1 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 3 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Font1, Brush_01, myPoint)
+            gWork.DrawString("BGM  Weltevika Mute", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 3 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Font1, Brush_01, myPoint)
+            gWork.DrawString("BGM  Weltevika Mute", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -3 * 160 And ch_StaffRoll1_1_Py <= -2 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 4 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Font1, Brush_01, myPoint)
+            gWork.DrawString("Produce  Welteviknn Ray", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 4 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Font1, Brush_01, myPoint)
+            gWork.DrawString("Produce  Welteviknn Ray", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -4 * 160 And ch_StaffRoll1_1_Py <= -3 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 5 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Text  Fenwold", Font1, Brush_01, myPoint)
+            gWork.DrawString("Text  Fenwold", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 5 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Text  Fenwold", Font1, Brush_01, myPoint)
+            gWork.DrawString("Text  Fenwold", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -5 * 160 And ch_StaffRoll1_1_Py <= -4 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 6 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Test Play   Dorin Vale", Font1, Brush_01, myPoint)
+            gWork.DrawString("Test Play   Dorin Vale", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 6 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Test Play   Dorin Vale", Font1, Brush_01, myPoint)
+            gWork.DrawString("Test Play   Dorin Vale", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -6 * 160 And ch_StaffRoll1_1_Py <= -5 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 7 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Font1, Brush_01, myPoint)
+            gWork.DrawString("Hp  FENNEFEN GAME WORLD", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 7 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Font1, Brush_01, myPoint)
+            gWork.DrawString("Hp  FENNEFEN GAME WORLD", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -7 * 160 And ch_StaffRoll1_1_Py <= -6 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 8 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Font1, Brush_01, myPoint)
+            gWork.DrawString("Hp  FENNEFEN STG COM", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 8 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Font1, Brush_01, myPoint)
+            gWork.DrawString("Hp  FENNEFEN STG COM", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -8 * 160 And ch_StaffRoll1_1_Py <= -7 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 9 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE DORIN VALE RHYTHM", Font1, Brush_01, myPoint)
+            gWork.DrawString("Hp  ONLINE DORIN VALE RHYTHM", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 9 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE DORIN VALE RHYTHM", Font1, Brush_01, myPoint)
+            gWork.DrawString("Hp  ONLINE DORIN VALE RHYTHM", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -9 * 160 And ch_StaffRoll1_1_Py <= -8 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 10 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Font1, Brush_01, myPoint)
+            gWork.DrawString("Blog  FENNEFEN BLOG", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 10 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Font1, Brush_01, myPoint)
+            gWork.DrawString("Blog  FENNEFEN BLOG", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -10 * 160 And ch_StaffRoll1_1_Py <= -9 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 11 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Font1, Brush_01, myPoint)
+            gWork.DrawString("Ci-en  FENNEFEN", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 11 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Font1, Brush_01, myPoint)
+            gWork.DrawString("Ci-en  FENNEFEN", Font1, Brush_01, myPoint)
         End If
         If ch_StaffRoll1_1_Py >= -11 * 160 And ch_StaffRoll1_1_Py <= -10 * 160 Then
             Dim myPoint As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 12 * 160 + Rnd.Next(10) - Rnd.Next(10))
-            Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Font1, Brush_01, myPoint)
+            gWork.DrawString("(c)2025  FENNEFEN", Font1, Brush_01, myPoint)
         Else
             Dim myPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 12 * 160)
-            Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Font1, Brush_01, myPoint)
+            gWork.DrawString("(c)2025  FENNEFEN", Font1, Brush_01, myPoint)
         End If
 
+        End Using
     End Sub
     Public Sub DrawStaffRoll1_1_1(ByVal CanvasWork As Bitmap)
 
@@ -143,6 +145,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub DisplayPtnLayerImage1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         ' There are three phases of m_GameTime. From 201 to 400 the picture slides in from 600 px
         ' right of the base X at 2 px per tick, reaching +202. From 401 to 1200 it holds at +200.
         ' From 1201 to 1600 it slides out left at 2 px per tick, ending 598 px left of the base.
@@ -150,17 +153,19 @@ Partial Public Class Form1
         If m_GameTime >= 200 + 1 And m_GameTime <= 200 + 200 Then ' Start Display Layer Image 
             ' "/" is floating-point division here, so the sums are rounded to Integer when the
             ' Point is built. Only the top-left 360 x 800 pixels of Img are drawn, unscaled.
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - (200 + 1)), (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - (200 + 1)), (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 200 + 200 + 1 And m_GameTime <= 200 + 200 + 800 Then ' Displaying Layer Image 
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200, (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200, (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 200 + 200 + 800 + 1 And m_GameTime <= 200 + 200 + 800 + 400 Then ' End Display Layer Image 
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 - 2 * (m_GameTime - (200 + 200 + 800 + 1)), (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 - 2 * (m_GameTime - (200 + 200 + 800 + 1)), (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
         End If
+        End Using
     End Sub
 
     Public Sub DrawScoreRanking1_1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         If m_Back_No = 5 Then
             If m_GameTime >= 200 And m_GameTime <= 200 + 5600 Then
 
@@ -189,9 +194,9 @@ Partial Public Class Form1
                 End If
 
                 If m_GameTime >= 200 + 21 + StTime And m_GameTime <= 1120 - c + StTime Then ' Display time
-                    If m_Jiki_No = 1 Then Graphics.FromImage(CanvasWork).DrawString("1P SCORE RANKING", Font1, Brush_01, P_01)
-                    If m_Jiki_No = 2 Then Graphics.FromImage(CanvasWork).DrawString("2P SCORE RANKING", Font1, Brush_01, P_01)
-                    If m_Jiki_No = 3 Then Graphics.FromImage(CanvasWork).DrawString("3P SCORE RANKING", Font1, Brush_01, P_01)
+                    If m_Jiki_No = 1 Then gWork.DrawString("1P SCORE RANKING", Font1, Brush_01, P_01)
+                    If m_Jiki_No = 2 Then gWork.DrawString("2P SCORE RANKING", Font1, Brush_01, P_01)
+                    If m_Jiki_No = 3 Then gWork.DrawString("3P SCORE RANKING", Font1, Brush_01, P_01)
                 End If
 
                 If m_GameTime >= 1121 + StTime - c And m_GameTime <= 1120 + 10 - c + StTime Then ' End Display
@@ -214,7 +219,7 @@ Partial Public Class Form1
                     ' Row n shows m_Score - 322 * (n - 1). With m_Score = 10000, row 12 shows
                     ' 6458. A score below 3542 makes the lower rows negative. Str puts a leading
                     ' space before non-negative numbers and a minus sign before negative ones.
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " & Str(m_Score), Font2, Brush_02, P_02)
+                    gWork.DrawString("SC_NO_01 : " & Str(m_Score), Font2, Brush_02, P_02)
                 End If
                 If m_GameTime >= 1111 - c + StTime And m_GameTime <= 1110 + 10 - c + StTime Then ' EndDisplay
                 End If
@@ -225,7 +230,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 + 51 + StTime And m_GameTime <= 200 + 60 + StTime Then ' Start Display
                 End If
                 If m_GameTime >= 200 + 61 + StTime And m_GameTime <= 1100 - c + StTime Then ' Display 1100-400
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " & Str(m_Score - 322), Font2, Brush_02, P_03)
+                    gWork.DrawString("SC_NO_02 : " & Str(m_Score - 322), Font2, Brush_02, P_03)
                 End If
                 If m_GameTime >= 1101 - c + StTime And m_GameTime <= 1100 + 10 - c + StTime Then ' EndDisplay
                 End If
@@ -236,7 +241,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 + 71 + StTime And m_GameTime <= 200 + 80 + StTime Then ' Start Display
                 End If
                 If m_GameTime >= 200 + 81 + StTime And m_GameTime <= 1090 - c + StTime Then ' Display
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " & Str(m_Score - 322 * 2), Font2, Brush_02, P_04)
+                    gWork.DrawString("SC_NO_03 : " & Str(m_Score - 322 * 2), Font2, Brush_02, P_04)
                 End If
                 If m_GameTime >= 1091 - c + StTime And m_GameTime <= 1090 + 10 - c + StTime Then ' EndDisplay
                 End If
@@ -247,7 +252,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 + 91 + StTime And m_GameTime <= 200 + 100 + StTime Then ' Start Display
                 End If
                 If m_GameTime >= 200 + 101 + StTime And m_GameTime <= 1080 - c + StTime Then ' Display
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " & Str(m_Score - 322 * 3), Font2, Brush_02, P_05)
+                    gWork.DrawString("SC_NO_04 : " & Str(m_Score - 322 * 3), Font2, Brush_02, P_05)
                 End If
                 If m_GameTime >= 1081 - c + StTime And m_GameTime <= 1080 + 10 - c + StTime Then ' EndDisplay
                 End If
@@ -258,7 +263,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 + 111 + StTime And m_GameTime <= 200 + 120 + StTime Then ' Start Display
                 End If
                 If m_GameTime >= 200 + 121 + StTime And m_GameTime <= 1070 - c + StTime Then ' Display  1070 
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " & Str(m_Score - 322 * 4), Font2, Brush_02, P_06)
+                    gWork.DrawString("SC_NO_05 : " & Str(m_Score - 322 * 4), Font2, Brush_02, P_06)
                 End If
                 If m_GameTime >= 1071 - c + StTime And m_GameTime <= 1070 + 10 - c + StTime Then ' EndDisplay 1070
                 End If
@@ -269,7 +274,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 + 131 + StTime And m_GameTime <= 200 + 140 + StTime Then ' Start Display
                 End If
                 If m_GameTime >= 200 + 141 + StTime And m_GameTime <= 1060 - c + StTime Then ' Display
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " & Str(m_Score - 322 * 5), Font2, Brush_02, P_07)
+                    gWork.DrawString("SC_NO_06 : " & Str(m_Score - 322 * 5), Font2, Brush_02, P_07)
                 End If
                 If m_GameTime >= 1061 - c + StTime And m_GameTime <= 1060 + 10 - c + StTime Then ' EndDisplay
                 End If
@@ -280,7 +285,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 + 151 + StTime And m_GameTime <= 200 + 160 + StTime Then ' Start Display
                 End If
                 If m_GameTime >= 200 + 161 + StTime And m_GameTime <= 1050 - c + StTime Then ' Display
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " & Str(m_Score - 322 * 6), Font2, Brush_02, P_08)
+                    gWork.DrawString("SC_NO_07 : " & Str(m_Score - 322 * 6), Font2, Brush_02, P_08)
                 End If
                 If m_GameTime >= 1051 - c + StTime And m_GameTime <= 1050 + 10 - c + StTime Then ' EndDisplay
                 End If
@@ -289,35 +294,35 @@ Partial Public Class Form1
                 'RANKING NO_08  MSG
                 Dim P_09 As New Point(X1 + 20 + 40, Y1 + 50 * 8)
                 If m_GameTime >= 200 + 181 + StTime And m_GameTime <= 1040 - c + StTime Then ' Display
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " & Str(m_Score - 322 * 7), Font2, Brush_02, P_09)
+                    gWork.DrawString("SC_NO_08 : " & Str(m_Score - 322 * 7), Font2, Brush_02, P_09)
                 End If
 
 
                 'RANKING NO_09  MSG
                 Dim P_10 As New Point(X1 + 20 + 45, Y1 + 50 * 9)
                 If m_GameTime >= 200 + 201 + StTime And m_GameTime <= 1030 - c + StTime Then ' Display
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " & Str(m_Score - 322 * 8), Font2, Brush_02, P_10)
+                    gWork.DrawString("SC_NO_09 : " & Str(m_Score - 322 * 8), Font2, Brush_02, P_10)
                 End If
 
 
                 'RANKING NO_10  MSG
                 Dim P_11 As New Point(X1 + 20 + 50, Y1 + 50 * 10)
                 If m_GameTime >= 200 + 221 + StTime And m_GameTime <= 1020 - c + StTime Then ' Display
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " & Str(m_Score - 322 * 9), Font2, Brush_02, P_11)
+                    gWork.DrawString("SC_NO_10 : " & Str(m_Score - 322 * 9), Font2, Brush_02, P_11)
                 End If
 
 
                 'RANKING NO_11  MSG
                 Dim P_12 As New Point(X1 + 20 + 55, Y1 + 50 * 11)
                 If m_GameTime >= 200 + 241 + StTime And m_GameTime <= 1010 - c + StTime Then ' Display 1010
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_11 : " & Str(m_Score - 322 * 10), Font2, Brush_02, P_12)
+                    gWork.DrawString("SC_NO_11 : " & Str(m_Score - 322 * 10), Font2, Brush_02, P_12)
                 End If
 
 
                 'RANKING NO_12  MSG
                 Dim P_13 As New Point(X1 + 20 + 60, Y1 + 50 * 12)
                 If m_GameTime >= 200 + 261 + StTime And m_GameTime <= 1000 - c + StTime Then ' Display  1000
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_12 : " & Str(m_Score - 322 * 11), Font2, Brush_02, P_13)
+                    gWork.DrawString("SC_NO_12 : " & Str(m_Score - 322 * 11), Font2, Brush_02, P_13)
                 End If
 
                 ' The layer picture's own windows (201 to 1600) lie wholly inside this block's 200
@@ -344,9 +349,11 @@ Partial Public Class Form1
             End If
 
         End If
+        End Using
     End Sub
 
     Public Sub DisplayGameOverCG_Ptn1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         ' The caller increments ch_GameOver_Scnt before this runs, so counts 1 to 40 draw nothing.
         ' From 41 to 80 the picture grows from 0 x 0 to 390 x 195 around a fixed centre at base +
         ' (200, 100), which is the centre of the 400 x 200 frame. From 81 to 140 it holds at full
@@ -354,13 +361,13 @@ Partial Public Class Form1
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 40 + 40 Then
             ' 2.5 * (count - 41) is a Double. On odd steps the half pixel is rounded when the
             ' Point takes Integer values, so Y can move unevenly by one pixel.
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41), (B480 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41)), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41), (B480 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41)), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 80 + 60 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG, (B480 - 200) / 2), New Size(400, 200)), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG, (B480 - 200) / 2), New Size(400, 200)), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 140 + 40 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141), (B480 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141)), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141), (B480 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141)), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
         End If
         ' At count 181 the counter returns to 0 and ch_Jiki1_1_Active drops to 1. That stops
         ' DisplayGameOver1_1_1 from counting, so the sequence runs once per game over. Lives are
@@ -370,6 +377,7 @@ Partial Public Class Form1
             ch_Jiki1_1_Active = 1
             m_Jiki_Suu = 5 ' start new game
         End If
+        End Using
     End Sub
 
     Public Sub DisplayGameOver1_1_1(ByVal CanvasWork As Bitmap)

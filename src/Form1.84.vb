@@ -22,6 +22,7 @@ Partial Public Class Form1
     ''' backgrounds keep a fixed colour.
     ''' </summary>
     Sub Display_Ptn_Gage1_1_1(ByVal CanvasWork As Bitmap, ByVal Cl1 As Color)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         Dim GageH As Integer
 
@@ -32,58 +33,60 @@ Partial Public Class Form1
         MyPen0 = New Pen(Cl1, 2)
         ' Both rings centre on (70 + WG, 80 + GageH): 15 + 110 / 2 = 70 and 25 + 110 / 2 = 80. The
         ' needle starts from that same point.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(MyPen0, 15 + WG, 25 + GageH, 110, 110)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(MyPen0, 20 + WG, 30 + GageH, 100, 100)
+        gWork.DrawEllipse(MyPen0, 15 + WG, 25 + GageH, 110, 110)
+        gWork.DrawEllipse(MyPen0, 20 + WG, 30 + GageH, 100, 100)
         Dim MyPen1 As Pen
         MyPen1 = New Pen(Cl1, 10)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(MyPen1, 30 + WG, 40 + GageH, 80, 80)
+        gWork.DrawEllipse(MyPen1, 30 + WG, 40 + GageH, 80, 80)
         ' The needle starts at 3π/2 radians, which points straight up because screen y grows
         ' downward, and turns clockwise 3.6 degrees per count, so 100 counts make one full turn.
         ' For example, a count of 25 turns it 90 degrees to point right. It is 50 px long, from
         ' the ring centre to inside the rings.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen0, 70 + WG, 80 + GageH, CSng(70 + WG + 50 * Math.Cos(Math.PI * 3 / 2 + (360 / 100) * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)), CSng(80 + GageH + 50 * Math.Sin(Math.PI * 3 / 2 + (360 / 100) * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)))
+        gWork.DrawLine(MyPen0, 70 + WG, 80 + GageH, CSng(70 + WG + 50 * Math.Cos(Math.PI * 3 / 2 + (360 / 100) * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)), CSng(80 + GageH + 50 * Math.Sin(Math.PI * 3 / 2 + (360 / 100) * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)))
 
         Dim MyFont8 As New Font("Geneva", 12, FontStyle.Bold)
         Dim MyBrush07 As New SolidBrush(Cl1)
         Dim MyPoint10 As New Point(130 + WG, 50 + GageH)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI LIFE", MyFont8, MyBrush07, MyPoint10)
+        gWork.DrawString("JIKI LIFE", MyFont8, MyBrush07, MyPoint10)
 
         Dim MyPen2 As Pen
         MyPen2 = New Pen(Color.DarkOrange, 16)
         ' The background goes down before the coloured bar. Swapping these two calls would hide
         ' the bar.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen2, 130 + WG, 80 + GageH, 130 + WG + 120, 80 + GageH)
+        gWork.DrawLine(MyPen2, 130 + WG, 80 + GageH, 130 + WG + 120, 80 + GageH)
         Dim MyPen3 As Pen
         MyPen3 = New Pen(Cl1, 16)
         ' The bar is 120 px at count 0 and loses 1.2 px per count, so it is 60 px at 50 and zero
         ' length at 100. The DarkOrange line drawn first stays visible behind it.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen3, 130 + WG, 80 + GageH, CSng(130 + WG + 120 - 1.2 * ch_Jiki1_1_BonBon_Cnt), 80 + GageH)
+        gWork.DrawLine(MyPen3, 130 + WG, 80 + GageH, CSng(130 + WG + 120 - 1.2 * ch_Jiki1_1_BonBon_Cnt), 80 + GageH)
 
         Dim MyFont9 As New Font("Geneva", 12, FontStyle.Bold)
         Dim MyBrush10 As New SolidBrush(Cl1)
         Dim MyPoint11 As New Point(330 + WG, 50 + GageH)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString("GAME TIME", MyFont9, MyBrush10, MyPoint11)
+        gWork.DrawString("GAME TIME", MyFont9, MyBrush10, MyPoint11)
 
         Dim MyPen00 As Pen
         MyPen00 = New Pen(Color.DarkOrange, 12)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen00, 320 + WG, 80 + GageH, 330 + WG + 220, 80 + GageH)
+        gWork.DrawLine(MyPen00, 320 + WG, 80 + GageH, 330 + WG + 220, 80 + GageH)
         Dim MyPen01 As Pen
         MyPen01 = New Pen(Cl1, 4)
         ' This grows 0.03 px per game-time unit, so it is about 6 px at 201. It reaches the end of
         ' the background line, at 550 + WG, near m_GameTime 7333.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen01, 330 + WG, 80 + GageH, CSng(330 + WG + 0.03 * m_GameTime), 80 + GageH)
+        gWork.DrawLine(MyPen01, 330 + WG, 80 + GageH, CSng(330 + WG + 0.03 * m_GameTime), 80 + GageH)
 
         Dim MyFont10 As New Font("Geneva", 10, FontStyle.Bold)
         Dim MyBrush11 As New SolidBrush(Cl1)
         Dim MyPoint12 As New Point(330 + WG, 90 + GageH)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString("PROCESS", MyFont10, MyBrush11, MyPoint12)
+        gWork.DrawString("PROCESS", MyFont10, MyBrush11, MyPoint12)
 
+        End Using
     End Sub
 
     ''' <summary>
     ''' Nothing is drawn unless m_Gage_On is exactly 1.
     ''' </summary>
     Sub Display_Gage1_1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Gage_On = 1 Then
             If m_GameTime >= 201 Then
@@ -99,15 +102,15 @@ Partial Public Class Form1
                 Dim MyPoint00 As New Point(20 + WG, B480 - 70)
                 ' Str puts a leading space before non-negative numbers, so the text reads with two
                 ' spaces after the colon.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SHOT : " + Str(ch_Jiki1_1_Shot1_1_Py_St), MyFont00, MyBrush00, MyPoint00)
+                gWork.DrawString("SHOT : " + Str(ch_Jiki1_1_Shot1_1_Py_St), MyFont00, MyBrush00, MyPoint00)
 
                 Dim MyPen00 As Pen
                 MyPen00 = New Pen(Color.Red, 16)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen00, 20 + WG, B480 - 40, 20 + WG + 177, B480 - 40)
+                gWork.DrawLine(MyPen00, 20 + WG, B480 - 40, 20 + WG + 177, B480 - 40)
                 Dim MyPen01 As Pen
                 MyPen01 = New Pen(Color.Yellow, 16)
                 ' This grows 3 px per shot, so the 177 px red background is filled at 59.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen01, 20 + WG, B480 - 40, 20 + WG + 3 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
+                gWork.DrawLine(MyPen01, 20 + WG, B480 - 40, 20 + WG + 3 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
 
                 Dim MyFont08 As New Font("Geneva", 12, FontStyle.Bold)
                 Dim MyBrush01 As New SolidBrush(Color.Yellow)
@@ -116,7 +119,7 @@ Partial Public Class Form1
                 MyPen03 = New Pen(Color.Red, 24)
                 ' The red background starts at 410 + WG and runs 200 px. The magenta bar starts at
                 ' 420 + WG, so its 180 px maximum ends at 600 + WG, inside the background.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen03, 410 + WG, B480 - 40, 410 + WG + 200, B480 - 40)
+                gWork.DrawLine(MyPen03, 410 + WG, B480 - 40, 410 + WG + 200, B480 - 40)
                 Dim MyPen02 As Pen
                 MyPen02 = New Pen(Color.Magenta, 16)
 
@@ -124,17 +127,18 @@ Partial Public Class Form1
                 ' before this runs. Every entry draws onto the same line, so the longest bar is
                 ' the one that shows.
                 For I As Integer = 0 To 64
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BAKUHATU", MyFont08, MyBrush01, MyPoint01)
+                    gWork.DrawString("BAKUHATU", MyFont08, MyBrush01, MyPoint01)
                     ' Counts 0 to 10 grow the bar 18 px per step, up to 180 px at 10. Counts 11 to
                     ' 20 shrink it from 180 px, down to 18 px at 20. Any other value draws nothing
                     ' for that entry.
-                    If ch_Teki1_1_BonBon_Cnt(I) >= 0 And ch_Teki1_1_BonBon_Cnt(I) <= 10 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen02, 420 + WG, B480 - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(I), B480 - 40)
-                    If ch_Teki1_1_BonBon_Cnt(I) >= 11 And ch_Teki1_1_BonBon_Cnt(I) <= 20 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(MyPen02, 420 + WG, B480 - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(I) - 11), B480 - 40)
+                    If ch_Teki1_1_BonBon_Cnt(I) >= 0 And ch_Teki1_1_BonBon_Cnt(I) <= 10 Then gWork.DrawLine(MyPen02, 420 + WG, B480 - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(I), B480 - 40)
+                    If ch_Teki1_1_BonBon_Cnt(I) >= 11 And ch_Teki1_1_BonBon_Cnt(I) <= 20 Then gWork.DrawLine(MyPen02, 420 + WG, B480 - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(I) - 11), B480 - 40)
                 Next I
 
             End If
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -152,31 +156,34 @@ Partial Public Class Form1
     ''' The text colour follows m_Jiki_No. Values outside 1 to 3 draw nothing.
     ''' </summary>
     Sub Display_Ptn_JikiSuu1_1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Jiki_No = 1 Then
             Dim MyFont03 As New Font("Geneva", 6, FontStyle.Bold)
             Dim MyBrush04 As New SolidBrush(Color.Yellow)
             Dim MyPoint00 As New Point(52 + WG, 41)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), MyFont03, MyBrush04, MyPoint00)
+            gWork.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), MyFont03, MyBrush04, MyPoint00)
         End If
 
         If m_Jiki_No = 2 Then
             Dim MyFont03 As New Font("Geneva", 6, FontStyle.Bold)
             Dim MyBrush04 As New SolidBrush(Color.OrangeRed)
             Dim MyPoint00 As New Point(52 + WG, 41)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), MyFont03, MyBrush04, MyPoint00)
+            gWork.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), MyFont03, MyBrush04, MyPoint00)
         End If
 
         If m_Jiki_No = 3 Then
             Dim MyFont03 As New Font("Geneva", 6, FontStyle.Bold)
             Dim MyBrush04 As New SolidBrush(Color.Cyan)
             Dim MyPoint00 As New Point(52 + WG, 41)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), MyFont03, MyBrush04, MyPoint00)
+            gWork.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), MyFont03, MyBrush04, MyPoint00)
         End If
 
+        End Using
     End Sub
 
     Sub DisplayJikiSuu1_1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Jiki_Suu_Gage_On = 1 Then
             ' The lives display is drawn only while m_Back_No is 1 to 5. The score display uses
@@ -192,37 +199,37 @@ Partial Public Class Form1
                         ' The source x of 16 * (m_Jiki_No - 1) picks one 16x16 cell from the
                         ' PicJikiSuu123 strip, so m_Jiki_No 2 reads from x 16. Icons sit 20 px
                         ' apart from x 100, so the sixth lands at 200.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(160 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(180 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(200 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(160 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(180 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(200 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
                     End If
                     If m_Jiki_Suu = 5 Then
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(160 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(180 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(160 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(180 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
                     End If
                     If m_Jiki_Suu = 4 Then
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(160 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(160 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
                     End If
                     If m_Jiki_Suu = 3 Then
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(140 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
                     End If
                     If m_Jiki_Suu = 2 Then
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(120 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
                     End If
                     If m_Jiki_Suu = 1 Then
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
+                        gWork.DrawImage(Me.PicJikiSuu123.Image, New Rectangle(New Point(100 + WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
                     End If
                     If m_Jiki_No = 1 Then
                         Dim MyFont03 As New Font("Geneva", 6, FontStyle.Bold)
@@ -232,7 +239,7 @@ Partial Public Class Form1
                         ' At count 0 only the label is drawn. Negative counts and counts above 200
                         ' draw nothing at all.
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", MyFont03, MyBrush04, MyPoint00)
+                            gWork.DrawString("JIKI SUU : ", MyFont03, MyBrush04, MyPoint00)
                         End If
 
                     End If
@@ -243,7 +250,7 @@ Partial Public Class Form1
                         Dim MyPoint00 As New Point(52 + WG, 41)
 
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", MyFont03, MyBrush04, MyPoint00)
+                            gWork.DrawString("JIKI SUU : ", MyFont03, MyBrush04, MyPoint00)
                         End If
 
                     End If
@@ -254,7 +261,7 @@ Partial Public Class Form1
                         Dim MyPoint00 As New Point(52 + WG, 41)
 
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", MyFont03, MyBrush04, MyPoint00)
+                            gWork.DrawString("JIKI SUU : ", MyFont03, MyBrush04, MyPoint00)
                         End If
 
                     End If
@@ -262,6 +269,7 @@ Partial Public Class Form1
             End If
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -269,6 +277,7 @@ Partial Public Class Form1
     ''' high-score row at y 22.
     ''' </summary>
     Sub DisplayScore1_1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Score_On = 1 Then
             If m_Back_No >= 1 And m_Back_No <= 5 Then
@@ -277,37 +286,39 @@ Partial Public Class Form1
                     Dim MyFont03 As New Font("Geneva", 6, FontStyle.Bold)
                     Dim MyBrush04 As New SolidBrush(Color.Yellow)
                     Dim MyPoint00 As New Point(52 + WG, 13)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawString("1P SCORE : " + Str(m_Score_p1), MyFont03, MyBrush04, MyPoint00)
+                    gWork.DrawString("1P SCORE : " + Str(m_Score_p1), MyFont03, MyBrush04, MyPoint00)
 
                     Dim MyBrush05 As New SolidBrush(Color.Yellow)
                     Dim MyPoint01 As New Point(52 + WG, 22)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawString("1P HISCORE : " + Str(m_HiScore_p1), MyFont03, MyBrush05, MyPoint01)
+                    gWork.DrawString("1P HISCORE : " + Str(m_HiScore_p1), MyFont03, MyBrush05, MyPoint01)
 
                     Dim MyFont04 As New Font("Geneva", 6, FontStyle.Bold)
                     Dim MyBrush06 As New SolidBrush(Color.OrangeRed)
                     Dim MyPoint02 As New Point(52 + WG + 200, 13)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawString("2P SCORE : " + Str(m_Score_p2), MyFont04, MyBrush06, MyPoint02)
+                    gWork.DrawString("2P SCORE : " + Str(m_Score_p2), MyFont04, MyBrush06, MyPoint02)
 
                     Dim MyBrush07 As New SolidBrush(Color.OrangeRed)
                     Dim MyPoint03 As New Point(52 + WG + 200, 22)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawString("2P HISCORE : " + Str(m_HiScore_p2), MyFont04, MyBrush07, MyPoint03)
+                    gWork.DrawString("2P HISCORE : " + Str(m_HiScore_p2), MyFont04, MyBrush07, MyPoint03)
 
                     Dim MyFont05 As New Font("Geneva", 6, FontStyle.Bold)
                     Dim MyBrush08 As New SolidBrush(Color.Cyan)
                     Dim MyPoint04 As New Point(52 + WG + 400, 13)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawString("3P SCORE : " + Str(m_Score_p3), MyFont05, MyBrush08, MyPoint04)
+                    gWork.DrawString("3P SCORE : " + Str(m_Score_p3), MyFont05, MyBrush08, MyPoint04)
 
                     Dim MyBrush09 As New SolidBrush(Color.Cyan)
                     Dim MyPoint05 As New Point(52 + WG + 400, 22)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawString("3P HISCORE : " + Str(m_HiScore_p3), MyFont05, MyBrush09, MyPoint05)
+                    gWork.DrawString("3P HISCORE : " + Str(m_HiScore_p3), MyFont05, MyBrush09, MyPoint05)
 
                 End If
             End If
         End If
 
+        End Using
     End Sub
 
     Sub DisplayJikiSelect1_1_1(ByVal CanvasWork As Bitmap)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Frames 1 to 200 are the intro. The gauge, lives and score drawing all need m_GameTime of
         ' 201 or more, so the two never overlap. A value of 0 or below draws nothing.
@@ -316,40 +327,40 @@ Partial Public Class Form1
                 If m_GameTime >= 1 And m_GameTime <= 20 Then
                     ' The image grows out of the point (320 + WG, 360), with size 0 at frame 1. At
                     ' frame 11 it is 320x360, with its top-left at (WG + 160, 180).
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect00.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
+                    gWork.DrawImage(Me.PicJikiSelect00.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
                 End If
                 If m_GameTime >= 21 And m_GameTime <= 180 Then
                     ' Frames 21 to 180 hold the image still at (WG, 0), at size B270 by B480.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect00.Image, WG, 0, B270, B480)
+                    gWork.DrawImage(Me.PicJikiSelect00.Image, WG, 0, B270, B480)
                 End If
                 If m_GameTime >= 181 And m_GameTime <= 200 Then
                     ' This shrinks toward the bottom right. At frame 190 the offset is (288, 162)
                     ' and the size is B270 - 576 by B480 - 324.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect00.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
+                    gWork.DrawImage(Me.PicJikiSelect00.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
                 End If
             End If
             ' Each of the three ships uses the same three-phase timing and differs only in the
             ' source picture.
             If m_Jiki_No = 2 Then
                 If m_GameTime >= 1 And m_GameTime <= 20 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect01.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
+                    gWork.DrawImage(Me.PicJikiSelect01.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
                 End If
                 If m_GameTime >= 21 And m_GameTime <= 180 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect01.Image, WG, 0, B270, B480)
+                    gWork.DrawImage(Me.PicJikiSelect01.Image, WG, 0, B270, B480)
                 End If
                 If m_GameTime >= 181 And m_GameTime <= 200 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect01.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
+                    gWork.DrawImage(Me.PicJikiSelect01.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
                 End If
             End If
             If m_Jiki_No = 3 Then
                 If m_GameTime >= 1 And m_GameTime <= 20 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect02.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
+                    gWork.DrawImage(Me.PicJikiSelect02.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
                 End If
                 If m_GameTime >= 21 And m_GameTime <= 180 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect02.Image, WG, 0, B270, B480)
+                    gWork.DrawImage(Me.PicJikiSelect02.Image, WG, 0, B270, B480)
                 End If
                 If m_GameTime >= 181 And m_GameTime <= 200 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicJikiSelect02.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
+                    gWork.DrawImage(Me.PicJikiSelect02.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
                 End If
             End If
             ' This is drawn on every intro frame whatever m_Jiki_No is, and after the ship image
@@ -357,6 +368,7 @@ Partial Public Class Form1
             Call Draw_Text_2dCg1_1_2(CanvasWork, Me.PicText_GoodLuck_1_1.Image, -260, 1)
         End If
 
+        End Using
     End Sub
 
 #End Region

@@ -19,6 +19,8 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
             B.DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200))), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
+            B.Dispose()
+            TfmMatLocal.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim B As Graphics
@@ -26,6 +28,7 @@ Partial Public Class Form1
             ' 240 by 80 at (200+WG, 320) has the same centre as the pivot above, so the still
             ' caption takes over where the growing one stopped.
             B.DrawImage(ImageCg, 200 + WG, 320, CInt(240), CInt(80))
+            B.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim B As Graphics
@@ -38,6 +41,8 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
             B.DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200))), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            B.Dispose()
+            TfmMatLocal.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -54,11 +59,14 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
             B.DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
+            B.Dispose()
+            TfmMatLocal.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
             B.DrawImage(ImageCg, 200 + WG, CInt(320 + SuuY), CInt(240), CInt(80))
+            B.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim B As Graphics
@@ -69,6 +77,8 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
             B.DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            B.Dispose()
+            TfmMatLocal.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -81,6 +91,7 @@ Partial Public Class Form1
 
             B = Graphics.FromImage(CanvasWork)
             B.FillRectangle(Brushes.Black, CInt(0), CInt(0), CInt(B1280), CInt(B480))
+            B.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1164 Then
             Dim B As Graphics
@@ -93,11 +104,14 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
             B.DrawImage(Img00, CInt(640 - 8.85 * (m_GameTime + 1200)), CInt(360 - 10 * (m_GameTime + 1200)), CInt(17.7 * (m_GameTime + 1200)), CInt(20 * (m_GameTime + 1200)))
+            B.Dispose()
+            TfmMatLocal.Dispose()
         End If
         If m_GameTime >= -1163 And m_GameTime <= -1100 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
             B.DrawImage(Img00, CInt(320), CInt(0), CInt(B270), CInt(B480))
+            B.Dispose()
         End If
         If m_GameTime >= -1099 And m_GameTime <= -1050 Then
             Dim B As Graphics
@@ -105,11 +119,13 @@ Partial Public Class Form1
             ' Shrinks 12.8 by 14.4 per tick about the centre of the still rectangle, over ticks
             ' -1099 to -1050. From then until -1000 only Img02 is drawn.
             B.DrawImage(Img00, CInt(320 + 6.4 * (m_GameTime + 1099)), CInt(7.2 * (m_GameTime + 1099)), CInt(B270 - 12.8 * (m_GameTime + 1099)), CInt(B480 - 14.4 * (m_GameTime + 1099)))
+            B.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
             B.DrawImage(Img02, CInt(320), CInt(0), CInt(B270), CInt(B480))
+            B.Dispose()
         End If
         ' Ends the title. The next tick sees 1, so InitBack0_0_0 and InitData1_1 run before the
         ' counter advances.
@@ -125,8 +141,10 @@ Partial Public Class Form1
         Dim B As Graphics
         B = Graphics.FromImage(CanvasWork)
         B.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        B.Dispose()
         B = Graphics.FromImage(CanvasWork)
         B.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        B.Dispose()
     End Sub
     ''' <summary>
     ''' Drawn after all play content each tick, so these strips hide anything that runs past the
@@ -140,8 +158,10 @@ Partial Public Class Form1
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
             B.FillRectangle(Brushes.Black, 0, 0, CInt(320), CInt(B480))
+            B.Dispose()
             B = Graphics.FromImage(CanvasWork)
             B.FillRectangle(Brushes.Black, 960, 0, CInt(320), CInt(B480))
+            B.Dispose()
         End If
     End Sub
     ''' <summary>

@@ -26,6 +26,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Stb1_1_Shot1_1_Py(st, t, s) - 4), New Size(8, 8)),
                                 New Rectangle(New Point(8 * s, 0), New Size(8, 8)),
                                 GraphicsUnit.Pixel)
+                        g.Dispose()
                     End If
                 Next s
             Next t
@@ -113,24 +114,28 @@ Partial Public Class Form1
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 10),
                                     New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
                         If t >= 16 And t <= 31 Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 20),
                                     New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
                         If t >= 32 And t <= 47 Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 30),
                                     New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
                         If t >= 48 And t <= 64 Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 40),
                                     New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
 
                         End If
 
@@ -140,24 +145,28 @@ Partial Public Class Form1
                             g.DrawImage(PicZbak5bb.Image,
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 10),
                             New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
                         If t >= 80 And t <= 96 Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 20),
                                     New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
                         If t >= 98 And t <= 109 Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 30),
                                     New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
                         If t >= 110 And t <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 40),
                                     New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                     End If

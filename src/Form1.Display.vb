@@ -8,6 +8,7 @@ Partial Public Class Form1
     '*Purpose 　：描画処理－敵機　56
     '*Arguments ：都度
     Public Sub Display_Ptn_Teki_56_No2(ByVal CanvasWork As Bitmap, ti1_1 As Integer)
+        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Parts are drawn back to front, so each later DrawImage covers the earlier ones and
         ' reordering changes the layering. Left and right parts negate the same offset terms, so
@@ -15,41 +16,41 @@ Partial Public Class Form1
         ' middle of the 40-pixel core drawn at Px - 5. These top pods sit at Py - 30 + 3 * Rt1_3,
         ' so they move down as Rt1_3 grows, while the parts drawn from the upper pods onward move
         ' up by 4 * Rt1_3.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 41 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 70, 160)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 41 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 70, 160)
+        gWork.DrawImage(PicSt2_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 41 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 70, 160)
+        gWork.DrawImage(PicSt2_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 41 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 70, 160)
 
         ' The height is 5 * BkfCnt and the top is raised by the same amount, so the bottom edge
         ' stays at Py + 5 and the bar grows upward. For example, BkfCnt = 3 gives 15 pixels
         ' spanning Py - 10 to Py + 5. The core drawn at 59 then covers its lower part.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_11_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 11, ch_Teki1_1_Py(ti1_1) - 5 + 10 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1), 8, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_0.Image, ch_Teki1_1_Px(ti1_1) + 7, ch_Teki1_1_Py(ti1_1) - 5 + 15, 16, 60)
+        gWork.DrawImage(PicSt2_Fbs0_11_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 11, ch_Teki1_1_Py(ti1_1) - 5 + 10 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1), 8, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        gWork.DrawImage(PicSt2_Fbs0_0.Image, ch_Teki1_1_Px(ti1_1) + 7, ch_Teki1_1_Py(ti1_1) - 5 + 15, 16, 60)
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5, 40, 40)
+        gWork.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5, 40, 40)
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_12_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 46), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 13 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1), 10, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_13_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 4), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 13 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1), 10, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36, 60, 60)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36, 60, 60)
+        gWork.DrawImage(PicSt2_Fbs0_12_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 46), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 13 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1), 10, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        gWork.DrawImage(PicSt2_Fbs0_13_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 4), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 13 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1), 10, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36, 60, 60)
+        gWork.DrawImage(PicSzak3_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36, 60, 60)
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, _
+        gWork.DrawImage(PicSzak4_0.Image, _
         CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.7 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30, 70, 70)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSzak4_0.Image, _
+        gWork.DrawImage(PicSzak4_0.Image, _
         CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.7 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30, 70, 70)
 
         ' Each part further out adds one more counter term (0.9 * Rt1_2, 2.7 * Rt1_3, 5.6 * Rt1_4
         ' and so on). Changing one counter therefore slides every part outside it, and every outer
         ' expression must repeat the inner terms.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_2.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_2.Image, _
         CInt(ch_Teki1_1_Px(ti1_1) - 16 - 31 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.7 * ch_Teki1_1_Rt1_3(ti1_1) - 5.6 * ch_Teki1_1_Rt1_4(ti1_1)), _
         ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47, 62, 160)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_2.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_2.Image, _
         CInt(ch_Teki1_1_Px(ti1_1) - 16 + 31 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.7 * ch_Teki1_1_Rt1_3(ti1_1) + 5.6 * ch_Teki1_1_Rt1_4(ti1_1)), _
         ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47, 62, 160)
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_9.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_9.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.7 * ch_Teki1_1_Rt1_3(ti1_1) - 5.6 * ch_Teki1_1_Rt1_4(ti1_1) - 3.9 * ch_Teki1_1_Rt1_5(ti1_1) - 2.2 * ch_Teki1_1_Rt1_6(ti1_1)), _
         ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58 - 164, 80, 192)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_10.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_10.Image, _
              CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.7 * ch_Teki1_1_Rt1_3(ti1_1) + 5.6 * ch_Teki1_1_Rt1_4(ti1_1) + 3.9 * ch_Teki1_1_Rt1_5(ti1_1) + 2.2 * ch_Teki1_1_Rt1_6(ti1_1)), _
               ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58 - 164, 80, 192)
 
@@ -75,7 +76,9 @@ Partial Public Class Form1
             .DrawImage(PicSt2_Fbs0_6.Image, _
            CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.7 * ch_Teki1_1_Rt1_3(ti1_1) - 5.6 * ch_Teki1_1_Rt1_4(ti1_1) - 3.9 * ch_Teki1_1_Rt1_5(ti1_1) - 4.8 * ch_Teki1_1_Rt1_6(ti1_1) + 20), _
            ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58 + 97 + 132, 30, 158)
+            .Dispose()
         End With
+        Matx10.Dispose()
 
         ''第二行列変換を行う処理－右側足
         '******************************************************
@@ -93,33 +96,35 @@ Partial Public Class Form1
             .DrawImage(PicSt2_Fbs0_6.Image, _
              CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.7 * ch_Teki1_1_Rt1_3(ti1_1) + 5.6 * ch_Teki1_1_Rt1_4(ti1_1) + 3.9 * ch_Teki1_1_Rt1_5(ti1_1) + 4.8 * ch_Teki1_1_Rt1_6(ti1_1) + 20), _
               ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58 + 97 + 132, 30, 158)
+            .Dispose()
         End With
+        Matx11.Dispose()
 
         ' This part is drawn after the legs so it covers their top 28 pixels: the legs start at Py
         ' + 113 and this image reaches Py + 141. The leg sits at offset 20 within this 70-pixel
         ' image, which centres it.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_5.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.7 * ch_Teki1_1_Rt1_3(ti1_1) - 5.6 * ch_Teki1_1_Rt1_4(ti1_1) - 3.9 * ch_Teki1_1_Rt1_5(ti1_1) - 4.8 * ch_Teki1_1_Rt1_6(ti1_1)), _
         ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58 + 97, 70, 160)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_5.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.7 * ch_Teki1_1_Rt1_3(ti1_1) + 5.6 * ch_Teki1_1_Rt1_4(ti1_1) + 3.9 * ch_Teki1_1_Rt1_5(ti1_1) + 4.8 * ch_Teki1_1_Rt1_6(ti1_1)), _
         ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58 + 97, 70, 160)
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_3.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_3.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.7 * ch_Teki1_1_Rt1_3(ti1_1) - 5.6 * ch_Teki1_1_Rt1_4(ti1_1) - 3.9 * ch_Teki1_1_Rt1_5(ti1_1)), _
         ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58, 100, 140)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_4.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_4.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.7 * ch_Teki1_1_Rt1_3(ti1_1) + 5.6 * ch_Teki1_1_Rt1_4(ti1_1) + 3.9 * ch_Teki1_1_Rt1_5(ti1_1)), _
         ch_Teki1_1_Py(ti1_1) - 5 - 36 + 30 - 47 - 58, 100, 140)
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_5.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 1.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1), 70, 160)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_5.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 1.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1), 70, 160)
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_7.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_7.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) + 51, 100, 70)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_7.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_7.Image, _
          CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) + 51, 100, 70)
 
         ''第二行列変換を行う処理－左側弾倉アタッチメント
@@ -136,7 +141,9 @@ Partial Public Class Form1
             .Transform = Matx12
             .DrawImage(PicSt2_Fbs0_14_Bkf00.Image, _
                  CInt(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 56 - 30), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 39 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 28, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        Matx12.Dispose()
 
         ''第二行列変換を行う処理－左上弾倉アタッチメント
         '******************************************************
@@ -149,13 +156,15 @@ Partial Public Class Form1
               CInt(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 56 + 30), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 39 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 28, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
 
+            .Dispose()
         End With
+        Matx13.Dispose()
 
         ' The middle attachment stays upright and is drawn after the two tilted ones. The pod at
         ' 170 is drawn last and covers the base of all three.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_14_Bkf00.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_14_Bkf00.Image, _
              CInt(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 56), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 39 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 28, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_8.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_8.Image, _
              CInt(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53, 140, 100)
 
         ''第二行列変換を行う処理－右上弾倉アタッチメント
@@ -169,7 +178,9 @@ Partial Public Class Form1
             .Transform = Matx15
             .DrawImage(PicSt2_Fbs0_14_Bkf00.Image, _
               CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 56 - 30), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 39 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 28, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        Matx15.Dispose()
 
         ''第二行列変換を行う処理－右上弾倉アタッチメント
         '******************************************************
@@ -180,12 +191,14 @@ Partial Public Class Form1
             .Transform = Matx16
             .DrawImage(PicSt2_Fbs0_14_Bkf00.Image, _
               CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 56 + 30), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 39 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 28, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        Matx16.Dispose()
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_14_Bkf00.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_14_Bkf00.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 56), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 39 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 28, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_8.Image, _
+        gWork.DrawImage(PicSt2_Fbs0_8.Image, _
             CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53, 140, 100)
 
         ''第二行列変換を行う処理－左砲身
@@ -218,7 +231,9 @@ Partial Public Class Form1
                 ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 51 + 32, 32, 48)
             End If
 
+            .Dispose()
         End With
+        Matx9.Dispose()
 
         ''第二行列変換を行う処理－右砲身
         '******************************************************
@@ -241,8 +256,11 @@ Partial Public Class Form1
                 .DrawImage(PicSt2_Fbs0_15_Hou00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 45 + 9), _
                 ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 51 + 32, 32, 48)
             End If
+            .Dispose()
         End With
+        Matx14.Dispose()
 
+        End Using
     End Sub
 
 End Class
