@@ -10,10 +10,10 @@ Partial Public Class Form1
 	''' alone decides which pattern is drawn.
 	''' </summary>
 	Public Sub DisplayTeki_0_56_St2(ByVal CanvasWork As Bitmap)
-		Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
 		' When m_Back_No is not 2, nothing is drawn and none of the helper routines below runs.
 		If m_Back_No = 2 Then
+			Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
 			Dim i As Integer
 
@@ -989,8 +989,8 @@ Partial Public Class Form1
 
 			Next i
 
+			End Using
 		End If
-		End Using
 	End Sub
 
 

@@ -14,11 +14,11 @@ Partial Public Class Form1
     ' 画像を適切なサイズ・位置・回転角で出力したりします。
     '
     Public Sub DisplayTeki_0_56_St3(ByVal CanvasWork As System.Drawing.Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' （ステージ３）
 
         If m_Back_No = 3 Then
+            Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
             ' Slots 0 to 56 make 57 entries, so every ch_Teki1_1 array read here needs at least 57
             ' elements. The index ranges tested below do not overlap and together cover 0 to 56,
@@ -43,7 +43,7 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(e)
 
                             ' バックファイア
-                            With System.Drawing.Graphics.FromImage(CanvasWork)
+                            With gWork
 
                                 ' The flame's top is raised by exactly its height, 6 * BkfCnt1_1,
                                 ' so its bottom edge stays at Py - 30 and it grows upward. With
@@ -52,18 +52,16 @@ Partial Public Class Form1
                                 ' pixels.
                                 .DrawImage(PicSt3_S_Hou0_0_BKf00.Image, ch_Teki1_1_Px(e) - 3, ch_Teki1_1_Py(e) - 42 + 12 - 6 * ch_Teki1_1_BkfCnt1_1(e), 36, 6 * ch_Teki1_1_BkfCnt1_1(e))
 
-                                .Dispose()
                             End With
 
                             ' 機体
-                            With System.Drawing.Graphics.FromImage(CanvasWork)
+                            With gWork
 
                                 ' Drawing 80 wide at Px - 25 puts the centre at Px + 15. Most
                                 ' parts below share that centre line, for example the 100-wide
                                 ' cannon at Px - 35 and the 36-wide flame at Px - 3.
                                 .DrawImage(PicSt3_S_Hou0_0.Image, ch_Teki1_1_Px(e) - 25, ch_Teki1_1_Py(e) - 42, 80, 114)
 
-                                .Dispose()
                             End With
 
                             'キャノン
@@ -81,8 +79,7 @@ Partial Public Class Form1
                             Matrix1_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(e), New Point(ch_Teki1_1_Px(e) - 35 + 50, ch_Teki1_1_Py(e) - 10 + 25))
 
                             ' The transform is set on a Graphics of its own, so only what is drawn
-                            ' through GraphTmp1 turns. Parts painted through gWork or the other
-                            ' FromImage calls stay upright.
+                            ' through GraphTmp1 turns. Parts painted through gWork stay upright.
                             GraphTmp1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             GraphTmp1.Transform = Matrix1_1
 
@@ -119,12 +116,11 @@ Partial Public Class Form1
                                 ' Only slots 24 to 33 get this part. It is drawn before the flames
                                 ' and the body, so they paint over it. Its y moves 2 pixels per
                                 ' unit of Rt1_2.
-                                With System.Drawing.Graphics.FromImage(CanvasWork)
+                                With gWork
 
                                     ' 4_1 OP
                                     .DrawImage(PicSt3_Sfs1_0_Op0_0.Image, ch_Teki1_1_Px(e) - 25 + 18, ch_Teki1_1_Py(e) - 25 + 55 - 20 + 2 * ch_Teki1_1_Rt1_2(e), 44, 120)
 
-                                    .Dispose()
                                 End With
 
                             End If
@@ -172,12 +168,11 @@ Partial Public Class Form1
                             ' Its bottom edge stays at Py - 18 as it grows.
                             gWork.DrawImage(PicSzak5_0_Bkf00.Image, ch_Teki1_1_Px(e) + 8, ch_Teki1_1_Py(e) - 25 + 7 - 4 * ch_Teki1_1_BkfCnt1_1(e), 14, 4 * ch_Teki1_1_BkfCnt1_1(e))
 
-                            With System.Drawing.Graphics.FromImage(CanvasWork)
+                            With gWork
 
                                 ' 5_0 機体
                                 .DrawImage(PicSzak5_0.Image, ch_Teki1_1_Px(e) - 25, ch_Teki1_1_Py(e) - 25, 80, 80)
 
-                                .Dispose()
                             End With
 
                         End If
@@ -295,22 +290,20 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(e)
 
                             ' バックファイア
-                            With System.Drawing.Graphics.FromImage(CanvasWork)
+                            With gWork
 
                                 ' The flame is 68 wide at Px - 19, centred on Px + 15. Its bottom
                                 ' stays at Py - 37 while it grows up 10 pixels per BkfCnt1_1. The
                                 ' body, drawn next from Py - 61, covers its lower 24 pixels.
                                 .DrawImage(PicSt3_S_Hou1_0_BKf00.Image, ch_Teki1_1_Px(e) - 19, ch_Teki1_1_Py(e) - 61 + 24 - 10 * ch_Teki1_1_BkfCnt1_1(e), 68, 10 * ch_Teki1_1_BkfCnt1_1(e))
 
-                                .Dispose()
                             End With
 
                             ' 機体
-                            With System.Drawing.Graphics.FromImage(CanvasWork)
+                            With gWork
 
                                 .DrawImage(PicSt3_S_Hou1_0.Image, ch_Teki1_1_Px(e) - 30, ch_Teki1_1_Py(e) - 61, 90, 142)
 
-                                .Dispose()
                             End With
 
                             Dim GraphTmp1 As System.Drawing.Graphics
@@ -704,8 +697,8 @@ Partial Public Class Form1
 
                 End If
             Next
+            End Using
         End If
-        End Using
     End Sub
 
 

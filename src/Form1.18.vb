@@ -4,11 +4,11 @@ Partial Public Class Form1
 #Region "Grobal Variants Teki DisPlay"
 
     Public Sub DisplayTeki_0_56_St4(ByVal CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Only stage four draws here. For any other m_Back_No the canvas is left untouched and no
         ' explosion step runs for any slot.
         If m_Back_No = 4 Then
+            Using gWork As Graphics = Graphics.FromImage(CanvasWork)
 
             Dim LpCnt As Integer = 0
             ' Walks slots 0 to 56 inclusive. Do ... Loop Until tests at the bottom, so there are
@@ -23,18 +23,17 @@ Partial Public Class Form1
                     ' explosion call below.
                     If ch_Teki1_1_BonBon(LpCnt) = 0 Then
                         If LpCnt >= 0 And LpCnt <= 3 Or LpCnt >= 4 And LpCnt <= 7 Then
-                            Using gEng As Graphics = Graphics.FromImage(CanvasWork)
                             ' The flame height is 6 * BkfCnt1_1 and its top is raised by the same
                             ' amount, so the bottom edge stays at Py - 22 and the flame grows
                             ' upward. With BkfCnt1_1 = 4 it spans Py - 46 to Py - 22. The whole 20
                             ' x 52 source is scaled into that box.
-                            gEng.DrawImage(PicSzak7_0_Bkf01.Image,
+                            gWork.DrawImage(PicSzak7_0_Bkf01.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 5, ch_Teki1_1_Py(LpCnt) - 35 + 13 - 6 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(20, 6 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(20, 52)),
                         GraphicsUnit.Pixel)
 
                             '左エンジン
-                            gEng.DrawImage(PicSzak7_0_Bkf00.Image,
+                            gWork.DrawImage(PicSzak7_0_Bkf00.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 1 - 30, ch_Teki1_1_Py(LpCnt) - 35 + 19 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(28, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(28, 112)),
                         GraphicsUnit.Pixel)
@@ -42,7 +41,7 @@ Partial Public Class Form1
                             ' Right copy of the left engine flame, 30 px the other side of Px + 1.
                             ' With BkfCnt1_1 = 4 it is 48 px tall, from Py - 64 down to a fixed
                             ' bottom at Py - 16. The 28 x 112 source is scaled to fit.
-                            gEng.DrawImage(PicSzak7_0_Bkf00.Image,
+                            gWork.DrawImage(PicSzak7_0_Bkf00.Image,
                         New Rectangle(New Point(ch_Teki1_1_Px(LpCnt) + 1 + 30, ch_Teki1_1_Py(LpCnt) - 35 + 19 - 12 * ch_Teki1_1_BkfCnt1_1(LpCnt)), New Size(28, 12 * ch_Teki1_1_BkfCnt1_1(LpCnt))),
                         New Rectangle(New Point(0, 0), New Size(28, 112)),
                         GraphicsUnit.Pixel)
@@ -51,8 +50,7 @@ Partial Public Class Form1
                             ' 100 x 100 engine at Px - 35 and the 20 px flame at Px + 5 both
                             ' centre there. Later draws cover earlier ones, so the flames are
                             ' drawn first and sit under the engine.
-                            gEng.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35, ch_Teki1_1_Py(LpCnt) - 35, 100, 100) 'エンジン
-                            End Using
+                            gWork.DrawImage(PicSzak7_0.Image, ch_Teki1_1_Px(LpCnt) - 35, ch_Teki1_1_Py(LpCnt) - 35, 100, 100) 'エンジン
                         End If
 
                         If LpCnt >= 8 And LpCnt <= 15 Then
@@ -722,9 +720,9 @@ Partial Public Class Form1
                 LpCnt += 1
             Loop Until LpCnt > 56
 
+            End Using
         End If
 
-        End Using
     End Sub
 
 #End Region

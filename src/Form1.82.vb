@@ -279,10 +279,10 @@ Partial Public Class Form1
     ''' enemies appear during the shrink. Stage 5 gets no banner here.
     ''' </summary>
     Sub DisplayStageNo1_1_1(ByVal CanvasWork As Bitmap)
-        Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         ' VB "And" evaluates both sides. Limiting m_Back_No to 1..4 keeps the source strip
         ' inside the four rows of the sheet.
         If m_Back_No >= 1 And m_Back_No <= 4 Then
+            Using gWork As Graphics = Graphics.FromImage(CanvasWork)
             ' With k = m_GameTime - 461 (0 to 39), the size is 6k by 2k, centred on (320 + WG,
             ' 360). At k = 39 that gives 234×78. That centre matches the hold position only
             ' when B270 is 640 and B480 is 720.
@@ -294,8 +294,8 @@ Partial Public Class Form1
             ' With k = m_GameTime - 571, the left edge moves right 3k and the width drops by
             ' 6k, so the centre stays put. At k = 39 the banner is 6×2.
             If m_GameTime >= 571 And m_GameTime <= 610 Then gWork.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            End Using
         End If
-        End Using
     End Sub
 
 End Class
