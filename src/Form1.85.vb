@@ -227,12 +227,14 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' The fresh canvas becomes the form background, stretched to the client size. Refresh repaints
-    ''' at once instead of waiting for a later paint message.
+    ''' at once instead of waiting for a later paint message. The canvas it replaces is then released.
     ''' </summary>
     Public Sub DisplayUpDate(CanvasWork As Bitmap)
+        Dim PrevBackImage As Image = Me.BackgroundImage
         Me.BackgroundImage = CanvasWork
         Me.BackgroundImageLayout = ImageLayout.Stretch
         Me.Refresh()
+        If PrevBackImage IsNot Nothing Then PrevBackImage.Dispose()
     End Sub
     Public Sub Play_Sound_Bgm_1_1_1()
         ' Each track starts only on one exact tick, so it fires once per pass. Stop ends the

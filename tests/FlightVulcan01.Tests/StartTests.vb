@@ -10,7 +10,12 @@ Public Class StartTests
                 Assert.Equal(0, Game.m_Back_No)
                 Tick(Game, 200)
                 Assert.Equal(0, Game.m_Back_No)
-                Tick(Game, 200)
+                ' Each tick shows a new canvas and releases the one it replaces.
+                Dim Shown As Image = Game.BackgroundImage
+                Tick(Game)
+                Assert.NotSame(Shown, Game.BackgroundImage)
+                Assert.Throws(Of ArgumentException)(Function() Shown.Width)
+                Tick(Game, 199)
                 Assert.Equal(1, Game.m_Back_No)
                 Assert.Equal(201, Game.m_GameTime)
             End Sub)
