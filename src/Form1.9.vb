@@ -154,7 +154,7 @@ Partial Public Class Form1
                                     New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             g.Dispose()
                         End If
-                        If t >= 98 And t <= 109 Then
+                        If t >= 97 And t <= 109 Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                                     New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 30),
