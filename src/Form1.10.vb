@@ -10,10 +10,10 @@ Partial Public Class Form1
     Sub MoveTeki1_1(ByVal ti1_1 As Integer)
 
         If ch_Teki1_1_Active(ti1_1) = 1 Then
-            ' The blink counter runs only while Py is between 30 and B480 + 300. BkfCt cycles
+            ' The blink counter runs only while Py is between 30 and FieldHeight + 300. BkfCt cycles
             ' 1..20 and resets on the frame it reaches 20. BkfCnt rises by 1 on frames 1-10 and
             ' falls by 1 on frames 11-20, so it swings up by 10 and returns each cycle.
-            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= B480 + 300 Then
+            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= FieldHeight + 300 Then
                 If ch_Teki1_1_BkfCt1_1(ti1_1) >= 0 And ch_Teki1_1_BkfCt1_1(ti1_1) <= 20 Then
                     ch_Teki1_1_BkfCt1_1(ti1_1) += 1
                 End If
@@ -66,13 +66,13 @@ Partial Public Class Form1
                 If m_Back_No >= 100 And m_Back_No <= 700 Then
                     If ti1_1 >= 126 And ti1_1 <= 145 Then
                         ' X mirrors the player: each pixel the player moves right moves this enemy
-                        ' one pixel left. The constants reduce to (B270 - 30) / 2 + 100 - Jiki Px
+                        ' one pixel left. The constants reduce to (FieldWidth - 30) / 2 + 100 - Jiki Px
                         ' here and + 400 - Jiki Px for slots 146-165, so the columns stay 300 px
                         ' apart.
-                        ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - 150 - ch_Jiki1_1_Px + 250
+                        ch_Teki1_1_Px(ti1_1) = (FieldWidth - 30) / 2 - 150 - ch_Jiki1_1_Px + 250
                     End If
                     If ti1_1 >= 146 And ti1_1 <= 165 Then
-                        ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 + 150 - ch_Jiki1_1_Px + 250
+                        ch_Teki1_1_Px(ti1_1) = (FieldWidth - 30) / 2 + 150 - ch_Jiki1_1_Px + 250
                     End If
                     ' Only Py advances on its own; X is rebuilt from the player position every
                     ' frame.
@@ -179,8 +179,8 @@ Partial Public Class Form1
             End If
 
             If ti1_1 >= 329 And ti1_1 <= 334 Then
-                If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 + 200 Then
-                    ' Counts only while Py is between 80 and B480 + 200. The cycle is 41 frames:
+                If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= FieldHeight + 200 Then
+                    ' Counts only while Py is between 80 and FieldHeight + 200. The cycle is 41 frames:
                     ' Mr +10 over frames 1-10, holds, -10 over frames 21-30, holds.
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 41 Then
                         ch_Teki1_1_Mrt1_1(ti1_1) += 1
@@ -216,13 +216,13 @@ Partial Public Class Form1
             If ti1_1 >= 1660 And ti1_1 <= 1800 Then
                 If m_Back_No >= 1 And m_Back_No <= 7 Then
                     If ti1_1 >= 166 And ti1_1 <= 170 Then
-                        ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - ch_Jiki1_1_Px + 250
+                        ch_Teki1_1_Px(ti1_1) = (FieldWidth - 30) / 2 - ch_Jiki1_1_Px + 250
                     End If
                     If ti1_1 >= 171 And ti1_1 <= 175 Then
-                        ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 - 30 - ch_Jiki1_1_Px + 250
+                        ch_Teki1_1_Px(ti1_1) = (FieldWidth - 30) / 2 - 30 - ch_Jiki1_1_Px + 250
                     End If
                     If ti1_1 >= 176 And ti1_1 <= 180 Then
-                        ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 + 30 - ch_Jiki1_1_Px + 250
+                        ch_Teki1_1_Px(ti1_1) = (FieldWidth - 30) / 2 + 30 - ch_Jiki1_1_Px + 250
                     End If
                     ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
                 End If
@@ -623,10 +623,10 @@ Partial Public Class Form1
             If m_Back_No = 2 Then
 
                 If ti1_1 >= 0 And ti1_1 <= 19 Or ti1_1 >= 34 And ti1_1 <= 38 Or ti1_1 >= 39 And ti1_1 <= 43 Then
-                    ' Mr changes only while Py is between -460 and B480 + 160. Outside that band
+                    ' Mr changes only while Py is between -460 and FieldHeight + 160. Outside that band
                     ' the last heading is kept, but the position step below still runs every
                     ' frame.
-                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B480 + 160 Then
+                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= FieldHeight + 160 Then
 
                         ' The cycle is 121 frames: Mr -90, back to 0, +90, back to 0. It swings
                         ' the opposite way from stage 1's matching pattern.
@@ -658,7 +658,7 @@ Partial Public Class Form1
                 If ti1_1 >= 30 And ti1_1 <= 33 Then
                     ' Same sway as slots 0-19, but the heading only starts changing once Py
                     ' reaches 60.
-                    If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 160 Then
+                    If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= FieldHeight + 160 Then
 
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 121 Then
                             ch_Teki1_1_Mrt1_1(ti1_1) += 1
@@ -687,12 +687,12 @@ Partial Public Class Form1
                 End If
 
                 ' Sideways zig-zag driven by Rot1_1, whose cycle is 41 frames long and counts only
-                ' while Py is between 60 and B480 + 160. Frames 11-30 step X by -6, which is 20
+                ' while Py is between 60 and FieldHeight + 160. Frames 11-30 step X by -6, which is 20
                 ' frames and -120 px. Frames 31-40, the reset frame and frames 1-10 step it by +6,
                 ' which is 21 frames and +126 px, so each cycle drifts 6 px right. Before the
                 ' first frame 11, the step is whatever Rot1_2 already held.
                 If ti1_1 >= 1100 And ti1_1 <= 1400 Then
-                    If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 160 Then
+                    If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= FieldHeight + 160 Then
                         ch_Teki1_1_Rot1_1(ti1_1) += 1
                         If ch_Teki1_1_Rot1_1(ti1_1) >= 11 And ch_Teki1_1_Rot1_1(ti1_1) <= 20 Then
                             ch_Teki1_1_Rot1_2(ti1_1) = -6
@@ -979,8 +979,8 @@ Partial Public Class Form1
             ' Er6550, and marked inactive. Y allows 2600 px above but only 470 px below, so
             ' objects can start far above the screen. The hit test below still runs this frame on
             ' the parked coordinates.
-            If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= B270 + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= B480 + 470 Then
-                ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2
+            If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= FieldWidth + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= FieldHeight + 470 Then
+                ch_Teki1_1_Px(ti1_1) = (FieldWidth - 30) / 2
                 ch_Teki1_1_Py(ti1_1) = Er6550
                 ch_Teki1_1_Active(ti1_1) = 0
             End If

@@ -151,7 +151,7 @@ Partial Public Class Form1
         '２００６年  ４月２５日
 
 
-        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 60 Then
+        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= FieldHeight + 60 Then
 
 
             ch_Teki1_1_Rot1_1(ti1_1) += 1
@@ -173,7 +173,7 @@ Partial Public Class Form1
         '２００７年  ４月２９日
 
 
-        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 60 Then
+        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= FieldHeight + 60 Then
 
 
             ch_Teki1_1_Rot1_3(ti1_1) += 1

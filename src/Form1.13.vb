@@ -175,10 +175,10 @@ Partial Public Class Form1
         gSL2.DrawImage(PicSzak2_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 4.2 * ch_Teki1_1_Rt1_4(ti1_1) + 20), ch_Teki1_1_Py(ti1_1) - 10 - 24 - 38 - 50 + 113, 50, 50)	 'PicSt3_Fbs0 Write2_No1 ● Write 5
         'パターンジェネレータ 鎖 先端 左 乱数コレジャナイＷ——————————
         '敵の特殊移動先に自機が滞在すると黄色くなる
-        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= FieldHeight - 100 Then
             ' The tip uses the link's Graphics and matrix, so it swings with the link. Its 36-wide
             ' image at +27 centres on the same +45 as the link. Rnd.Next(12) lifts it by 0 to 11
-            ' pixels each frame. Outside Py 80 to B480 - 100 the Else branch draws a steady tip.
+            ' pixels each frame. Outside Py 80 to FieldHeight - 100 the Else branch draws a steady tip.
             gSL2.DrawImage(PicSt3_Fbs0_11.Image, CSng(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 4.2 * ch_Teki1_1_Rt1_4(ti1_1) + 20 + 7), ch_Teki1_1_Py(ti1_1) - 10 - 24 - 38 - 50 + 113 + 37 - Rnd.Next(12), 36, 62)	 'PicSt3_Fbs0 Write2_No1 ● Write 5
         Else
             gSL2.DrawImage(PicSt3_Fbs0_11.Image, CSng(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 4.2 * ch_Teki1_1_Rt1_4(ti1_1) + 20 + 7), ch_Teki1_1_Py(ti1_1) - 10 - 24 - 38 - 50 + 113 + 37, 36, 62)	 'PicSt3_Fbs0 Write2_No1 ● Write 5
@@ -198,7 +198,7 @@ Partial Public Class Form1
         gSR2.DrawImage(PicSzak2_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 4 * ch_Teki1_1_Rt1_3(ti1_1) + 4.2 * ch_Teki1_1_Rt1_4(ti1_1) + 20), ch_Teki1_1_Py(ti1_1) - 10 - 24 - 38 - 50 + 113, 50, 50)	 'PicSt3_Fbs0 Write2_No1 ● Write 5
         'パターンジェネレータ 鎖 先端 右 ——————
         '敵の特殊移動先に自機が滞在すると黄色くなる
-        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= FieldHeight - 100 Then
             ' Same jitter range and condition as the left tip, so both tips follow one rule.
             gSR2.DrawImage(PicSt3_Fbs0_11.Image, CSng(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 4 * ch_Teki1_1_Rt1_3(ti1_1) + 4.2 * ch_Teki1_1_Rt1_4(ti1_1) + 20 + 7), ch_Teki1_1_Py(ti1_1) - 10 - 24 - 38 - 50 + 113 + 37 - Rnd.Next(12), 36, 62)	 'PicSt3_Fbs0 Write2_No1 ● Write 5
         Else

@@ -86,7 +86,7 @@ Partial Public Class Form1
         ' The transform also applies to the flame drawn below, so the flame turns with the engine.
         Gr.Transform = Mt
         Gr.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(ti1_1) - 55 - 70 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - ch_Teki1_1_Rt1_3(ti1_1) - 8.2 * ch_Teki1_1_Rt1_4(ti1_1) - 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122, 60, 60)
-        If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100) Then
+        If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= FieldHeight - 100) Then
             ' Rnd.Next(12) lifts the flame by 0 to 11 pixels on each draw to make it flicker.
             Gr.DrawImage(PicSt4_Fbs0_10.Image, ch_Teki1_1_Px(ti1_1) - 55 - 70 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - ch_Teki1_1_Rt1_3(ti1_1) - 8.2 * ch_Teki1_1_Rt1_4(ti1_1) - 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40 + 4, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122 + 47 - Rnd.Next(12), 52, 76)
         Else
@@ -101,7 +101,7 @@ Partial Public Class Form1
         Gr3 = Graphics.FromImage(CanvasWork)
         Gr3.Transform = Mt3
         Gr3.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(ti1_1) - 55 + 70 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1) + 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122, 60, 60)
-        If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100) Then
+        If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= FieldHeight - 100) Then
             Gr3.DrawImage(PicSt4_Fbs0_10.Image, ch_Teki1_1_Px(ti1_1) - 55 + 70 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1) + 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40 + 4, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122 + 47 - Rnd.Next(12), 52, 76)
         Else
             Gr3.DrawImage(PicSt4_Fbs0_10.Image, ch_Teki1_1_Px(ti1_1) - 55 + 70 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + ch_Teki1_1_Rt1_3(ti1_1) + 8.2 * ch_Teki1_1_Rt1_4(ti1_1) + 6 * ch_Teki1_1_Rt1_5(ti1_1) + 40 + 4, ch_Teki1_1_Py(ti1_1) - 20 - 34 - 44 - 129 - 85 + 67 + 97 + 122 + 47, 52, 76)
@@ -135,9 +135,9 @@ Partial Public Class Form1
         If ch_Teki1_1_BonBon_Cnt(ti1_1) >= 22 Then  'パターン数
             ' This X position is far outside the playfield, so the slot is not seen.
             ch_Teki1_1_Px(ti1_1) = 3550 'オフスクリーン化
-            ' VB "/" yields a Double, which is rounded on assignment. For example, B270 = 270 and
+            ' VB "/" yields a Double, which is rounded on assignment. For example, FieldWidth = 270 and
             ' WG = 0 give 120.
-            ch_Teki1_1_Py(ti1_1) = (B270 - 30) / 2 + WG                'オフスクリーン化（スコアバーに隠す）
+            ch_Teki1_1_Py(ti1_1) = (FieldWidth - 30) / 2 + WG                'オフスクリーン化（スコアバーに隠す）
             ' The Mrt1_1 and Mr1_1 values are cleared only for backgrounds 1 to 7 and slots 0 to
             ' 9. Outside that range they keep their values.
             If m_Back_No >= 1 And m_Back_No <= 7 Then

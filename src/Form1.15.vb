@@ -426,10 +426,10 @@ Partial Public Class Form1
                                 '座標変換行列の取得
                                 g6.Transform = GrpMr3 '座標変換行列を取り出し
 
-                                ' While Py is between 100 and B480 - 80 inclusive, the muzzle
+                                ' While Py is between 100 and FieldHeight - 80 inclusive, the muzzle
                                 ' moves up by Rnd.Next(12) (0 to 11 px), re-rolled every frame.
                                 ' Outside that band it stays at its base position.
-                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (B480 - 80)) Then
+                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (FieldHeight - 80)) Then
 
                                     g6.DrawImage(PicSt1_Sfs5_0_Hou00.Image, ch_Teki1_1_Px(I) - 55 - 70 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) - 2.2 * ch_Teki1_1_Rt1_4(I) - 3.2 * ch_Teki1_1_Rt1_5(I) + 50 + 10,
                                         ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38 + 36 - Rnd.Next(12), 20, 40)
@@ -569,7 +569,7 @@ Partial Public Class Form1
                                 '座標変換行列の取得
                                 g6.Transform = GrpMr3 '座標変換行列を取り出し
 
-                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (B480 - 80)) Then
+                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (FieldHeight - 80)) Then
 
                                     g6.DrawImage(PicSt1_Sfs5_0_Hou00.Image, ch_Teki1_1_Px(I) - 55 + 70 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 2.2 * ch_Teki1_1_Rt1_4(I) + 3.2 * ch_Teki1_1_Rt1_5(I) + 50 + 10,
                                         ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38 + 36 - Rnd.Next(12), 20, 40)
@@ -750,7 +750,7 @@ Partial Public Class Form1
                                 '座標変換行列の取得
                                 g6.Transform = GrpMr3 '座標変換行列を取り出し
 
-                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (B480 - 80)) Then
+                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (FieldHeight - 80)) Then
 
                                     g6.DrawImage(PicSt1_Sfs5_0_Hou00.Image, ch_Teki1_1_Px(I) - 55 - 70 - 0.8 * ch_Teki1_1_Rt1_2(I) - 2.7 * ch_Teki1_1_Rt1_3(I) - 2.2 * ch_Teki1_1_Rt1_4(I) - 3.2 * ch_Teki1_1_Rt1_5(I) + 50 + 10,
                                         ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38 - 31 + 36 - Rnd.Next(12), 20, 40)
@@ -839,7 +839,7 @@ Partial Public Class Form1
                                 '座標変換行列の取得
                                 g6.Transform = GrpMr3 '座標変換行列を取り出し
 
-                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (B480 - 80)) Then
+                                If (ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= (FieldHeight - 80)) Then
 
                                     g6.DrawImage(PicSt1_Sfs5_0_Hou00.Image, ch_Teki1_1_Px(I) - 55 + 70 + 0.8 * ch_Teki1_1_Rt1_2(I) + 2.7 * ch_Teki1_1_Rt1_3(I) + 2.2 * ch_Teki1_1_Rt1_4(I) + 3.2 * ch_Teki1_1_Rt1_5(I) + 50 + 10,
                                         ch_Teki1_1_Py(I) - 5 + 21 - 13 + 11 - 34 + 38 - 31 + 36 - Rnd.Next(12), 20, 40)
@@ -962,7 +962,7 @@ Partial Public Class Form1
                             ' The wreck is parked at a fixed x of 200 * 17.75 = 3550. The slot is
                             ' retired a few lines below, so nothing is drawn there afterwards.
                             ch_Teki1_1_Px(I) = 200 * 17.75
-                            ch_Teki1_1_Py(I) = (B270 - 30) / 2.0 + WG
+                            ch_Teki1_1_Py(I) = (FieldWidth - 30) / 2.0 + WG
 
                             ' m_Back_No is always 1 inside this method, so this test always holds.
                             ' Only slots 0-9 have Mrt1_1 and Mr1_1 zeroed when retired.

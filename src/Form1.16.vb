@@ -533,10 +533,10 @@ Partial Public Class Form1
 										  CInt(50), _
 										  CInt(50))
 
-							' Inside the band from Py 80 to B480 - 100, both ends included, the
+							' Inside the band from Py 80 to FieldHeight - 100, both ends included, the
 							' part is shifted up by Rnd.Next(12) pixels. It is redrawn each frame,
 							' so it flickers. Outside the band it stays at rest.
-							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
 
 								j.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i) + 107 + 7), _
@@ -572,7 +572,7 @@ Partial Public Class Form1
 										  CInt(50), _
 										  CInt(50))
 
-							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
 
 								k.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i) + 216 - 107 - 50 + 7), _
@@ -903,7 +903,7 @@ Partial Public Class Form1
 
 							' This uses the same Py band and random upward shift as the shield
 							' arms of slots 30 to 33.
-							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
 
 								l2.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _
@@ -939,7 +939,7 @@ Partial Public Class Form1
 										  CInt(50), _
 										  CInt(50))
 
-							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
 
 								m.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _

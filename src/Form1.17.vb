@@ -87,9 +87,9 @@ Partial Public Class Form1
                             ' + 28, paints over the cannon's lower part.
                             GraphTmp1.DrawImage(PicSt3_S_Hou0_1.Image, ch_Teki1_1_Px(e) - 35, ch_Teki1_1_Py(e) - 10, 100, 50)
 
-                            ' The flicker runs only while Py is from 80 to B480 - 100 inclusive.
+                            ' The flicker runs only while Py is from 80 to FieldHeight - 100 inclusive.
                             ' Outside that band the fire sits still at its base offset of 38.
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 ' The muzzle fire goes through the same rotated Graphics, so it
                                 ' turns with the barrel. Rnd.Next(12) lifts it 0 to 11 pixels each
                                 ' frame, and that gives the flicker.
@@ -319,7 +319,7 @@ Partial Public Class Form1
 
                             GraphTmp1.DrawImage(PicSt3_S_Hou1_1.Image, ch_Teki1_1_Px(e) - 45, ch_Teki1_1_Py(e) - 61 + 36, 120, 70)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp1.DrawImage(PicSt3_S_Hou1_2.Image, ch_Teki1_1_Px(e) - 11, ch_Teki1_1_Py(e) - 61 + 36 + 52 - Rnd.Next(12), 52, 88)
                             Else
                                 GraphTmp1.DrawImage(PicSt3_S_Hou1_2.Image, ch_Teki1_1_Px(e) - 11, ch_Teki1_1_Py(e) - 61 + 36 + 52, 52, 88)
@@ -409,7 +409,7 @@ Partial Public Class Form1
                             ' 弾
                             GraphTmp1.DrawImage(PicSzak5_0.Image, CInt(ch_Teki1_1_Px(e) - 90 - 105 - 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e) - 5.3 * ch_Teki1_1_Rt1_4(e) + 118), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54, 25 * 2, 25 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(e) - 90 - 105 - 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e) - 5.3 * ch_Teki1_1_Rt1_4(e) + 118 + 8), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54 + 39 - Rnd.Next(12), 17 * 2, 28 * 2)
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(e) - 90 - 105 - 0.8 * ch_Teki1_1_Rt1_2(e) - 2.2 * ch_Teki1_1_Rt1_3(e) - 5.3 * ch_Teki1_1_Rt1_4(e) + 118 + 8), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54 + 39, 17 * 2, 28 * 2)
@@ -435,7 +435,7 @@ Partial Public Class Form1
                             ' 弾
                             GraphTmp2.DrawImage(PicSzak5_0.Image, CInt(ch_Teki1_1_Px(e) - 90 + 105 + 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e) + 5.3 * ch_Teki1_1_Rt1_4(e) + 210 - 118 - 50), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54, 25 * 2, 25 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp2.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(e) - 90 + 105 + 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e) + 5.3 * ch_Teki1_1_Rt1_4(e) + 210 - 118 - 50 + 8), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54 + 39 - Rnd.Next(12), 17 * 2, 28 * 2)
                             Else
                                 GraphTmp2.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(e) - 90 + 105 + 0.8 * ch_Teki1_1_Rt1_2(e) + 2.2 * ch_Teki1_1_Rt1_3(e) + 5.3 * ch_Teki1_1_Rt1_4(e) + 210 - 118 - 50 + 8), ch_Teki1_1_Py(e) - 5 - 23 - 53 + 26 + 54 + 39, 17 * 2, 28 * 2)
@@ -486,7 +486,7 @@ Partial Public Class Form1
 
                             GraphTmp1.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(e) - 10, ch_Teki1_1_Py(e) - 30 + 50, 25 * 2, 25 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp1.DrawImage(PicSt3_Sfs2_0_Op0_4.Image, ch_Teki1_1_Px(e) - 7, ch_Teki1_1_Py(e) - 30 + 50 + 30 - Rnd.Next(12), 44, 70)
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs2_0_Op0_4.Image, ch_Teki1_1_Px(e) - 7, ch_Teki1_1_Py(e) - 30 + 50 + 30, 44, 70)
@@ -553,7 +553,7 @@ Partial Public Class Form1
 
                             GraphTmp1.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(e) - 10, ch_Teki1_1_Py(e) - 5 + 15 + 65, 25 * 2, 25 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp1.DrawImage(PicSt3_Sfs3_7.Image, ch_Teki1_1_Px(e), ch_Teki1_1_Py(e) - 5 + 15 + 65 + 40 - Rnd.Next(12), 15 * 2, 28 * 2)
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs3_7.Image, ch_Teki1_1_Px(e), ch_Teki1_1_Py(e) - 5 + 15 + 65 + 40, 15 * 2, 28 * 2)
@@ -576,7 +576,7 @@ Partial Public Class Form1
 
                             GraphTmp2.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e) + 5), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23, 25 * 2, 25 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp2.DrawImage(PicSt3_Sfs3_7.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e) + 5 + 10), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23 + 40 - Rnd.Next(12), 15 * 2, 28 * 2)
                             Else
                                 GraphTmp2.DrawImage(PicSt3_Sfs3_7.Image, CInt(ch_Teki1_1_Px(e) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(e) - 3.7 * ch_Teki1_1_Rt1_3(e) + 5 + 10), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23 + 40, 15 * 2, 28 * 2)
@@ -595,7 +595,7 @@ Partial Public Class Form1
 
                             GraphTmp3.DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e) + 5), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23, 25 * 2, 25 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp3.DrawImage(PicSt3_Sfs3_7.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e) + 5 + 10), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23 + 40 - Rnd.Next(12), 15 * 2, 28 * 2)
                             Else
                                 GraphTmp3.DrawImage(PicSt3_Sfs3_7.Image, CInt(ch_Teki1_1_Px(e) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(e) + 3.7 * ch_Teki1_1_Rt1_3(e) + 5 + 10), ch_Teki1_1_Py(e) - 5 - 22 - 40 + 23 + 40, 15 * 2, 28 * 2)
@@ -639,7 +639,7 @@ Partial Public Class Form1
 
                             GraphTmp1.DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(e) - 23 - 38 - 0.6 * ch_Teki1_1_Rt1_2(e) + 18), ch_Teki1_1_Py(e) - 30 + 51 + 20, 20 * 2, 20 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp1.DrawImage(PicSt3_Sfs3_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 23 - 38 - 0.6 * ch_Teki1_1_Rt1_2(e) + 18 + 9), ch_Teki1_1_Py(e) - 30 + 51 + 20 + 26 - Rnd.Next(12), 11 * 2, 17 * 2)
                             Else
                                 GraphTmp1.DrawImage(PicSt3_Sfs3_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 23 - 38 - 0.6 * ch_Teki1_1_Rt1_2(e) + 18 + 9), ch_Teki1_1_Py(e) - 30 + 51 + 20 + 26, 11 * 2, 17 * 2)
@@ -657,7 +657,7 @@ Partial Public Class Form1
 
                             GraphTmp2.DrawImage(PicSzak1_0.Image, CInt(ch_Teki1_1_Px(e) - 23 + 38 + 0.6 * ch_Teki1_1_Rt1_2(e) + 18), ch_Teki1_1_Py(e) - 30 + 51 + 20, 20 * 2, 20 * 2)
 
-                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(e) >= 80 And ch_Teki1_1_Py(e) <= FieldHeight - 100 Then
                                 GraphTmp2.DrawImage(PicSt3_Sfs3_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 23 + 38 + 0.6 * ch_Teki1_1_Rt1_2(e) + 18 + 9), ch_Teki1_1_Py(e) - 30 + 51 + 20 + 26 - Rnd.Next(12), 11 * 2, 17 * 2)
                             Else
                                 GraphTmp2.DrawImage(PicSt3_Sfs3_0_Op0_1.Image, CInt(ch_Teki1_1_Px(e) - 23 + 38 + 0.6 * ch_Teki1_1_Rt1_2(e) + 18 + 9), ch_Teki1_1_Py(e) - 30 + 51 + 20 + 26, 11 * 2, 17 * 2)

@@ -151,9 +151,9 @@ Partial Public Class Form1
 
                             ' Both bounds are inclusive, so at exactly Py = 80 the launcher
                             ' already shakes. Every launcher in this method uses the same band.
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 ' Drawn through g7, so the launcher turns with its root frame
-                                ' about the same pivot. When Py is between 80 and B480 - 100, both
+                                ' about the same pivot. When Py is between 80 and FieldHeight - 100, both
                                 ' inclusive, it is lifted by a fresh Rnd.Next(12) pixels each
                                 ' frame and shakes. Outside that band it rests at Py - 59.
                                 g7.DrawImage(PicSt4_Sfs0_8.Image, ch_Teki1_1_Px(LpCnt) - 31 - 46 - 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 26 + 7, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 78 + 26 - Rnd.Next(12), 26, 28) 'クロー根本付け根右側
@@ -170,7 +170,7 @@ Partial Public Class Form1
                             g8.Transform = mx8
                             g8.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 26, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 78, 40, 40) 'クロー根本付け根左側
 
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g8.DrawImage(PicSt4_Sfs0_8.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 26 + 7, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 78 + 26 - Rnd.Next(12), 26, 28) 'クロー根本付け根左側
                             Else
                                 g8.DrawImage(PicSt4_Sfs0_8.Image, ch_Teki1_1_Px(LpCnt) - 31 + 46 + 0.3 * ch_Teki1_1_Rt1_2(LpCnt) + 26 + 7, ch_Teki1_1_Py(LpCnt) - 15 - 36 - 112 + 78 + 26, 26, 28) 'クロー根本付け根左側
@@ -255,7 +255,7 @@ Partial Public Class Form1
                             g4 = Graphics.FromImage(CanvasWork)
                             g4.Transform = mx4
                             g4.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(LpCnt) - 4.7 * ch_Teki1_1_Rt1_3(LpCnt) - 8.3 * ch_Teki1_1_Rt1_3(LpCnt) + 25 + 10, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28 + 46, 40, 40)
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 ' The missile pod is drawn through g4 after its frame, so it sits
                                 ' on top and turns with it. It shakes in the same Py band as the
                                 ' canard launchers.
@@ -273,7 +273,7 @@ Partial Public Class Form1
                             g5 = Graphics.FromImage(CanvasWork)
                             g5.Transform = mx5
                             g5.DrawImage(PicSzak1_0.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 8.3 * ch_Teki1_1_Rt1_3(LpCnt) + 25 - 10, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28 + 46, 40, 40)
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g5.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 8.3 * ch_Teki1_1_Rt1_3(LpCnt) + 25 - 10, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28 + 46 + 22 - Rnd.Next(12), 40, 60) 'ミサイル(左)
                             Else
                                 g5.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(LpCnt) + 4.7 * ch_Teki1_1_Rt1_3(LpCnt) + 8.3 * ch_Teki1_1_Rt1_3(LpCnt) + 25 - 10, ch_Teki1_1_Py(LpCnt) - 5 - 34 - 62 + 28 + 46 + 22, 40, 60) 'ミサイル(左)
@@ -371,7 +371,7 @@ Partial Public Class Form1
                             g11 = Graphics.FromImage(CanvasWork)
                             g11.Transform = mx11
                             g11.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58, 50, 50) 'ミサイルランチャー根本枠
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g11.DrawImage(PicSt4_Sfs2_6.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75 + 3, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58 + 30 - Rnd.Next(12), 44, 48) 'ドア開くタイプミサイルランチャー
                             Else
                                 g11.DrawImage(PicSt4_Sfs2_6.Image, ch_Teki1_1_Px(LpCnt) - 85 - 100 - 1.1 * ch_Teki1_1_Rt1_2(LpCnt) - 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75 + 3, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58 + 30, 44, 48) 'ドア開くタイプミサイルランチャー
@@ -386,7 +386,7 @@ Partial Public Class Form1
                             g12 = Graphics.FromImage(CanvasWork)
                             g12.Transform = mx12
                             g12.DrawImage(PicSzak2_0.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58, 50, 50) 'ミサイルランチャー根本枠
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g12.DrawImage(PicSt4_Sfs2_6.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75 + 3, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58 + 30 - Rnd.Next(12), 44, 48) 'ドア開くタイプミサイルランチャー
                             Else
                                 g12.DrawImage(PicSt4_Sfs2_6.Image, ch_Teki1_1_Px(LpCnt) - 85 + 100 + 1.1 * ch_Teki1_1_Rt1_2(LpCnt) + 2.1 * ch_Teki1_1_Rt1_3(LpCnt) + 75 + 3, ch_Teki1_1_Py(LpCnt) - 10 + 24 - 42 - 37 - 75 + 58 + 30, 44, 48) 'ドア開くタイプミサイルランチャー
@@ -523,7 +523,7 @@ Partial Public Class Form1
                             g13 = Graphics.FromImage(CanvasWork)
                             g13.Transform = mx13
                             g13.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70, 60, 60) 'ミサイル根本枠
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g13.DrawImage(PicSt4_Sfs3_5.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20 + 4, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70 + 31 - Rnd.Next(12), 52, 62) 'ドア開くタイプミサイルランチャー
                             Else
                                 g13.DrawImage(PicSt4_Sfs3_5.Image, ch_Teki1_1_Px(LpCnt) - 35 - 50 - 1.7 * ch_Teki1_1_Rt1_2(LpCnt) - 3.4 * ch_Teki1_1_Rt1_3(LpCnt) - 4.9 * ch_Teki1_1_Rt1_4(LpCnt) - 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20 + 4, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70 + 31, 52, 62) 'ドア開くタイプミサイルランチャー
@@ -539,7 +539,7 @@ Partial Public Class Form1
                             g14.Transform = mx14
                             g14.DrawImage(PicSzak3_0.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70, 60, 60) 'ミサイル根本枠
 
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g14.DrawImage(PicSt4_Sfs3_5.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20 + 4, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70 + 31 - Rnd.Next(12), 52, 62) 'ドア開くタイプミサイルランチャー
                             Else
                                 g14.DrawImage(PicSt4_Sfs3_5.Image, ch_Teki1_1_Px(LpCnt) - 35 + 50 + 1.7 * ch_Teki1_1_Rt1_2(LpCnt) + 3.4 * ch_Teki1_1_Rt1_3(LpCnt) + 4.9 * ch_Teki1_1_Rt1_4(LpCnt) + 3 * ch_Teki1_1_Rt1_5(LpCnt) + 20 + 4, ch_Teki1_1_Py(LpCnt) - 15 - 28 - 63 - 33 + 74 + 70 + 31, 52, 62) 'ドア開くタイプミサイルランチャー
@@ -624,7 +624,7 @@ Partial Public Class Form1
                             mx34.RotateAt(1.5 * ch_Teki1_1_Rt1_10(LpCnt), New Point(ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 20, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109 + 20))
                             g34 = Graphics.FromImage(CanvasWork)
                             g34.Transform = mx34
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g34.DrawImage(PicSt4_Sfs4_6.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 3, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109 + 28 - Rnd.Next(12), 34, 52) 'ミサイル(右側 )
                             Else
                                 g34.DrawImage(PicSt4_Sfs4_6.Image, ch_Teki1_1_Px(LpCnt) - 30 - 45 - 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 3, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109 + 28, 34, 52) 'ミサイル(右側 )
@@ -642,7 +642,7 @@ Partial Public Class Form1
                             mx35.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(LpCnt), New Point(ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 20, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109 + 20))
                             g35 = Graphics.FromImage(CanvasWork)
                             g35.Transform = mx35
-                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(LpCnt) >= 80 And ch_Teki1_1_Py(LpCnt) <= FieldHeight - 100 Then
                                 g35.DrawImage(PicSt4_Sfs4_6.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 3, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109 + 28 - Rnd.Next(12), 34, 52) 'ミサイル(左側 )
                             Else
                                 g35.DrawImage(PicSt4_Sfs4_6.Image, ch_Teki1_1_Px(LpCnt) - 30 + 45 + 0.6 * ch_Teki1_1_Rt1_2(LpCnt) + 25 + 3, ch_Teki1_1_Py(LpCnt) - 5 - 34 + 17 - 165 + 109 + 28, 34, 52) 'ミサイル(左側 )

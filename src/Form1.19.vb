@@ -144,8 +144,8 @@ Partial Public Class Form1
 					' Particles are culled 100 px beyond the play area, shifted horizontally by
 					' WG, and parked far off-screen.
 					If ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) <= -100 + WG _
-						Or ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) >= B270 + 100 + WG _
-						Or ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) >= B480 + 100 Then
+						Or ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) >= FieldWidth + 100 + WG _
+						Or ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) >= FieldHeight + 100 Then
 
 						ch_Teki1_1_Bakuhatuen1_1_0_x(ii, jj) = -2550
 						ch_Teki1_1_Bakuhatuen1_1_0_y(ii, jj) = -3550
@@ -447,9 +447,9 @@ Partial Public Class Form1
 				End If
 
 				' The parked position (-5550, 5550) also trips this check, which is what clears
-				' Active after a pickup, provided B480 is below 5450.
-				If ch_Item1_1_x(ii, jj) <= -100 + WG Or ch_Item1_1_x(ii, jj) >= B270 + 100 + WG _
-					Or ch_Item1_1_y(ii, jj) <= -100 Or ch_Item1_1_y(ii, jj) >= B480 + 100 Then
+				' Active after a pickup, provided FieldHeight is below 5450.
+				If ch_Item1_1_x(ii, jj) <= -100 + WG Or ch_Item1_1_x(ii, jj) >= FieldWidth + 100 + WG _
+					Or ch_Item1_1_y(ii, jj) <= -100 Or ch_Item1_1_y(ii, jj) >= FieldHeight + 100 Then
 
 					ch_Item1_1_x(ii, jj) = -5550
 					ch_Item1_1_y(ii, jj) = 5550
@@ -529,9 +529,9 @@ Partial Public Class Form1
 		For ii = 0 To 64
 			For jj = 0 To 107
 
-				ch_Teki1_1_V18_108_En_C_Val0_0_0_x(ii, jj) = B270 + 2550
-				' y is Double, so an odd B480 - 10 keeps its half pixel.
-				ch_Teki1_1_V18_108_En_C_Val0_0_0_y(ii, jj) = (B480 - 10) / 2
+				ch_Teki1_1_V18_108_En_C_Val0_0_0_x(ii, jj) = FieldWidth + 2550
+				' y is Double, so an odd FieldHeight - 10 keeps its half pixel.
+				ch_Teki1_1_V18_108_En_C_Val0_0_0_y(ii, jj) = (FieldHeight - 10) / 2
 				ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(ii, jj) = 0
 				ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(ii, jj) = 0
 				ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(ii, jj) = 0

@@ -124,11 +124,11 @@ Partial Public Class Form1
                     ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) += ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(i, j))
                     ' A bullet is retired once it is 60 pixels past any edge. The horizontal
                     ' bounds are shifted by WG.
-                    If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) <= -60 + WG Or ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) >= B270 + 60 + WG Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) <= -60 + WG Or ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) >= FieldWidth + 60 + WG Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) >= FieldHeight + 60 Then
                         ' Retired bullets are parked off to the right with zero speed, and active
                         ' = 0 lets PutTeki reuse the slot.
-                        ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = FieldWidth + 2550
+                        ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_active(i, j) = 0

@@ -1,15 +1,15 @@
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	''' <summary>
-	''' Parks every slot, 65 Kazu0 values by 108 bullets each, as inactive at B270 + 2550 in X and
-	''' (B480 - 10) / 2 in Y, and clears every per-bullet field and counter. The arrays must already
+	''' Parks every slot, 65 Kazu0 values by 108 bullets each, as inactive at FieldWidth + 2550 in X and
+	''' (FieldHeight - 10) / 2 in Y, and clears every per-bullet field and counter. The arrays must already
 	''' be sized to at least (64, 107) and (64).
 	''' </summary>
 	Public Sub InitTeki1_1_V18_108_En_L_Val0_0_0()
 		For lopi = 0 To 64
 			For lopj = 0 To 107
-				ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) = (B270) + 2550
-				ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) = (B480 - 10) / 2
+				ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) = (FieldWidth) + 2550
+				ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) = (FieldHeight - 10) / 2
 				ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(lopi, lopj) = 0
 				ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(lopi, lopj) = 0
 				ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(lopi, lopj) = 0
@@ -262,12 +262,12 @@ Partial Public Class Form1
 					' whole-number speeds.
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) += ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(lopi, lopj) * Math.Cos(ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(lopi, lopj))
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) += ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(lopi, lopj) * Math.Sin(ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(lopi, lopj))
-					' The bounds lie 60 beyond each edge: X from -60 + WG to B270 + 60 + WG, and Y
-					' from -60 to B480 + 60. A bullet outside them is parked as in Init and made
+					' The bounds lie 60 beyond each edge: X from -60 + WG to FieldWidth + 60 + WG, and Y
+					' from -60 to FieldHeight + 60. A bullet outside them is parked as in Init and made
 					' inactive, and its slot can be refilled by the next wave.
-					If ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) <= -60 + WG Or ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) >= (B270) + 60 + WG Or ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) <= -60 Or ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) >= B480 + 60 Then
-						ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) = (B270) + 2550
-						ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) = (B480 - 10) / 2
+					If ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) <= -60 + WG Or ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) >= (FieldWidth) + 60 + WG Or ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) <= -60 Or ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) >= FieldHeight + 60 Then
+						ch_Teki1_1_V18_108_En_L_Val0_0_0_x(lopi, lopj) = (FieldWidth) + 2550
+						ch_Teki1_1_V18_108_En_L_Val0_0_0_y(lopi, lopj) = (FieldHeight - 10) / 2
 						ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(lopi, lopj) = 0
 						ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(lopi, lopj) = 0
 						ch_Teki1_1_V18_108_En_L_Val0_0_0_active(lopi, lopj) = 0

@@ -448,13 +448,13 @@ Partial Public Class Form1
         Dim m, n As Integer
         For m = 0 To 64
             For n = 0 To 107
-                ' Adding 2550 to B270 places the start point far past that value, which keeps a
+                ' Adding 2550 to FieldWidth places the start point far past that value, which keeps a
                 ' reset aircraft off-screen until it is moved.
-                Me.ch_Teki1_1_V18_108_En_R_Val0_0_0_x(m, n) = B270 + 2550
+                Me.ch_Teki1_1_V18_108_En_R_Val0_0_0_x(m, n) = FieldWidth + 2550
                 ' The division uses floating-point division and the result goes into a Double, so
-                ' no rounding happens. For example, B480 = 480 gives 235 and B480 = 481 gives
+                ' no rounding happens. For example, FieldHeight = 480 gives 235 and FieldHeight = 481 gives
                 ' 235.5.
-                Me.ch_Teki1_1_V18_108_En_R_Val0_0_0_y(m, n) = (B480 - 10) / 2
+                Me.ch_Teki1_1_V18_108_En_R_Val0_0_0_y(m, n) = (FieldHeight - 10) / 2
                 ' Movement and heading fields are zeroed, so a slot that is reactivated without
                 ' new values stays where it is.
                 Me.ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(m, n) = 0

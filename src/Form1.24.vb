@@ -329,14 +329,14 @@ Partial Public Class Form1
                     ' A bullet is removed once it passes 60 beyond the play area. The horizontal
                     ' edges are shifted by WG; the vertical edges are not.
                     If ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) <= -60 + WG Or
-                       ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 + WG Or
+                       ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) >= FieldWidth + 60 + WG Or
                        ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or
-                       ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                       ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) >= FieldHeight + 60 Then
 
-                        ' A removed bullet is parked at B270 + 2550 with zero speed and marked
+                        ' A removed bullet is parked at FieldWidth + 2550 with zero speed and marked
                         ' inactive, which frees the slot for PutTeki1_1_V18_108_En_R_Val0_0_0.
-                        ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+                        ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_active(Kazu0, Kazu1) = 0

@@ -308,11 +308,11 @@ Partial Public Class Form1
         ' never allocated is Nothing, and the first assignment throws.
         For k = 0 To 64
             For i = 0 To 107
-                ' Every slot is placed 2550 pixels past B270 and at (B480 - 10) / 2 down. For B480
-                ' = 480 that gives 235. The / is floating-point division, so an odd B480 keeps the
+                ' Every slot is placed 2550 pixels past FieldWidth and at (FieldHeight - 10) / 2 down. For FieldHeight
+                ' = 480 that gives 235. The / is floating-point division, so an odd FieldHeight keeps the
                 ' .5 in the Double y.
-                ch_Teki1_1_V18_108_En_L_Val1_0_0_x(k, i) = B270 + 2550
-                ch_Teki1_1_V18_108_En_L_Val1_0_0_y(k, i) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_L_Val1_0_0_x(k, i) = FieldWidth + 2550
+                ch_Teki1_1_V18_108_En_L_Val1_0_0_y(k, i) = (FieldHeight - 10) / 2
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(k, i) = 0
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(k, i) = 0
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(k, i) = 0

@@ -148,11 +148,11 @@ Partial Public Class Form1
                     ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(Kazu0, Kazu1))
                     ' A bullet is dropped once it is 60 pixels past any playfield edge. The
                     ' horizontal bounds are shifted by WG and the vertical bounds are not.
-                    If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) <= -60 + WG Or ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) >= B270 + 60 + WG Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) <= -60 + WG Or ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) >= FieldWidth + 60 + WG Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) >= FieldHeight + 60 Then
                         ' These parked values are the same ones InitTeki writes: far off to the
                         ' right, mid-height, not moving, inactive.
-                        ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+                        ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
                         ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 0
@@ -290,8 +290,8 @@ Partial Public Class Form1
 
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 107
-                ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+                ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(Kazu0, Kazu1) = 0

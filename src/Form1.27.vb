@@ -158,13 +158,13 @@ Partial Public Class Form1
                 If Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                     Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) += Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(Kazu0, Kazu1) * Math.Cos(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(Kazu0, Kazu1))
                     Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) += Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(Kazu0, Kazu1) * Math.Sin(Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(Kazu0, Kazu1))
-                    ' A bullet more than 60 pixels beyond 0..B270 across (shifted by WG) or
-                    ' 0..B480 down is parked at x = B270+2550, vertically centred, with zero
+                    ' A bullet more than 60 pixels beyond 0..FieldWidth across (shifted by WG) or
+                    ' 0..FieldHeight down is parked at x = FieldWidth+2550, vertically centred, with zero
                     ' speed. Its slot is then freed for Put. These parked values are the same ones
                     ' Init uses.
-                    If Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) <= -60 + Me.WG Or Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) >= Me.B270 + 60 + Me.WG Or Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) >= Me.B480 + 60 Then
-                        Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.B270 + 2550
-                        Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = (Me.B480 - 10) / 2
+                    If Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) <= -60 + Me.WG Or Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) >= Me.FieldWidth + 60 + Me.WG Or Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) >= Me.FieldHeight + 60 Then
+                        Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.FieldWidth + 2550
+                        Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = (Me.FieldHeight - 10) / 2
                         Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(Kazu0, Kazu1) = 0
                         Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(Kazu0, Kazu1) = 0
                         Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_active(Kazu0, Kazu1) = 0
@@ -308,8 +308,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_C_V1_Val0_0_0()
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 19
-                Me.ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) = Me.B270 + 2550
-                Me.ch_Teki1_1_C_V1_Val0_0_0_y(Kazu0, Kazu1) = (Me.B480 - 10) / 2
+                Me.ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) = Me.FieldWidth + 2550
+                Me.ch_Teki1_1_C_V1_Val0_0_0_y(Kazu0, Kazu1) = (Me.FieldHeight - 10) / 2
                 Me.ch_Teki1_1_C_V1_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 Me.ch_Teki1_1_C_V1_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 Me.ch_Teki1_1_C_V1_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -188,13 +188,13 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V1_Val0_0_0_x(ii, jj) += ch_Teki1_1_C_V1_Val0_0_0_dx(ii, jj) * Math.Cos(ch_Teki1_1_C_V1_Val0_0_0_dr(ii, jj))
                     ch_Teki1_1_C_V1_Val0_0_0_y(ii, jj) += ch_Teki1_1_C_V1_Val0_0_0_dy(ii, jj) * Math.Sin(ch_Teki1_1_C_V1_Val0_0_0_dr(ii, jj))
                     ' Leaving the area by more than the margin (130 horizontally, shifted by WG;
-                    ' 60 vertically) retires the craft. It is parked far right of B270 with zero
+                    ' 60 vertically) retires the craft. It is parked far right of FieldWidth with zero
                     ' speed and active 0, so this loop stops moving it until it is set up again.
-                    If ch_Teki1_1_C_V1_Val0_0_0_x(ii, jj) <= -130 + WG Or ch_Teki1_1_C_V1_Val0_0_0_x(ii, jj) >= B270 + WG + 130 Or ch_Teki1_1_C_V1_Val0_0_0_y(ii, jj) <= -60 Or ch_Teki1_1_C_V1_Val0_0_0_y(ii, jj) >= B480 + 60 Then
-                        ch_Teki1_1_C_V1_Val0_0_0_x(ii, jj) = B270 + 2550
-                        ' The right side is divided as a Double, so with B480 = 480 the parked Y
+                    If ch_Teki1_1_C_V1_Val0_0_0_x(ii, jj) <= -130 + WG Or ch_Teki1_1_C_V1_Val0_0_0_x(ii, jj) >= FieldWidth + WG + 130 Or ch_Teki1_1_C_V1_Val0_0_0_y(ii, jj) <= -60 Or ch_Teki1_1_C_V1_Val0_0_0_y(ii, jj) >= FieldHeight + 60 Then
+                        ch_Teki1_1_C_V1_Val0_0_0_x(ii, jj) = FieldWidth + 2550
+                        ' The right side is divided as a Double, so with FieldHeight = 480 the parked Y
                         ' is 235.
-                        ch_Teki1_1_C_V1_Val0_0_0_y(ii, jj) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V1_Val0_0_0_y(ii, jj) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V1_Val0_0_0_dx(ii, jj) = 0
                         ch_Teki1_1_C_V1_Val0_0_0_dy(ii, jj) = 0
                         ch_Teki1_1_C_V1_Val0_0_0_active(ii, jj) = 0 '非表示

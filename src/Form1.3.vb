@@ -110,9 +110,9 @@ Partial Public Class Form1
 					' Px is reset to WG on every frame, so the layers scroll only vertically.
 					ch_Back0_0_0_Px = ch_Back0_0_0_Dx
 					ch_Back0_0_0_Py = ch_Back0_0_0_Py + ch_Back0_0_0_Dy
-					' Reset to 0 rather than reduced by B480, so any step past B480 is dropped at
+					' Reset to 0 rather than reduced by FieldHeight, so any step past FieldHeight is dropped at
 					' the wrap.
-					If ch_Back0_0_0_Py >= B480 Then
+					If ch_Back0_0_0_Py >= FieldHeight Then
 						ch_Back0_0_0_Py = 0
 					End If
 				Else
@@ -120,7 +120,7 @@ Partial Public Class Form1
 					ch_Back0_0_0_Dy = 2 + m_Back_Speed_Level
 					ch_Back0_0_0_Px = ch_Back0_0_0_Dx
 					ch_Back0_0_0_Py = ch_Back0_0_0_Py + ch_Back0_0_0_Dy
-					If ch_Back0_0_0_Py >= B480 Then
+					If ch_Back0_0_0_Py >= FieldHeight Then
 						ch_Back0_0_0_Py = 0
 					End If
 				End If
@@ -134,7 +134,7 @@ Partial Public Class Form1
 					ch_Back0_0_1_Dy = 4 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
 					ch_Back0_0_1_Px = ch_Back0_0_1_Dx
 					ch_Back0_0_1_Py = ch_Back0_0_1_Py + ch_Back0_0_1_Dy
-					If ch_Back0_0_1_Py >= B480 Then
+					If ch_Back0_0_1_Py >= FieldHeight Then
 						ch_Back0_0_1_Py = 0
 					End If
 				Else
@@ -142,7 +142,7 @@ Partial Public Class Form1
 					ch_Back0_0_1_Dy = 4 + m_Back_Speed_Level
 					ch_Back0_0_1_Px = ch_Back0_0_1_Dx
 					ch_Back0_0_1_Py = ch_Back0_0_1_Py + ch_Back0_0_1_Dy
-					If ch_Back0_0_1_Py >= B480 Then
+					If ch_Back0_0_1_Py >= FieldHeight Then
 						ch_Back0_0_1_Py = 0
 					End If
 				End If
@@ -156,7 +156,7 @@ Partial Public Class Form1
 					ch_Back0_0_2_Dy = 6 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
 					ch_Back0_0_2_Px = ch_Back0_0_2_Dx
 					ch_Back0_0_2_Py = ch_Back0_0_2_Py + ch_Back0_0_2_Dy
-					If ch_Back0_0_2_Py >= B480 Then
+					If ch_Back0_0_2_Py >= FieldHeight Then
 						ch_Back0_0_2_Py = 0
 					End If
 				Else
@@ -164,7 +164,7 @@ Partial Public Class Form1
 					ch_Back0_0_2_Dy = 6 + m_Back_Speed_Level
 					ch_Back0_0_2_Px = ch_Back0_0_2_Dx
 					ch_Back0_0_2_Py = ch_Back0_0_2_Py + ch_Back0_0_2_Dy
-					If ch_Back0_0_2_Py >= B480 Then
+					If ch_Back0_0_2_Py >= FieldHeight Then
 						ch_Back0_0_2_Py = 0
 					End If
 				End If
@@ -180,7 +180,7 @@ Partial Public Class Form1
 					ch_Back0_0_0_W0_Py = ch_Back0_0_0_W0_Py + ch_Back0_0_0_W0_Dy
 					' W0 runs twice as far as the other layers before wrapping. It restarts at
 					' -720, one full tile height above, so its drawn copies enter from off-screen.
-					If ch_Back0_0_0_W0_Py >= B480 * 2 Then
+					If ch_Back0_0_0_W0_Py >= FieldHeight * 2 Then
 						ch_Back0_0_0_W0_Py = -720
 					End If
 				Else
@@ -188,7 +188,7 @@ Partial Public Class Form1
 					ch_Back0_0_0_W0_Dy = 8 + m_Back_Speed_Level
 					ch_Back0_0_0_W0_Px = ch_Back0_0_0_W0_Dx
 					ch_Back0_0_0_W0_Py = ch_Back0_0_0_W0_Py + ch_Back0_0_0_W0_Dy
-					If ch_Back0_0_0_W0_Py >= B480 * 2 Then
+					If ch_Back0_0_0_W0_Py >= FieldHeight * 2 Then
 						ch_Back0_0_0_W0_Py = -720
 					End If
 				End If
@@ -250,7 +250,7 @@ Partial Public Class Form1
 			' With the background off, the field area is painted black instead, so last frame's
 			' scenery does not remain.
 			Dim g As Graphics = Graphics.FromImage(CanvasWork)
-			g.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+			g.FillRectangle(Brushes.Black, WG, 0, FieldWidth, FieldHeight)
 			g.Dispose()
 		End If
 		

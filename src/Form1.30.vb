@@ -280,10 +280,10 @@ Partial Public Class Form1
 		' routine reads. It works on the Hou arrays, not on the arrays drawn above.
 		For kx = 0 To 64
 			For ky = 0 To 19
-				' Every slot is parked at the same fixed point, 2550 past B270 on x.
-				ch_Teki1_1_Hou_C_V1_Val0_0_0_x(kx, ky) = B270 + 2550
+				' Every slot is parked at the same fixed point, 2550 past FieldWidth on x.
+				ch_Teki1_1_Hou_C_V1_Val0_0_0_x(kx, ky) = FieldWidth + 2550
 				' This sets the y of that same fixed parking point.
-				ch_Teki1_1_Hou_C_V1_Val0_0_0_y(kx, ky) = (B480 - 10) / 2
+				ch_Teki1_1_Hou_C_V1_Val0_0_0_y(kx, ky) = (FieldHeight - 10) / 2
 				' The velocity and heading are cleared so a parked shot does not move or turn
 				' until it is set up again.
 				ch_Teki1_1_Hou_C_V1_Val0_0_0_dx(kx, ky) = 0

@@ -122,11 +122,11 @@ Partial Public Class Form1
 					ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) = ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) + ch_Teki1_1_Hou_C_V1_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i, j))
 					' A shell is retired once it is 130 px beyond either side of the play width
 					' (shifted by WG), or 60 px above the top or below the bottom.
-					If ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) >= B480 + 60 Then
+					If ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) >= FieldWidth + WG + 130 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) >= FieldHeight + 60 Then
 						' A retired shell is parked far to the right of the screen with zero
 						' speed, the same spot Init uses.
-						ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+						ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) = FieldWidth + 2550
+						ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
 						ch_Teki1_1_Hou_C_V1_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_Hou_C_V1_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i, j) = 0
@@ -215,8 +215,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_Hou_L_V1_Val0_0_0()
 		For i As Integer = 0 To 64
 			For j As Integer = 0 To 19
-				ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) = B270 + 2550
-				ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) = FieldWidth + 2550
+				ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
 				ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(i, j) = 0

@@ -224,14 +224,14 @@ Partial Public Class Form1
                     ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) = ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) + ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) = ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) + ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(i, j))
                     ' A shot is dropped once it is 130 units beyond either horizontal edge (both
-                    ' edges shifted by WG) or 60 units beyond the top or bottom. Example with B270
-                    ' = 270, B480 = 480 and WG = 0: it is kept while x is between -130 and 400 and
+                    ' edges shifted by WG) or 60 units beyond the top or bottom. Example with FieldWidth
+                    ' = 270, FieldHeight = 480 and WG = 0: it is kept while x is between -130 and 400 and
                     ' y is between -60 and 540.
-                    If (ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) >= B480 + 60) Then
+                    If (ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) >= FieldWidth + WG + 130 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) >= FieldHeight + 60) Then
                         ' The shot is parked far to the right at mid-height with zero speed; with
-                        ' B480 = 480, y becomes 235.
-                        ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ' FieldHeight = 480, y becomes 235.
+                        ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i, j) = FieldWidth + 2550
+                        ch_Teki1_1_Hou_L_V1_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Hou_L_V1_Val0_0_0_active(i, j) = 0

@@ -290,12 +290,12 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_Hou_R_V1_Val0_0_0()
         For i = 0 To 64
             For j = 0 To 19
-                ' Every slot starts 2550 to the right of B270. For example, B270 = 100 gives x =
+                ' Every slot starts 2550 to the right of FieldWidth. For example, FieldWidth = 100 gives x =
                 ' 2650.
-                ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) = B270 + 2550
+                ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) = FieldWidth + 2550
                 ' VB's "/" divides as floating point, and y is a Double, so a half is kept. For
-                ' example, B480 = 105 gives (105 - 10) / 2 = 47.5.
-                ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ' example, FieldHeight = 105 gives (105 - 10) / 2 = 47.5.
+                ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
                 ch_Teki1_1_Hou_R_V1_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Hou_R_V1_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Hou_R_V1_Val0_0_0_dr(i, j) = 0

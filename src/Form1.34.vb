@@ -297,12 +297,12 @@ Partial Public Class Form1
 
 					' Bullets retire only after passing 130 px beyond either horizontal edge or 60
 					' px beyond either vertical edge.
-					If ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) <= -130 + WG Or ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG + 130 Or ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+					If ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) <= -130 + WG Or ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) >= FieldWidth + WG + 130 Or ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) >= FieldHeight + 60 Then
 
 						' A retired bullet is parked far to the right with zero speed and active =
 						' 0, which frees the slot for Put.
-						ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-						ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+						ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+						ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
 						ch_Teki1_1_Hou_R_V1_Val0_0_0_dx(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Hou_R_V1_Val0_0_0_dy(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 0

@@ -202,12 +202,12 @@ Partial Public Class Form1
     Sub InitTeki1_1_C_V2_Val0_0_0()
         For i = 0 To 64
             For j = 0 To 39
-                ' Every slot gets the same start x, B270 + 2550. For example, B270 = 100 gives
+                ' Every slot gets the same start x, FieldWidth + 2550. For example, FieldWidth = 100 gives
                 ' 2650.
-                ch_Teki1_1_C_V2_Val0_0_0_x(i, j) = B270 + 2550
+                ch_Teki1_1_C_V2_Val0_0_0_x(i, j) = FieldWidth + 2550
                 ' Option Strict On makes / on Integers return a Double, so an odd difference keeps
-                ' its half. For example, B480 = 101 gives 45.5, not 45.
-                ch_Teki1_1_C_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ' its half. For example, FieldHeight = 101 gives 45.5, not 45.
+                ch_Teki1_1_C_V2_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
                 ch_Teki1_1_C_V2_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_C_V2_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_C_V2_Val0_0_0_dr(i, j) = 0

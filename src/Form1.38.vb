@@ -547,13 +547,13 @@ Partial Public Class Form1
                     ' The bounds include their edge values. The margins are 130 beyond each x
                     ' limit, both shifted by WG, and 60 above and below the y range. The test runs
                     ' after the move, so an enemy is removed on the same frame it crosses a bound.
-                    If (ch_Teki1_1_C_V2_Val0_0_0_x(k0, k1) <= -130 + WG Or ch_Teki1_1_C_V2_Val0_0_0_x(k0, k1) >= B270 + WG + 130 Or
-                        ch_Teki1_1_C_V2_Val0_0_0_y(k0, k1) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(k0, k1) >= B480 + 60) Then
+                    If (ch_Teki1_1_C_V2_Val0_0_0_x(k0, k1) <= -130 + WG Or ch_Teki1_1_C_V2_Val0_0_0_x(k0, k1) >= FieldWidth + WG + 130 Or
+                        ch_Teki1_1_C_V2_Val0_0_0_y(k0, k1) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(k0, k1) >= FieldHeight + 60) Then
                         'キャラを消した場合
-                        ch_Teki1_1_C_V2_Val0_0_0_x(k0, k1) = B270 + 2550
-                        ' VB's / is floating-point division, so an odd B480 yields a half value
+                        ch_Teki1_1_C_V2_Val0_0_0_x(k0, k1) = FieldWidth + 2550
+                        ' VB's / is floating-point division, so an odd FieldHeight yields a half value
                         ' before it is stored.
-                        ch_Teki1_1_C_V2_Val0_0_0_y(k0, k1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val0_0_0_y(k0, k1) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V2_Val0_0_0_dx(k0, k1) = 0
                         ch_Teki1_1_C_V2_Val0_0_0_dy(k0, k1) = 0
                         ' Zeroing both speeds and clearing active stops all further updates from

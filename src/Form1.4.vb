@@ -173,27 +173,27 @@ Partial Public Class Form1
             If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_Active = 2 Then
 
                 If m_GameTime >= 1 And m_GameTime <= 180 Then
-                    ' CInt rounds halves to even, so when B270 - 50 is odd the centre lands on the
-                    ' even neighbour: B270 = 271 and WG = 100 give 110.5 + 100, stored as 210.
-                    ch_Jiki1_1_Px = CInt((B270 - 50) / 2 + WG)
-                    ch_Jiki1_1_Py = B480 - 540
+                    ' CInt rounds halves to even, so when FieldWidth - 50 is odd the centre lands on the
+                    ' even neighbour: FieldWidth = 271 and WG = 100 give 110.5 + 100, stored as 210.
+                    ch_Jiki1_1_Px = CInt((FieldWidth - 50) / 2 + WG)
+                    ch_Jiki1_1_Py = FieldHeight - 540
                 End If
 
                 If m_GameTime >= 181 And m_GameTime <= 200 Then
-                    ch_Jiki1_1_Px = CInt((B270 - 50) / 2 + WG)
+                    ch_Jiki1_1_Px = CInt((FieldWidth - 50) / 2 + WG)
                     ' The step grows by 5 each frame (0, 5, ... 95), so frames 181 to 200 lift the
-                    ' ship 950 pixels in total from B480 - 540.
+                    ' ship 950 pixels in total from FieldHeight - 540.
                     ch_Jiki1_1_Py -= 5 * (m_GameTime - 181)
                 End If
 
                 If m_GameTime >= 201 And m_GameTime <= 220 Then
-                    ch_Jiki1_1_Px = CInt((B270 - 50) / 2 + WG)
-                    ' Frames 201 to 220 hold the ship 340 pixels below the B480 - 60 floor used
+                    ch_Jiki1_1_Px = CInt((FieldWidth - 50) / 2 + WG)
+                    ' Frames 201 to 220 hold the ship 340 pixels below the FieldHeight - 60 floor used
                     ' from frame 291, so the entry at 221 starts from off the bottom.
-                    ch_Jiki1_1_Py = B480 + 280
+                    ch_Jiki1_1_Py = FieldHeight + 280
                 End If
 
-                ' Seventy frames at Dy = -6 raise the ship 420 pixels, from B480 + 280 to B480 -
+                ' Seventy frames at Dy = -6 raise the ship 420 pixels, from FieldHeight + 280 to FieldHeight -
                 ' 140. Stage 0 sets no Dy here, so it keeps whatever value Dy already had.
                 If m_GameTime >= 221 And m_GameTime <= 290 Then
                     ch_Jiki1_1_Dx = 0
@@ -281,12 +281,12 @@ Partial Public Class Form1
 
 
                 ' The 50 subtracted matches the intro centring, keeping Px between WG and WG +
-                ' B270 - 50.
+                ' FieldWidth - 50.
                 If ch_Jiki1_1_Px <= WG Then
                     ch_Jiki1_1_Px = WG
                 End If
-                If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                    ch_Jiki1_1_Px = WG + B270 - 50
+                If ch_Jiki1_1_Px >= WG + FieldWidth - 50 Then
+                    ch_Jiki1_1_Px = WG + FieldWidth - 50
                 End If
 
 
@@ -298,15 +298,15 @@ Partial Public Class Form1
                     End If
                 End If
                 ' Only reached for frames 221 to 290 because of the outer test; it bounds the
-                ' entry while the tighter B480 - 60 floor is not yet active.
+                ' entry while the tighter FieldHeight - 60 floor is not yet active.
                 If m_GameTime >= 0 And m_GameTime <= 290 Then
-                    If ch_Jiki1_1_Py >= B480 + 320 Then
-                        ch_Jiki1_1_Py = B480 + 320
+                    If ch_Jiki1_1_Py >= FieldHeight + 320 Then
+                        ch_Jiki1_1_Py = FieldHeight + 320
                     End If
                 End If
                 If m_GameTime >= 291 Then
-                    If ch_Jiki1_1_Py >= B480 - 60 Then
-                        ch_Jiki1_1_Py = B480 - 60
+                    If ch_Jiki1_1_Py >= FieldHeight - 60 Then
+                        ch_Jiki1_1_Py = FieldHeight - 60
                     End If
                 End If
             End If

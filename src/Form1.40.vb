@@ -8,11 +8,11 @@ Partial Public Class Form1
         ' already be allocated at least that large, or this throws.
         For Ti As Integer = 0 To 64
             For Si As Integer = 0 To 39
-                ' This is Integer addition and throws OverflowException if B270 exceeds
+                ' This is Integer addition and throws OverflowException if FieldWidth exceeds
                 ' Integer.MaxValue - 2550.
-                ch_Teki1_1_C_V2_Val1_0_0_x(Ti, Si) = B270 + 2550
-                ' The / operator returns a Double, so the half is kept: a B480 of 481 gives 235.5.
-                ch_Teki1_1_C_V2_Val1_0_0_y(Ti, Si) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val1_0_0_x(Ti, Si) = FieldWidth + 2550
+                ' The / operator returns a Double, so the half is kept: a FieldHeight of 481 gives 235.5.
+                ch_Teki1_1_C_V2_Val1_0_0_y(Ti, Si) = (FieldHeight - 10) / 2
                 ch_Teki1_1_C_V2_Val1_0_0_dx(Ti, Si) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dy(Ti, Si) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dr(Ti, Si) = 0

@@ -235,16 +235,16 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val1_0_0_x(i, j) += ch_Teki1_1_C_V2_Val1_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_C_V2_Val1_0_0_dr(i, j))
                     ch_Teki1_1_C_V2_Val1_0_0_y(i, j) += ch_Teki1_1_C_V2_Val1_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_C_V2_Val1_0_0_dr(i, j))
                     '掩体の動きの範囲外に来た場合
-                    If ch_Teki1_1_C_V2_Val1_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_C_V2_Val1_0_0_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_C_V2_Val1_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val1_0_0_y(i, j) >= B480 + 60 Then
-                        ' Parking sets x to B270 + 2550, past the right bound B270 + WG + 130 as
+                    If ch_Teki1_1_C_V2_Val1_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_C_V2_Val1_0_0_x(i, j) >= FieldWidth + WG + 130 Or ch_Teki1_1_C_V2_Val1_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val1_0_0_y(i, j) >= FieldHeight + 60 Then
+                        ' Parking sets x to FieldWidth + 2550, past the right bound FieldWidth + WG + 130 as
                         ' long as WG stays under 2420, and clears active so the object is skipped
                         ' from the next frame on. Parking leaves dr and drt as they are, so a
                         ' reused object keeps its old heading and turning counter unless they are
                         ' set elsewhere.
-                        ch_Teki1_1_C_V2_Val1_0_0_x(i, j) = B270 + 2550
-                        ' / is floating division, so an odd B480 gives a half-pixel y. With B480 =
+                        ch_Teki1_1_C_V2_Val1_0_0_x(i, j) = FieldWidth + 2550
+                        ' / is floating division, so an odd FieldHeight gives a half-pixel y. With FieldHeight =
                         ' 480, y is parked at 235.
-                        ch_Teki1_1_C_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val1_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V2_Val1_0_0_dx(i, j) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_dy(i, j) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 0

@@ -479,12 +479,12 @@ Partial Public Class Form1
 
             For a As Integer = 0 To 39
 
-                ' Every reset sprite starts at the same x, 2550 past B270. B270 is an Integer, so
+                ' Every reset sprite starts at the same x, 2550 past FieldWidth. FieldWidth is an Integer, so
                 ' the sum is formed in Integer before it is stored as Double.
-                ch_Teki1_1_C_V2_Val2_0_0_x(b, a) = B270 + 2550
-                ' The / operator is floating division, so an odd result keeps its half: B480 = 480
-                ' gives 235.0 and B480 = 481 gives 235.5.
-                ch_Teki1_1_C_V2_Val2_0_0_y(b, a) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val2_0_0_x(b, a) = FieldWidth + 2550
+                ' The / operator is floating division, so an odd result keeps its half: FieldHeight = 480
+                ' gives 235.0 and FieldHeight = 481 gives 235.5.
+                ch_Teki1_1_C_V2_Val2_0_0_y(b, a) = (FieldHeight - 10) / 2
                 ch_Teki1_1_C_V2_Val2_0_0_dx(b, a) = 0
                 ch_Teki1_1_C_V2_Val2_0_0_dy(b, a) = 0
                 ch_Teki1_1_C_V2_Val2_0_0_dr(b, a) = 0

@@ -271,19 +271,19 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val2_0_0_x(lc01, lc02) += ch_Teki1_1_C_V2_Val2_0_0_dx(lc01, lc02) * Math.Cos(ch_Teki1_1_C_V2_Val2_0_0_dr(lc01, lc02))
                     ch_Teki1_1_C_V2_Val2_0_0_y(lc01, lc02) += ch_Teki1_1_C_V2_Val2_0_0_dy(lc01, lc02) * Math.Sin(ch_Teki1_1_C_V2_Val2_0_0_dr(lc01, lc02))
                     ' A bullet may go 630 units past either side of the WG-shifted width, and 60
-                    ' units past the top or bottom, before it is retired. With WG = 0 and B270 =
+                    ' units past the top or bottom, before it is retired. With WG = 0 and FieldWidth =
                     ' 400, x must stay above -630 and below 1030.
                     If ch_Teki1_1_C_V2_Val2_0_0_x(lc01, lc02) <= -630 + WG _
-                    Or ch_Teki1_1_C_V2_Val2_0_0_x(lc01, lc02) >= B270 + WG + 630 _
+                    Or ch_Teki1_1_C_V2_Val2_0_0_x(lc01, lc02) >= FieldWidth + WG + 630 _
                     Or ch_Teki1_1_C_V2_Val2_0_0_y(lc01, lc02) <= -60 _
-                    Or ch_Teki1_1_C_V2_Val2_0_0_y(lc01, lc02) >= B480 + 60 Then
-                        ' A retired bullet is parked 2550 units to the right of B270 with zero
+                    Or ch_Teki1_1_C_V2_Val2_0_0_y(lc01, lc02) >= FieldHeight + 60 Then
+                        ' A retired bullet is parked 2550 units to the right of FieldWidth with zero
                         ' speed. The hit test below still runs for it in this same frame, at the
                         ' parked position.
-                        ch_Teki1_1_C_V2_Val2_0_0_x(lc01, lc02) = B270 + 2550
-                        ' / is floating division here, so an odd B480 gives a half unit; for
-                        ' example, B480 = 481 parks y at 235.5.
-                        ch_Teki1_1_C_V2_Val2_0_0_y(lc01, lc02) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val2_0_0_x(lc01, lc02) = FieldWidth + 2550
+                        ' / is floating division here, so an odd FieldHeight gives a half unit; for
+                        ' example, FieldHeight = 481 parks y at 235.5.
+                        ch_Teki1_1_C_V2_Val2_0_0_y(lc01, lc02) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V2_Val2_0_0_dx(lc01, lc02) = 0
                         ch_Teki1_1_C_V2_Val2_0_0_dy(lc01, lc02) = 0
                         ch_Teki1_1_C_V2_Val2_0_0_active(lc01, lc02) = 0

@@ -217,11 +217,11 @@ Partial Public Class Form1
 		Dim j, k As Integer
 		For j = 0 To 64
 			For k = 0 To 39
-				' Every instance starts at the same x. For example, B270 = 0 gives 2550.
-				ch_Teki1_1_C_V2_Val3_0_0_x(j, k) = B270 + 2550
-				' VB "/" gives a Double, so an odd difference keeps its half. For example, B480 =
+				' Every instance starts at the same x. For example, FieldWidth = 0 gives 2550.
+				ch_Teki1_1_C_V2_Val3_0_0_x(j, k) = FieldWidth + 2550
+				' VB "/" gives a Double, so an odd difference keeps its half. For example, FieldHeight =
 				' 480 gives 235, and 481 gives 235.5.
-				ch_Teki1_1_C_V2_Val3_0_0_y(j, k) = (B480 - 10) / 2
+				ch_Teki1_1_C_V2_Val3_0_0_y(j, k) = (FieldHeight - 10) / 2
 				ch_Teki1_1_C_V2_Val3_0_0_dx(j, k) = 0
 				ch_Teki1_1_C_V2_Val3_0_0_dy(j, k) = 0
 				ch_Teki1_1_C_V2_Val3_0_0_dr(j, k) = 0

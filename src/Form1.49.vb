@@ -152,13 +152,13 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val3_0_0_y(i, j) += ch_Teki1_1_C_V2_Val3_0_0_dy(i, j) * Sin(ch_Teki1_1_C_V2_Val3_0_0_dr(i, j))
                     ' A bullet may travel 630 past either x edge, shifted by WG, and 60 past
                     ' either y edge before it is dropped.
-                    If ch_Teki1_1_C_V2_Val3_0_0_x(i, j) <= -630 + WG Or ch_Teki1_1_C_V2_Val3_0_0_x(i, j) >= B270 + WG + 630 _
-                     Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) >= B480 + 60 Then
-                        ' A dropped bullet is parked at x = B270 + 2550 at mid-height. For
-                        ' example, y = 235 when B480 is 480. Its speed is set to zero, and it is
+                    If ch_Teki1_1_C_V2_Val3_0_0_x(i, j) <= -630 + WG Or ch_Teki1_1_C_V2_Val3_0_0_x(i, j) >= FieldWidth + WG + 630 _
+                     Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) >= FieldHeight + 60 Then
+                        ' A dropped bullet is parked at x = FieldWidth + 2550 at mid-height. For
+                        ' example, y = 235 when FieldHeight is 480. Its speed is set to zero, and it is
                         ' skipped while active is 0.
-                        ch_Teki1_1_C_V2_Val3_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_C_V2_Val3_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val3_0_0_x(i, j) = FieldWidth + 2550
+                        ch_Teki1_1_C_V2_Val3_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V2_Val3_0_0_dx(i, j) = 0
                         ch_Teki1_1_C_V2_Val3_0_0_dy(i, j) = 0
                         ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 0

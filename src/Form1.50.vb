@@ -227,10 +227,10 @@ Partial Public Class Form1
 		For k = 0 To 64
 			For i = 0 To 39
 				
-				' Parked slots sit at a fixed point 2550 past B270. "/" is floating division, so
-				' an odd B480 - 10 leaves a half pixel in y.
-				ch_Teki1_1_C_V2_Val4_0_0_x(k, i) = B270 + 2550
-				ch_Teki1_1_C_V2_Val4_0_0_y(k, i) = (B480 - 10) / 2
+				' Parked slots sit at a fixed point 2550 past FieldWidth. "/" is floating division, so
+				' an odd FieldHeight - 10 leaves a half pixel in y.
+				ch_Teki1_1_C_V2_Val4_0_0_x(k, i) = FieldWidth + 2550
+				ch_Teki1_1_C_V2_Val4_0_0_y(k, i) = (FieldHeight - 10) / 2
 				ch_Teki1_1_C_V2_Val4_0_0_dx(k, i) = 0
 				ch_Teki1_1_C_V2_Val4_0_0_dy(k, i) = 0
 				ch_Teki1_1_C_V2_Val4_0_0_dr(k, i) = 0

@@ -107,13 +107,13 @@ Partial Public Class Form1
                     ' The horizontal margin is 630 and the vertical margin only 60, so shots can
                     ' loop far off to the sides and still come back.
                     If ch_Teki1_1_C_V2_Val4_0_0_x(tw1, tw2) <= -630 + WG Or
-                    ch_Teki1_1_C_V2_Val4_0_0_x(tw1, tw2) >= B270 + WG + 630 Or
+                    ch_Teki1_1_C_V2_Val4_0_0_x(tw1, tw2) >= FieldWidth + WG + 630 Or
                     ch_Teki1_1_C_V2_Val4_0_0_y(tw1, tw2) <= -60 Or
-                    ch_Teki1_1_C_V2_Val4_0_0_y(tw1, tw2) >= B480 + 60 Then
+                    ch_Teki1_1_C_V2_Val4_0_0_y(tw1, tw2) >= FieldHeight + 60 Then
                         ' A shot leaving the area is parked far to the right at half height with
                         ' zero speed and marked inactive, the same state Init gives every slot.
-                        ch_Teki1_1_C_V2_Val4_0_0_x(tw1, tw2) = B270 + 2550
-                        ch_Teki1_1_C_V2_Val4_0_0_y(tw1, tw2) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val4_0_0_x(tw1, tw2) = FieldWidth + 2550
+                        ch_Teki1_1_C_V2_Val4_0_0_y(tw1, tw2) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V2_Val4_0_0_dx(tw1, tw2) = 0
                         ch_Teki1_1_C_V2_Val4_0_0_dy(tw1, tw2) = 0
                         ch_Teki1_1_C_V2_Val4_0_0_active(tw1, tw2) = 0
@@ -274,8 +274,8 @@ Partial Public Class Form1
 
         For tw1 = 0 To 64
             For tw2 = 0 To ch_Teki1_1_C_V4_Val0_0_0_MAX
-                ch_Teki1_1_C_V4_Val0_0_0_x(tw1, tw2) = B270 + 2550
-                ch_Teki1_1_C_V4_Val0_0_0_y(tw1, tw2) = (B480 - 10) / 2
+                ch_Teki1_1_C_V4_Val0_0_0_x(tw1, tw2) = FieldWidth + 2550
+                ch_Teki1_1_C_V4_Val0_0_0_y(tw1, tw2) = (FieldHeight - 10) / 2
                 ch_Teki1_1_C_V4_Val0_0_0_dx(tw1, tw2) = 0
                 ch_Teki1_1_C_V4_Val0_0_0_dy(tw1, tw2) = 0
                 ch_Teki1_1_C_V4_Val0_0_0_dr(tw1, tw2) = 0

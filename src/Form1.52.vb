@@ -17,14 +17,14 @@ Partial Public Class Form1
 
                     '画面外消滅
                     If ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) <= -130 + WG Or
-                        ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG + 130 Or
+                        ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) >= FieldWidth + WG + 130 Or
                         ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or
-                        ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                        ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) >= FieldHeight + 60 Then
 
                         ' Parking spot for unused slots, far right of the play area and at
-                        ' mid-height, e.g. B480 = 480 gives y = 235.
-                        ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' mid-height, e.g. FieldHeight = 480 gives y = 235.
+                        ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+                        ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V4_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_C_V4_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_C_V4_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -93,13 +93,13 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Parks every slot off-screen and inactive and zeroes the per-enemy counters; the park
-    ''' position comes from B270 and B480, so those must be set and the arrays allocated first.
+    ''' position comes from FieldWidth and FieldHeight, so those must be set and the arrays allocated first.
     ''' </summary>
     Public Sub InitTeki1_1_C_V5_Val0_0_0()
         For Kazu0 = 0 To 64
             For Kazu1 = 0 To ch_Teki1_1_C_V5_Val0_0_0_MAX
-                ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+                ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
                 ch_Teki1_1_C_V5_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_C_V5_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = 0
@@ -193,12 +193,12 @@ Partial Public Class Form1
 
                     '画面外消滅
                     If ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) <= -130 + WG Or
-                        ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG + 130 Or
+                        ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) >= FieldWidth + WG + 130 Or
                         ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or
-                        ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                        ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) >= FieldHeight + 60 Then
 
-                        ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+                        ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
                         ch_Teki1_1_C_V5_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_C_V5_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_C_V5_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -244,8 +244,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_CLR_V6_Val0_0_0()
         For Kazu0 = 0 To 64
             For Kazu1 = 0 To ch_Teki1_1_CLR_V6_Val0_0_0_MAX
-                ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = FieldWidth + 2550
+                ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = (FieldHeight - 10) / 2
                 ch_Teki1_1_CLR_V6_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_CLR_V6_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 0

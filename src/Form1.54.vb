@@ -159,12 +159,12 @@ Partial Public Class Form1
 
                     ' A shot is retired 130 px past either side of the horizontal span and 60 px
                     ' past the top or bottom. All four tests are inclusive.
-                    If ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) <= -130 + WG Or ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) >= B270 + WG + 130 Or ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) <= -60 Or ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) >= B480 + 60 Then
+                    If ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) <= -130 + WG Or ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) >= FieldWidth + WG + 130 Or ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) <= -60 Or ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) >= FieldHeight + 60 Then
                         ' This is the same parking spot InitTeki1_1_CLR_V10_Val0_0_0 uses. A
                         ' parked shot has zero speed and active 0, so Move and Draw skip it from
                         ' the next frame on.
-                        ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) = B270 + 2550
-                        ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                        ch_Teki1_1_CLR_V6_Val0_0_0_x(j, i) = FieldWidth + 2550
+                        ch_Teki1_1_CLR_V6_Val0_0_0_y(j, i) = (FieldHeight - 10) / 2
                         ch_Teki1_1_CLR_V6_Val0_0_0_dx(j, i) = 0
                         ch_Teki1_1_CLR_V6_Val0_0_0_dy(j, i) = 0
                         ch_Teki1_1_CLR_V6_Val0_0_0_active(j, i) = 0
@@ -346,8 +346,8 @@ Partial Public Class Form1
             For i = 0 To ch_Teki1_1_CLR_V10_Val0_0_0_MAX
                 ' This matches the spot where MoveTeki1_1_CLR_V6_Val0_0_0 parks retired shots. The
                 ' y value keeps its fraction because / is floating division.
-                ch_Teki1_1_CLR_V10_Val0_0_0_x(j, i) = B270 + 2550
-                ch_Teki1_1_CLR_V10_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_CLR_V10_Val0_0_0_x(j, i) = FieldWidth + 2550
+                ch_Teki1_1_CLR_V10_Val0_0_0_y(j, i) = (FieldHeight - 10) / 2
                 ch_Teki1_1_CLR_V10_Val0_0_0_dx(j, i) = 0
                 ch_Teki1_1_CLR_V10_Val0_0_0_dy(j, i) = 0
                 ch_Teki1_1_CLR_V10_Val0_0_0_dr(j, i) = 0

@@ -351,15 +351,15 @@ Partial Public Class Form1
 					ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) = ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) + ch_Teki1_1_CLR_V10_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j))
 					
 					'初期化
-					If ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) <= -60 + WG Or ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) >= B270 + WG + 60 Or ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) >= B480 + 60 Then
+					If ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) <= -60 + WG Or ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) >= FieldWidth + WG + 60 Or ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) >= FieldHeight + 60 Then
 						' A bullet is retired once it is 60 px beyond any edge of the field, where
-						' the left edge is WG, the right edge is B270 + WG and the bottom is B480.
-						' It is parked far to the right at x = B270 + 2550 with zero speed and
+						' the left edge is WG, the right edge is FieldWidth + WG and the bottom is FieldHeight.
+						' It is parked far to the right at x = FieldWidth + 2550 with zero speed and
 						' flag 0, so this routine no longer moves it.
-						ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) = B270 + 2550
-						' This puts the parked bullet at the vertical middle. For example, B480 =
+						ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) = FieldWidth + 2550
+						' This puts the parked bullet at the vertical middle. For example, FieldHeight =
 						' 480 gives (480 - 10) / 2 = 235.
-						ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) = (B480 - (10)) / 2
+						ch_Teki1_1_CLR_V10_Val0_0_0_y(i, j) = (FieldHeight - (10)) / 2
 						ch_Teki1_1_CLR_V10_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_CLR_V10_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_CLR_V10_Val0_0_0_active(i, j) = 0

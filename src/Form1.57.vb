@@ -142,8 +142,8 @@ Partial Public Class Form1
 			For j = 0 To ch_Teki1_1_CLR_V14_Val0_0_0_MAX
 				' Every slot starts inactive, with its step, heading and bonbon fields at 0, and
 				' each enemy's pattern counter restarts from 0.
-				ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) = B270 + 2550
-				ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) = FieldWidth + 2550
+				ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
 				ch_Teki1_1_CLR_V14_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_CLR_V14_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = 0

@@ -696,12 +696,12 @@ Partial Public Class Form1
                     ' travel in a straight line.
                     ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) += ch_Teki1_1_CLR_V14_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j))
                     '画面外に出たら消す
-                    If ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) <= -60 + WG Or ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) >= B270 + WG + 60 Or ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ' The cull test above allows a 60-unit margin: x from WG - 60 to B270 + WG
-                        ' + 60 and y from -60 to B480 + 60, ends excluded. The slot is then parked
-                        ' far to the right, at B270 + 2550, with y at (B480 - 10) / 2.
-                        ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) <= -60 + WG Or ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) >= FieldWidth + WG + 60 Or ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) >= FieldHeight + 60 Then
+                        ' The cull test above allows a 60-unit margin: x from WG - 60 to FieldWidth + WG
+                        ' + 60 and y from -60 to FieldHeight + 60, ends excluded. The slot is then parked
+                        ' far to the right, at FieldWidth + 2550, with y at (FieldHeight - 10) / 2.
+                        ch_Teki1_1_CLR_V14_Val0_0_0_x(i, j) = FieldWidth + 2550
+                        ch_Teki1_1_CLR_V14_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ' Zeroing dx and dy keeps the parked slot from moving. drt and dr are left
                         ' as they are here.
                         ch_Teki1_1_CLR_V14_Val0_0_0_dx(i, j) = 0

@@ -143,10 +143,10 @@ Partial Public Class Form1
         Do
             b = 0
             Do
-                ' Each slot starts at B270 + 2550 across. "/" is floating division, so y keeps a
-                ' half: B480 = 481 gives 240.5.
-                ch_Teki1_1_YW_V2_Val0_0_0_x(a, b) = B270 + 2550
-                ch_Teki1_1_YW_V2_Val0_0_0_y(a, b) = (B480 - 10) / 2
+                ' Each slot starts at FieldWidth + 2550 across. "/" is floating division, so y keeps a
+                ' half: FieldHeight = 481 gives 240.5.
+                ch_Teki1_1_YW_V2_Val0_0_0_x(a, b) = FieldWidth + 2550
+                ch_Teki1_1_YW_V2_Val0_0_0_y(a, b) = (FieldHeight - 10) / 2
                 ch_Teki1_1_YW_V2_Val0_0_0_dx(a, b) = 0
                 ch_Teki1_1_YW_V2_Val0_0_0_dy(a, b) = 0
                 ch_Teki1_1_YW_V2_Val0_0_0_dr(a, b) = 0

@@ -99,13 +99,13 @@ Partial Public Class Form1
                     ' Removal margins are 330 beyond each x edge, with WG added to both, and 60
                     ' above and below in y.
                     If ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) <= -330 + WG Or _
-                        ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) >= B270 + WG + 330 Or _
+                        ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) >= FieldWidth + WG + 330 Or _
                         ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) <= -60 Or _
-                        ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) >= B480 + 60 Then
+                        ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) >= FieldHeight + 60 Then
                         ' Parks the slot in the same standby state the init routine uses. dr and
                         ' drt are not cleared here.
-                        ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) = B270 + 2550 '画面の外で消える
-                        ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) = FieldWidth + 2550 '画面の外で消える
+                        ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_YW_V2_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_YW_V2_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_YW_V2_Val0_0_0_active(i, j) = 0
@@ -323,8 +323,8 @@ Partial Public Class Form1
         For i = 0 To 64
             For j = 0 To 39
                 '================ 1_1_YW_V2 ==============
-                ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) = B270 + 2550 '画面の外でスタンバイ
-                ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) = FieldWidth + 2550 '画面の外でスタンバイ
+                ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) = (FieldHeight - 10) / 2
                 ch_Teki1_1_YW_V2_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_YW_V2_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_YW_V2_Val1_0_0_dr(i, j) = 0
@@ -474,11 +474,11 @@ Partial Public Class Form1
                     ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) += ch_Teki1_1_YW_V2_Val1_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_YW_V2_Val1_0_0_dr(i, j))
                     ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) += ch_Teki1_1_YW_V2_Val1_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_YW_V2_Val1_0_0_dr(i, j))
                     If ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) <= -330 + WG Or _
-                        ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) >= B270 + WG + 330 Or _
+                        ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) >= FieldWidth + WG + 330 Or _
                         ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) <= -60 Or _
-                        ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) = B270 + 2550 '画面の外で消える
-                        ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) >= FieldHeight + 60 Then
+                        ch_Teki1_1_YW_V2_Val1_0_0_x(i, j) = FieldWidth + 2550 '画面の外で消える
+                        ch_Teki1_1_YW_V2_Val1_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_YW_V2_Val1_0_0_dx(i, j) = 0
                         ch_Teki1_1_YW_V2_Val1_0_0_dy(i, j) = 0
                         ch_Teki1_1_YW_V2_Val1_0_0_active(i, j) = 0

@@ -47,9 +47,9 @@ Partial Public Class Form1
 
         For j = 0 To 64 Step 1
             For i = 0 To 35 Step 1
-                ch_Teki1_1_V36_Val0_0_0_x(j, i) = B270 + 2550
-                ' Uses floating-point division, so B480 = 480 gives 235.
-                ch_Teki1_1_V36_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_0_x(j, i) = FieldWidth + 2550
+                ' Uses floating-point division, so FieldHeight = 480 gives 235.
+                ch_Teki1_1_V36_Val0_0_0_y(j, i) = (FieldHeight - 10) / 2
                 ch_Teki1_1_V36_Val0_0_0_dx(j, i) = 0
                 ch_Teki1_1_V36_Val0_0_0_dy(j, i) = 0
                 ch_Teki1_1_V36_Val0_0_0_dr(j, i) = 0

@@ -104,13 +104,13 @@ Partial Public Class Form1
                     ' The culling bounds extend 60 pixels past the play area on each side. The
                     ' horizontal bounds are shifted by WG.
                     If V36_x(ix, ie1) <= -60 + WG Or
-                        V36_x(ix, ie1) >= B270 + WG + 60 Or
+                        V36_x(ix, ie1) >= FieldWidth + WG + 60 Or
                         V36_y(ix, ie1) <= -60 Or
-                        V36_y(ix, ie1) >= B480 + 60 Then
+                        V36_y(ix, ie1) >= FieldHeight + 60 Then
                         ' A culled bullet is parked far to the right and centred vertically. It is
                         ' then stopped and marked inactive until it is fired again.
-                        V36_x(ix, ie1) = B270 + 2550
-                        V36_y(ix, ie1) = (B480 - 10) / 2
+                        V36_x(ix, ie1) = FieldWidth + 2550
+                        V36_y(ix, ie1) = (FieldHeight - 10) / 2
                         V36_dx(ix, ie1) = 0
                         V36_dy(ix, ie1) = 0
                         V36_active(ix, ie1) = 0
@@ -141,8 +141,8 @@ Partial Public Class Form1
 
         For ix1 As Integer = 0 To 64
             For ie1 As Integer = 0 To 35
-                ch_Teki1_1_V36_Val0_0_1_x(ix1, ie1) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_1_y(ix1, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_1_x(ix1, ie1) = FieldWidth + 2550
+                ch_Teki1_1_V36_Val0_0_1_y(ix1, ie1) = (FieldHeight - 10) / 2
                 ch_Teki1_1_V36_Val0_0_1_dx(ix1, ie1) = 0
                 ch_Teki1_1_V36_Val0_0_1_dy(ix1, ie1) = 0
                 ch_Teki1_1_V36_Val0_0_1_dr(ix1, ie1) = 0

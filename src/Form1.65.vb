@@ -296,9 +296,9 @@ Partial Public Class Form1
             For j = 0 To 39
                 ' Every slot starts at the same point, so until each one is moved they all overlap
                 ' there.
-                ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) = B270 + 2550
-                ' Every slot gets the same y: half of (B480 - 10).
-                ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) = FieldWidth + 2550
+                ' Every slot gets the same y: half of (FieldHeight - 10).
+                ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) = (FieldHeight - 10) / 2
                 ' Velocity, rotation and the counters are all zeroed, so no motion or timing
                 ' carries over from an earlier appearance.
                 ch_Teki1_1_BW_V2_Val0_0_0_dx(i, j) = 0

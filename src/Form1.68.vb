@@ -403,14 +403,14 @@ Partial Public Class Form1
                     ' horizontal limits (both shifted by WG) and 60 beyond the vertical ones. This
                     ' lets curving shots leave and re-enter view without being removed.
                     If ch_Teki1_1_BW_V2_Val0_0_0_x(p, n) <= -330 + WG _
-                    Or ch_Teki1_1_BW_V2_Val0_0_0_x(p, n) >= (B270 + WG + 330) _
+                    Or ch_Teki1_1_BW_V2_Val0_0_0_x(p, n) >= (FieldWidth + WG + 330) _
                     Or ch_Teki1_1_BW_V2_Val0_0_0_y(p, n) <= -60 _
-                    Or ch_Teki1_1_BW_V2_Val0_0_0_y(p, n) >= (B480 + 60) Then
+                    Or ch_Teki1_1_BW_V2_Val0_0_0_y(p, n) >= (FieldHeight + 60) Then
                         ' The shot is parked at a fixed position. active is not checked again
                         ' below, so the hit test on this frame still runs against the parked
                         ' coordinates.
-                        ch_Teki1_1_BW_V2_Val0_0_0_x(p, n) = (B270 + 2550)
-                        ch_Teki1_1_BW_V2_Val0_0_0_y(p, n) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val0_0_0_x(p, n) = (FieldWidth + 2550)
+                        ch_Teki1_1_BW_V2_Val0_0_0_y(p, n) = (FieldHeight - 10) / 2
                         ch_Teki1_1_BW_V2_Val0_0_0_dx(p, n) = 0
                         ch_Teki1_1_BW_V2_Val0_0_0_dy(p, n) = 0
                         ' Clearing active keeps this slot out of every step on later frames. drt

@@ -1742,10 +1742,10 @@ Partial Public Class Form1
                 ' down.
                 ch_Jiki1_1_Shot1_1_Py(p) += ch_Jiki1_1_Shot1_1_Dy(p) * Math.Sin(ch_Jiki1_1_Shot1_1_Dr(p))
                 ' The bounds test uses the position after this frame's move, and every comparison
-                ' is inclusive. A shot is dropped at X ≤ −300 + WG or X ≥ B270 + 300 + WG, or at Y
-                ' ≤ −100 or Y ≥ B480 + 300. The margin past B480 is 300, while the margin above 0
+                ' is inclusive. A shot is dropped at X ≤ −300 + WG or X ≥ FieldWidth + 300 + WG, or at Y
+                ' ≤ −100 or Y ≥ FieldHeight + 300. The margin past FieldHeight is 300, while the margin above 0
                 ' is only 100.
-                If ch_Jiki1_1_Shot1_1_Px(p) <= -300 + WG Or ch_Jiki1_1_Shot1_1_Px(p) >= B270 + 300 + WG Or ch_Jiki1_1_Shot1_1_Py(p) <= -100 Or ch_Jiki1_1_Shot1_1_Py(p) >= B480 + 300 Then
+                If ch_Jiki1_1_Shot1_1_Px(p) <= -300 + WG Or ch_Jiki1_1_Shot1_1_Px(p) >= FieldWidth + 300 + WG Or ch_Jiki1_1_Shot1_1_Py(p) <= -100 Or ch_Jiki1_1_Shot1_1_Py(p) >= FieldHeight + 300 Then
                     ' Besides being deactivated, the shot is parked at (−5550, −5550). The enemy
                     ' tests below still run in this same frame, using the parked position.
                     ch_Jiki1_1_Shot1_1_Px(p) = -5550

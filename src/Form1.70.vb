@@ -8,10 +8,10 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_BW_V2_Val1_0_0()
         For j As Integer = 0 To 64
             For i As Integer = 0 To 39
-                Me.ch_Teki1_1_BW_V2_Val1_0_0_x(j, i) = Me.B270 + 2550
-                ' "/" divides as Double, so an odd difference keeps its half; B480 = 480 gives
+                Me.ch_Teki1_1_BW_V2_Val1_0_0_x(j, i) = Me.FieldWidth + 2550
+                ' "/" divides as Double, so an odd difference keeps its half; FieldHeight = 480 gives
                 ' 235.
-                Me.ch_Teki1_1_BW_V2_Val1_0_0_y(j, i) = (Me.B480 - 10) / 2
+                Me.ch_Teki1_1_BW_V2_Val1_0_0_y(j, i) = (Me.FieldHeight - 10) / 2
                 Me.ch_Teki1_1_BW_V2_Val1_0_0_dx(j, i) = 0
                 Me.ch_Teki1_1_BW_V2_Val1_0_0_dy(j, i) = 0
                 Me.ch_Teki1_1_BW_V2_Val1_0_0_dr(j, i) = 0

@@ -270,12 +270,12 @@ Partial Public Class Form1
                     ' The margins are wider on x (330) than on y (60), so a bullet may travel well
                     ' past the side edges before it counts as gone. WG shifts both x limits
                     ' together.
-                    If ch_Teki1_1_BW_V2_Val1_0_0_x(w_i, w_j) <= -330 + WG Or ch_Teki1_1_BW_V2_Val1_0_0_x(w_i, w_j) >= B270 + WG + 330 Or ch_Teki1_1_BW_V2_Val1_0_0_y(w_i, w_j) <= -60 Or ch_Teki1_1_BW_V2_Val1_0_0_y(w_i, w_j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_V2_Val1_0_0_x(w_i, w_j) <= -330 + WG Or ch_Teki1_1_BW_V2_Val1_0_0_x(w_i, w_j) >= FieldWidth + WG + 330 Or ch_Teki1_1_BW_V2_Val1_0_0_y(w_i, w_j) <= -60 Or ch_Teki1_1_BW_V2_Val1_0_0_y(w_i, w_j) >= FieldHeight + 60 Then
                         ' A bullet that leaves is parked at a fixed point, its speed is set to
                         ' zero and it is marked inactive. The outer loop then skips it until
                         ' something sets active back to 1.
-                        ch_Teki1_1_BW_V2_Val1_0_0_x(w_i, w_j) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val1_0_0_y(w_i, w_j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val1_0_0_x(w_i, w_j) = FieldWidth + 2550
+                        ch_Teki1_1_BW_V2_Val1_0_0_y(w_i, w_j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_BW_V2_Val1_0_0_dx(w_i, w_j) = 0
                         ch_Teki1_1_BW_V2_Val1_0_0_dy(w_i, w_j) = 0
                         ch_Teki1_1_BW_V2_Val1_0_0_active(w_i, w_j) = 0

@@ -330,11 +330,11 @@ Partial Public Class Form1
 		'地上物を初期処理（通常）
 		For i As Integer = 0 To 64
 			For j As Integer = 0 To 39
-				' The start x is B270 plus 2550 (255 * 10).
-				ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) = B270 + 255 * 10
-				' The start y is half of B480 minus 10. In VB the / operator divides as floating
+				' The start x is FieldWidth plus 2550 (255 * 10).
+				ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) = FieldWidth + 255 * 10
+				' The start y is half of FieldHeight minus 10. In VB the / operator divides as floating
 				' point, and the result is then converted to the array's type.
-				ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) = (FieldHeight - 10) / 2
 				' The velocity, heading and counters all start at zero. A slot's movement is only
 				' meaningful once it has been set up again.
 				ch_Teki1_1_BW_V2_Val2_0_0_dx(i, j) = 0

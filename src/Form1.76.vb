@@ -166,16 +166,16 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) += ch_Teki1_1_BW_V2_Val2_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j))
                     ' Bounds sit 330 pixels beyond the sides (shifted by WG) and 60 pixels beyond
                     ' the top and bottom, so a bullet is fully off screen before it is dropped.
-                    If ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) <= -330 + WG Or ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) >= B270 + WG + 330 Or ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) <= -330 + WG Or ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) >= FieldWidth + WG + 330 Or ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) >= FieldHeight + 60 Then
                         ' Parked bullets sit far to the right with zero speed. For example, with
-                        ' B480 = 480 the y is 235, and "/" is floating division into a Double.
-                        ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) = (B480 - 10) / 2
+                        ' FieldHeight = 480 the y is 235, and "/" is floating division into a Double.
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) = FieldWidth + 2550
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) = (FieldHeight - 10) / 2
                         ch_Teki1_1_BW_V2_Val2_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_V2_Val2_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 0
                     End If
-                    ' This test still runs for a bullet parked in this same tick. Its x of B270 +
+                    ' This test still runs for a bullet parked in this same tick. Its x of FieldWidth +
                     ' 2550 only matches when the player's Px is near that value.
                     If ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) > 0 Then
                         ' The player is hit only when active or not already flagged. BonBon is set
@@ -317,8 +317,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_BW_V2_Val3_0_0()
         For i As Integer = 0 To 64
             For j As Integer = 0 To 39
-                ch_Teki1_1_BW_V2_Val3_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val3_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val3_0_0_x(i, j) = FieldWidth + 2550
+                ch_Teki1_1_BW_V2_Val3_0_0_y(i, j) = (FieldHeight - 10) / 2
                 ch_Teki1_1_BW_V2_Val3_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_V2_Val3_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_V2_Val3_0_0_dr(i, j) = 0

@@ -271,14 +271,14 @@ Partial Public Class Form1
 
                     '---------------------------------------------------------------------
 
-                    If Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) <= -330 + Me.WG Or Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) >= Me.B270 + Me.WG + 330 Or
-                       Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) <= -60 Or Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) >= Me.B480 + 60 Then
+                    If Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) <= -330 + Me.WG Or Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) >= Me.FieldWidth + Me.WG + 330 Or
+                       Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) <= -60 Or Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) >= Me.FieldHeight + 60 Then
 
-                        ' A removed bullet is parked at B270 + 2550 with zero speed and freed
+                        ' A removed bullet is parked at FieldWidth + 2550 with zero speed and freed
                         ' (active 0), so PutTeki can reuse the slot. The hit test below still runs
                         ' once on the parked position in this same pass.
-                        Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) = Me.B270 + 2550
-                        Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) = (Me.B480 - 10) / 2
+                        Me.ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) = Me.FieldWidth + 2550
+                        Me.ch_Teki1_1_BW_V2_Val3_0_0_y(Kazu0, Kazu1) = (Me.FieldHeight - 10) / 2
                         Me.ch_Teki1_1_BW_V2_Val3_0_0_dx(Kazu0, Kazu1) = 0
                         Me.ch_Teki1_1_BW_V2_Val3_0_0_dy(Kazu0, Kazu1) = 0
                         Me.ch_Teki1_1_BW_V2_Val3_0_0_active(Kazu0, Kazu1) = 0

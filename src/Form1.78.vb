@@ -18,19 +18,19 @@ Partial Public Class Form1
                 ' VB's And evaluates every operand, so Py(BC) is read even when m_GameTime is
                 ' outside the window. A too-short array therefore throws whatever the time is.
                 ' Both ends are inclusive, so times 200 and 3200 both fire. Enemies 0 to 3 are
-                ' tested on Py only. If B480 is 480, Py must lie between 100 and 380.
+                ' tested on Py only. If FieldHeight is 480, Py must lie between 100 and 380.
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_C_Val0_0_0(BC)
                 End If
             Next BC
 
             For BC = 8 To 34
                 ' WG is added to both ends of the Px band, so moving WG shifts the band without
-                ' changing its width of B270 - 190. If B270 is 270 and WG is 0, Px must lie
+                ' changing its width of FieldWidth - 190. If FieldWidth is 270 and WG is 0, Px must lie
                 ' between 80 and 160.
-                If m_GameTime >= 200 And m_GameTime <= 3200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 3200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_C_Val0_0_0(BC)
                 End If
             Next BC
@@ -38,8 +38,8 @@ Partial Public Class Form1
             For BC = 48 To 53
                 ' Enemies 48 to 53 keep firing until time 5200, which is 2000 later than enemies 8
                 ' to 34.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_C_Val0_0_0(BC)
                 End If
             Next BC
@@ -49,8 +49,8 @@ Partial Public Class Form1
             Call MoveTeki1_1_V18_108_En_C_Val0_0_0()
 
             For BC = 35 To 41
-                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     ' The L and R setters are always called as a pair under the same test, so one
                     ' side never fires without the other.
                     Call SetTeki1_1_V18_108_En_L_Val0_0_0(BC)
@@ -61,8 +61,8 @@ Partial Public Class Form1
             For BC = 42 To 47
                 ' Enemies 42 to 47 need Py of at least 280 before they fire, while 35 to 41 need
                 ' only 80.
-                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 280 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 280 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val0_0_0(BC)
                     Call SetTeki1_1_V18_108_En_R_Val0_0_0(BC)
                 End If
@@ -71,8 +71,8 @@ Partial Public Class Form1
             ' Enemy 56 has its own loop. Its window runs to 5200, and its Py threshold here is
             ' 200, not the 280 used in the Val1 step below.
             For BC = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 200 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 200 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val0_0_0(BC)
                     Call SetTeki1_1_V18_108_En_R_Val0_0_0(BC)
                 End If
@@ -84,24 +84,24 @@ Partial Public Class Form1
             ' Enemies 38 to 41 also fire the Val0 L/R pair above. When both tests hold, they fire
             ' both pairs in the same step.
             For BC = 38 To 41
-                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 80 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val1_0_0(BC)
                     Call SetTeki1_1_V18_108_En_R_Val1_0_0(BC)
                 End If
             Next BC
 
             For BC = 42 To 47
-                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 280 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 4200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 280 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val1_0_0(BC)
                     Call SetTeki1_1_V18_108_En_R_Val1_0_0(BC)
                 End If
             Next BC
 
             For BC = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 280 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 280 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val1_0_0(BC)
                     Call SetTeki1_1_V18_108_En_R_Val1_0_0(BC)
                 End If
@@ -114,7 +114,7 @@ Partial Public Class Form1
             ' single step, one Set call per pattern.
             For BC = 8 To 37
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V1_Val0_0_0(BC)
                 End If
             Next BC
@@ -122,7 +122,7 @@ Partial Public Class Form1
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V1_Val0_0_0(BC)
                 End If
             Next BC
@@ -133,7 +133,7 @@ Partial Public Class Form1
             ' At 60, this is the lowest Py threshold in the method.
             For BC = 38 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 60 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 60 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_Hou_L_V1_Val0_0_0(BC)
                     Call SetTeki1_1_Hou_R_V1_Val0_0_0(BC)
                 End If
@@ -146,14 +146,14 @@ Partial Public Class Form1
             ' both patterns together.
             For BC = 14 To 37
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val0_0_0(BC)
                 End If
             Next BC
 
             For BC = 42 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val0_0_0(BC)
                 End If
             Next BC
@@ -161,7 +161,7 @@ Partial Public Class Form1
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val0_0_0(BC)
                 End If
             Next BC
@@ -170,14 +170,14 @@ Partial Public Class Form1
 
             For BC = 22 To 27
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val1_0_0(BC)
                 End If
             Next BC
 
             For BC = 32 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val1_0_0(BC)
                 End If
             Next BC
@@ -185,7 +185,7 @@ Partial Public Class Form1
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val1_0_0(BC)
                 End If
             Next BC
@@ -194,7 +194,7 @@ Partial Public Class Form1
 
             For BC = 35 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val2_0_0(BC)
                 End If
             Next BC
@@ -202,7 +202,7 @@ Partial Public Class Form1
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val2_0_0(BC)
                 End If
             Next BC
@@ -210,14 +210,14 @@ Partial Public Class Form1
 
             For BC = 35 To 37
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val3_0_0(BC)
                 End If
             Next BC
 
             For BC = 45 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val3_0_0(BC)
                 End If
             Next BC
@@ -225,7 +225,7 @@ Partial Public Class Form1
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val3_0_0(BC)
                 End If
             Next BC
@@ -234,7 +234,7 @@ Partial Public Class Form1
 
             For BC = 35 To 37
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val4_0_0(BC)
                 End If
             Next BC
@@ -244,7 +244,7 @@ Partial Public Class Form1
             ' Enemies 4 to 7 fire only this pattern here, with no Px test.
             For BC = 4 To 7
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V4_Val0_0_0(BC)
                 End If
             Next BC
@@ -252,8 +252,8 @@ Partial Public Class Form1
             ' Unlike enemies 4 to 7, enemies 48 to 53 must also be inside the WG-shifted Px band,
             ' and they keep firing until 5200.
             For BC = 48 To 53
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= B270 - 110 + WG And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(BC) >= 80 + WG And ch_Teki1_1_Px(BC) <= FieldWidth - 110 + WG And _
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V4_Val0_0_0(BC)
                 End If
             Next BC
@@ -263,7 +263,7 @@ Partial Public Class Form1
             'CL B
             For BC = 28 To 34
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V6_Val0_0_0(BC)
                 End If
             Next BC
@@ -271,7 +271,7 @@ Partial Public Class Form1
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V6_Val0_0_0(BC)
                 End If
             Next BC
@@ -281,7 +281,7 @@ Partial Public Class Form1
             'CL B
             For BC = 38 To 41
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V10_Val0_0_0(BC)
                 End If
             Next BC
@@ -291,7 +291,7 @@ Partial Public Class Form1
             'CL B
             For BC = 42 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V14_Val0_0_0(BC)
                 End If
             Next BC
@@ -299,7 +299,7 @@ Partial Public Class Form1
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V14_Val0_0_0(BC)
                 End If
             Next BC
@@ -308,7 +308,7 @@ Partial Public Class Form1
             ' YELLOW
             For BC = 35 To 37
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_YW_V2_Val0_0_0(BC)
                 End If
             Next BC
@@ -316,7 +316,7 @@ Partial Public Class Form1
 
             For BC = 14 To 44
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 100 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V36_Val0_0_0(BC)
                 End If
             Next BC
@@ -329,14 +329,14 @@ Partial Public Class Form1
             'BW
             For BC = 14 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val0_0_0(BC)
                 End If
             Next BC
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val0_0_0(BC)
                 End If
             Next BC
@@ -345,14 +345,14 @@ Partial Public Class Form1
 
             For BC = 19 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val1_0_0(BC)
                 End If
             Next BC
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val1_0_0(BC)
                 End If
             Next BC
@@ -362,14 +362,14 @@ Partial Public Class Form1
 
             For BC = 32 To 34
                 If m_GameTime >= 200 And m_GameTime <= 3200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val2_0_0(BC)
                 End If
             Next BC
 
             For BC = 38 To 41
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val2_0_0(BC)
                 End If
             Next BC
@@ -377,14 +377,14 @@ Partial Public Class Form1
 
             For BC = 45 To 47
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val2_0_0(BC)
                 End If
             Next BC
 
             For BC = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 120 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val2_0_0(BC)
                 End If
             Next BC
@@ -393,7 +393,7 @@ Partial Public Class Form1
             For BC = 45 To 47
                 ' Only enemies 45 to 47 fire Val3, and only once Py reaches 220.
                 If m_GameTime >= 200 And m_GameTime <= 4200 And _
-                ch_Teki1_1_Py(BC) >= 220 And ch_Teki1_1_Py(BC) <= B480 - 100 Then
+                ch_Teki1_1_Py(BC) >= 220 And ch_Teki1_1_Py(BC) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val3_0_0(BC)
                 End If
             Next BC

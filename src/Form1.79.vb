@@ -26,7 +26,7 @@ Partial Public Class Form1
         '円柱型兵器1
         For i1 As Int32 = 0 To 10
             If m_GameTime >= 200 And m_GameTime <= 3200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_V18_108_En_C_Val0_0_0(i1)
             End If
         Next
@@ -37,15 +37,15 @@ Partial Public Class Form1
             ' check has already failed. Both arrays must therefore hold index 56, the highest
             ' index used in this method. Slots 54 and 55 are never read.
             If m_GameTime >= 200 And m_GameTime <= 3200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 80 And ch_Teki1_1_Py(i1) <= B480 + 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 80 And ch_Teki1_1_Py(i1) <= FieldHeight + 100 Then
                 SetTeki1_1_V18_108_En_C_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 44 To 53
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 80 And ch_Teki1_1_Py(i1) <= B480 + 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 80 And ch_Teki1_1_Py(i1) <= FieldHeight + 100 Then
                 SetTeki1_1_V18_108_En_C_Val0_0_0(i1)
             End If
         Next
@@ -53,12 +53,12 @@ Partial Public Class Form1
         ' fired keep moving after their time window closes or their enemy leaves the band.
         MoveTeki1_1_V18_108_En_C_Val0_0_0()
 
-        ' Slots 11 to 13 use a tighter lower y bound (B480 - 100) than the other L/R loops (B480 +
+        ' Slots 11 to 13 use a tighter lower y bound (FieldHeight - 100) than the other L/R loops (FieldHeight +
         ' 100). That stops them firing sooner as they move down the screen.
         For i1 As Int32 = 11 To 13
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 ' L and R are always started together for the same slot, so the pair stays
                 ' matched.
                 SetTeki1_1_V18_108_En_L_Val0_0_0(i1)
@@ -67,24 +67,24 @@ Partial Public Class Form1
         Next
         For i1 As Int32 = 30 To 33
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 + 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight + 100 Then
                 SetTeki1_1_V18_108_En_L_Val0_0_0(i1)
                 SetTeki1_1_V18_108_En_R_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 39 To 43
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 + 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight + 100 Then
                 SetTeki1_1_V18_108_En_L_Val0_0_0(i1)
                 SetTeki1_1_V18_108_En_R_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 + 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight + 100 Then
                 SetTeki1_1_V18_108_En_L_Val0_0_0(i1)
                 SetTeki1_1_V18_108_En_R_Val0_0_0(i1)
             End If
@@ -93,19 +93,19 @@ Partial Public Class Form1
         MoveTeki1_1_V18_108_En_R_Val0_0_0()
 
         ' The band starts at y = 280 instead of 100, so this pair fires only in the lower part of
-        ' the range. For example, if B480 were 480, the band would be 280 to 380.
+        ' the range. For example, if FieldHeight were 480, the band would be 280 to 380.
         For i1 As Int32 = 39 To 43
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 280 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 280 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_V18_108_En_L_Val1_0_0(i1)
                 SetTeki1_1_V18_108_En_R_Val1_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= B270 - 110 + WG And
-            ch_Teki1_1_Py(i1) >= 280 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Px(i1) >= 80 + WG And ch_Teki1_1_Px(i1) <= FieldWidth - 110 + WG And
+            ch_Teki1_1_Py(i1) >= 280 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_V18_108_En_L_Val1_0_0(i1)
                 SetTeki1_1_V18_108_En_R_Val1_0_0(i1)
             End If
@@ -116,13 +116,13 @@ Partial Public Class Form1
         '戦車3:機関砲攻撃
         For i1 As Int32 = 0 To 53
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V1_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V1_Val0_0_0(i1)
             End If
         Next
@@ -131,19 +131,19 @@ Partial Public Class Form1
 
         For i1 As Int32 = 0 To 19
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 34 To 53
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val0_0_0(i1)
             End If
         Next
@@ -151,19 +151,19 @@ Partial Public Class Form1
 
         For i1 As Int32 = 11 To 13
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val1_0_0(i1)
             End If
         Next
         For i1 As Int32 = 30 To 53
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val1_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val1_0_0(i1)
             End If
         Next
@@ -171,25 +171,25 @@ Partial Public Class Form1
 
         For i1 As Int32 = 11 To 13
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val2_0_0(i1)
             End If
         Next
         For i1 As Int32 = 30 To 33
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val2_0_0(i1)
             End If
         Next
         For i1 As Int32 = 39 To 43
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val2_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val2_0_0(i1)
             End If
         Next
@@ -197,13 +197,13 @@ Partial Public Class Form1
 
         For i1 As Int32 = 30 To 33
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val3_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val3_0_0(i1)
             End If
         Next
@@ -213,7 +213,7 @@ Partial Public Class Form1
         ' other weapon group.
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_C_V2_Val4_0_0(i1)
             End If
         Next
@@ -221,8 +221,8 @@ Partial Public Class Form1
 
         For i1 As Int32 = 39 To 43
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-                ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
-                ' In the CLR_V10 loop the y band is 100 to B480 - 100, the same as the other
+                ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
+                ' In the CLR_V10 loop the y band is 100 to FieldHeight - 100, the same as the other
                 ' machine-gun loops.
                 SetTeki1_1_CLR_V10_Val0_0_0(i1)
             End If
@@ -231,7 +231,7 @@ Partial Public Class Form1
 
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_CLR_V14_Val0_0_0(i1)
             End If
         Next
@@ -242,7 +242,7 @@ Partial Public Class Form1
         ' at 100.
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_YW_V2_Val0_0_0(i1)
             End If
         Next
@@ -250,7 +250,7 @@ Partial Public Class Form1
 
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_YW_V2_Val1_0_0(i1)
             End If
         Next
@@ -259,19 +259,19 @@ Partial Public Class Form1
 
         For i1 As Int32 = 0 To 19
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_V36_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 30 To 53
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_V36_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 100 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_V36_Val0_0_0(i1)
             End If
         Next
@@ -284,21 +284,21 @@ Partial Public Class Form1
         ' Hou weapons start at y = 60, earlier than any other weapon here.
         For i1 As Int32 = 30 To 33
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 60 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 60 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_Hou_L_V1_Val0_0_0(i1)
                 SetTeki1_1_Hou_R_V1_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 39 To 43
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 60 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 60 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_Hou_L_V1_Val0_0_0(i1)
                 SetTeki1_1_Hou_R_V1_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 60 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 60 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_Hou_L_V1_Val0_0_0(i1)
                 SetTeki1_1_Hou_R_V1_Val0_0_0(i1)
             End If
@@ -309,19 +309,19 @@ Partial Public Class Form1
 
         For i1 As Int32 = 0 To 19
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 30 To 53
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val0_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val0_0_0(i1)
             End If
         Next
@@ -331,25 +331,25 @@ Partial Public Class Form1
         ' keeps it until 5200.
         For i1 As Int32 = 11 To 13
             If m_GameTime >= 200 And m_GameTime <= 4200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val1_0_0(i1)
             End If
         Next
         For i1 As Int32 = 30 To 33
             If m_GameTime >= 200 And m_GameTime <= 4200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val1_0_0(i1)
             End If
         Next
         For i1 As Int32 = 39 To 43
             If m_GameTime >= 200 And m_GameTime <= 4200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val1_0_0(i1)
             End If
         Next
         For i1 As Int32 = 56 To 56
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-            ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+            ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val1_0_0(i1)
             End If
         Next
@@ -357,13 +357,13 @@ Partial Public Class Form1
 
         For i1 As Int32 = 30 To 33
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val2_0_0(i1)
             End If
         Next
         For i1 As Int32 = 39 To 43
             If m_GameTime >= 200 And m_GameTime <= 5200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val2_0_0(i1)
             End If
         Next
@@ -372,7 +372,7 @@ Partial Public Class Form1
         ' This variant also closes at 4200, and only slots 30 to 33 start it.
         For i1 As Int32 = 30 To 33
             If m_GameTime >= 200 And m_GameTime <= 4200 And
-               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= B480 - 100 Then
+               ch_Teki1_1_Py(i1) >= 120 And ch_Teki1_1_Py(i1) <= FieldHeight - 100 Then
                 SetTeki1_1_BW_V2_Val3_0_0(i1)
             End If
         Next

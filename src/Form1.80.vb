@@ -24,25 +24,25 @@ Partial Public Class Form1
             For j = 0 To 19
                 ' VB "And" evaluates both sides, so Py(j) is read even when m_GameTime is outside
                 ' 200 to 5200. The arrays must be allocated before the first frame. For example,
-                ' with B480 = 640 an enemy fires only while 100 <= Py <= 540.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                ' with FieldHeight = 640 an enemy fires only while 100 <= Py <= 540.
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     ' Within one pattern the index ranges never overlap. An index listed twice
                     ' would call the Set twice in the same frame.
                     SetTeki1_1_V18_108_En_C_Val0_0_0(j)
                 End If
             Next
             For j = 24 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_V18_108_En_C_Val0_0_0(j)
                 End If
             Next
             For j = 47 To 52
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_V18_108_En_C_Val0_0_0(j)
                 End If
             Next
             For j = 54 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_V18_108_En_C_Val0_0_0(j)
                 End If
             Next
@@ -52,12 +52,12 @@ Partial Public Class Form1
             ' leaves the window.
             MoveTeki1_1_V18_108_En_C_Val0_0_0()
             For j = 20 To 23
-                ' The left and right patterns also need X inside 80 + WG to B270 - 110 + WG, so
-                ' the window shifts with WG. For example, with B270 = 480 and WG = 0, X must lie
-                ' in 80 to 370. The Y upper bound is B480 + 100 here, not B480 - 100 as in the
+                ' The left and right patterns also need X inside 80 + WG to FieldWidth - 110 + WG, so
+                ' the window shifts with WG. For example, with FieldWidth = 480 and WG = 0, X must lie
+                ' in 80 to 370. The Y upper bound is FieldHeight + 100 here, not FieldHeight - 100 as in the
                 ' other patterns.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= B270 - 110 + WG And ch_Teki1_1_Py(j) >= 100 And _
-                                                    ch_Teki1_1_Py(j) <= B480 + 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(j) >= 100 And _
+                                                    ch_Teki1_1_Py(j) <= FieldHeight + 100 Then
                     ' Left and right are always set together under the same test, so the two sides
                     ' fire as a pair.
                     SetTeki1_1_V18_108_En_L_Val0_0_0(j)
@@ -65,8 +65,8 @@ Partial Public Class Form1
                 End If
             Next
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= B270 - 110 + WG And ch_Teki1_1_Py(j) >= 100 And _
-                                                    ch_Teki1_1_Py(j) <= B480 + 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(j) >= 100 And _
+                                                    ch_Teki1_1_Py(j) <= FieldHeight + 100 Then
                     SetTeki1_1_V18_108_En_L_Val0_0_0(j)
                     SetTeki1_1_V18_108_En_R_Val0_0_0(j)
                 End If
@@ -74,15 +74,15 @@ Partial Public Class Form1
             For j = 53 To 53
                 ' Enemies 53 and 56 must reach Py 200 before their left and right shots start, not
                 ' 100 like 20 to 43.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= B270 - 110 + WG And ch_Teki1_1_Py(j) >= 200 And _
-                                                    ch_Teki1_1_Py(j) <= B480 + 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(j) >= 200 And _
+                                                    ch_Teki1_1_Py(j) <= FieldHeight + 100 Then
                     SetTeki1_1_V18_108_En_L_Val0_0_0(j)
                     SetTeki1_1_V18_108_En_R_Val0_0_0(j)
                 End If
             Next
             For j = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= B270 - 110 + WG And ch_Teki1_1_Py(j) >= 200 And _
-                                                    ch_Teki1_1_Py(j) <= B480 + 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(j) >= 80 + WG And ch_Teki1_1_Px(j) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(j) >= 200 And _
+                                                    ch_Teki1_1_Py(j) <= FieldHeight + 100 Then
                     SetTeki1_1_V18_108_En_L_Val0_0_0(j)
                     SetTeki1_1_V18_108_En_R_Val0_0_0(j)
                 End If
@@ -91,95 +91,95 @@ Partial Public Class Form1
             MoveTeki1_1_V18_108_En_L_Val0_0_0()
             MoveTeki1_1_V18_108_En_R_Val0_0_0()
             For j = 10 To 33
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V1_Val0_0_0(j)
                 End If
             Next
             For j = 53 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V1_Val0_0_0(j)
                 End If
             Next
             MoveTeki1_1_C_V1_Val0_0_0()
             For j = 10 To 19
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(j)
                 End If
             Next
             For j = 24 To 33
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(j)
                 End If
             Next
             For j = 44 To 46
                 ' Only enemies 44 to 46 use a lower bound of -100, so they fire this pattern from
                 ' 200 units higher than the rest.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= -100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= -100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(j)
                 End If
             Next
             For j = 47 To 52
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(j)
                 End If
             Next
             For j = 53 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(j)
                 End If
             Next
             MoveTeki1_1_C_V2_Val0_0_0()
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val1_0_0(j)
                 End If
             Next
             For j = 53 To 53
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val1_0_0(j)
                 End If
             Next
             For j = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val1_0_0(j)
                 End If
             Next
             MoveTeki1_1_C_V2_Val1_0_0()
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val2_0_0(j)
                 End If
             Next
             For j = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val2_0_0(j)
                 End If
             Next
             MoveTeki1_1_C_V2_Val2_0_0()
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val3_0_0(j)
                 End If
             Next
             For j = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V2_Val3_0_0(j)
                 End If
             Next
             MoveTeki1_1_C_V2_Val3_0_0()
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_C_V5_Val0_0_0(j)
                 End If
             Next
             MoveTeki1_1_C_V5_Val0_0_0()
             For j = 20 To 23
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_CLR_V10_Val0_0_0(j)
                 End If
             Next
             For j = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_CLR_V10_Val0_0_0(j)
                 End If
             Next
@@ -187,47 +187,47 @@ Partial Public Class Form1
             For j = 10 To 19
                 ' The YW and BW patterns start at Py 120, a little after the patterns that use
                 ' 100.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_YW_V2_Val0_0_0(j)
                 End If
             Next
             For j = 47 To 52
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_YW_V2_Val0_0_0(j)
                 End If
             Next
             For j = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_YW_V2_Val0_0_0(j)
                 End If
             Next
             MoveTeki1_1_YW_V2_Val0_0_0()
             For j = 0 To 9
                 ' The Hou patterns start at Py 60, earlier than every other pattern here.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_Hou_C_V1_Val0_0_0(j)
                 End If
             Next
             For j = 34 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_Hou_C_V1_Val0_0_0(j)
                 End If
             Next
             ' Enemy 53 fires both this centre pattern and the left and right Hou patterns below.
             For j = 47 To 53
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_Hou_C_V1_Val0_0_0(j)
                 End If
             Next
             MoveTeki1_1_Hou_C_V1_Val0_0_0()
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_Hou_L_V1_Val0_0_0(j)
                     SetTeki1_1_Hou_R_V1_Val0_0_0(j)
                 End If
             Next
             For j = 53 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 60 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_Hou_L_V1_Val0_0_0(j)
                     SetTeki1_1_Hou_R_V1_Val0_0_0(j)
                 End If
@@ -235,12 +235,12 @@ Partial Public Class Form1
             MoveTeki1_1_Hou_L_V1_Val0_0_0()
             MoveTeki1_1_Hou_R_V1_Val0_0_0()
             For j = 10 To 33
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_V36_Val0_0_0(j)
                 End If
             Next
             For j = 44 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 100 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_V36_Val0_0_0(j)
                 End If
             Next
@@ -248,44 +248,44 @@ Partial Public Class Form1
             ' One Set feeds the V36 pattern, but both of these Move calls run every frame.
             MoveTeki1_1_V36_Val0_0_1()
             For j = 10 To 33
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val0_0_0(j)
                 End If
             Next
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val0_0_0(j)
                 End If
             Next
             For j = 53 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val0_0_0(j)
                 End If
             Next
             MoveTeki1_1_BW_V2_Val0_0_0()
             For j = 20 To 23
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val1_0_0(j)
                 End If
             Next
             For j = 44 To 46
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val1_0_0(j)
                 End If
             Next
             For j = 53 To 53
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val1_0_0(j)
                 End If
             Next
             For j = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val1_0_0(j)
                 End If
             Next
             MoveTeki1_1_BW_V2_Val1_0_0()
             For j = 20 To 23
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(j) >= 120 And ch_Teki1_1_Py(j) <= FieldHeight - 100 Then
                     SetTeki1_1_BW_V2_Val2_0_0(j)
                 End If
             Next

@@ -17,20 +17,20 @@ Partial Public Class Form1
 			For i = 0 To 3
 				' VB's And does not short-circuit, so the array reads happen even outside the time
 				' window. An index past the array bounds throws whatever m_GameTime is. Both range
-				' ends are inclusive: 200 <= m_GameTime <= 5200 and 100 <= Py <= B480 - 100.
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				' ends are inclusive: 200 <= m_GameTime <= 5200 and 100 <= Py <= FieldHeight - 100.
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_C_Val0_0_0(i)
                 End If
 			Next i
 			
 			For i = 35 To 41
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_C_Val0_0_0(i)
                 End If
 			Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_C_Val0_0_0(i)
                 End If
 			Next i
@@ -40,10 +40,10 @@ Partial Public Class Form1
             Call MoveTeki1_1_V18_108_En_C_Val0_0_0()
 
             For i = 24 To 36
-                ' The L/R patterns also need a horizontal window, Px from 80 + WG to B270 - 110 +
-                ' WG. Their Py window runs from 200 to B480 + 100, so slots past B480 can still
+                ' The L/R patterns also need a horizontal window, Px from 80 + WG to FieldWidth - 110 +
+                ' WG. Their Py window runs from 200 to FieldHeight + 100, so slots past FieldHeight can still
                 ' fire.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 110 + WG And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= FieldHeight + 100 Then
                     ' L and R are always set together for the same slot, and their movers run as a
                     ' pair afterwards.
                     Call SetTeki1_1_V18_108_En_L_Val0_0_0(i)
@@ -52,7 +52,7 @@ Partial Public Class Form1
 			Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 110 + WG And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= FieldHeight + 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val0_0_0(i)
                     Call SetTeki1_1_V18_108_En_R_Val0_0_0(i)
                 End If
@@ -63,15 +63,15 @@ Partial Public Class Form1
 			
 			For i = 35 To 35
 				' This pair uses a narrower vertical window than the one above: Py from 280 to
-				' B480 - 100 instead of 200 to B480 + 100.
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 110 + WG And ch_Teki1_1_Py(i) >= 280 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				' FieldHeight - 100 instead of 200 to FieldHeight + 100.
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(i) >= 280 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val1_0_0(i)
                     Call SetTeki1_1_V18_108_En_R_Val1_0_0(i)
                 End If
 			Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 110 + WG And ch_Teki1_1_Py(i) >= 280 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= FieldWidth - 110 + WG And ch_Teki1_1_Py(i) >= 280 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V18_108_En_L_Val1_0_0(i)
                     Call SetTeki1_1_V18_108_En_R_Val1_0_0(i)
                 End If
@@ -81,13 +81,13 @@ Partial Public Class Form1
             Call MoveTeki1_1_V18_108_En_R_Val1_0_0()
 
             For i = 0 To 41
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V1_Val0_0_0(i)
                 End If
             Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V1_Val0_0_0(i)
                 End If
 			Next i
@@ -95,19 +95,19 @@ Partial Public Class Form1
 			Call MoveTeki1_1_C_V1_Val0_0_0()
 			
 			For i = 0 To 3
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val0_0_0(i)
                 End If
 			Next i
 			
 			For i = 24 To 41
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val0_0_0(i)
                 End If
 			Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val0_0_0(i)
                 End If
 			Next i
@@ -115,13 +115,13 @@ Partial Public Class Form1
 			Call MoveTeki1_1_C_V2_Val0_0_0()
 			
 			For i = 24 To 37
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val1_0_0(i)
                 End If
 			Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val1_0_0(i)
                 End If
 			Next i
@@ -129,13 +129,13 @@ Partial Public Class Form1
 			Call MoveTeki1_1_C_V2_Val1_0_0()
 			
 			For i = 24 To 36
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val2_0_0(i)
                 End If
 			Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val2_0_0(i)
                 End If
 			Next i
@@ -143,7 +143,7 @@ Partial Public Class Form1
 			Call MoveTeki1_1_C_V2_Val2_0_0()
 			
 			For i = 35 To 36
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val3_0_0(i)
                 End If
 			Next i
@@ -151,7 +151,7 @@ Partial Public Class Form1
             Call MoveTeki1_1_C_V2_Val3_0_0()
 
             For i = 35 To 35
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_C_V2_Val4_0_0(i)
                 End If
             Next i
@@ -161,7 +161,7 @@ Partial Public Class Form1
 			For i = 29 To 35
 				' The lower Py bound here is 120 rather than 100, so these slots start firing
 				' slightly later in their descent.
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_YW_V2_Val0_0_0(i)
                 End If
             Next i
@@ -169,19 +169,19 @@ Partial Public Class Form1
             Call MoveTeki1_1_YW_V2_Val0_0_0()
 
             For i = 0 To 3
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V6_Val0_0_0(i)
                 End If
             Next i
 
             For i = 38 To 39
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V6_Val0_0_0(i)
                 End If
             Next i
 
             For i = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V6_Val0_0_0(i)
                 End If
             Next i
@@ -189,13 +189,13 @@ Partial Public Class Form1
 			Call MoveTeki1_1_CLR_V6_Val0_0_0()
 			
 			For i = 24 To 28
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V10_Val0_0_0(i)
                 End If
 			Next i
 			
 			For i = 36 To 36
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V10_Val0_0_0(i)
                 End If
 			Next i
@@ -203,13 +203,13 @@ Partial Public Class Form1
             Call MoveTeki1_1_CLR_V10_Val0_0_0()
 
             For i = 29 To 34
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V14_Val0_0_0(i)
                 End If
             Next i
 
             For i = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_CLR_V14_Val0_0_0(i)
                 End If
             Next i
@@ -217,19 +217,19 @@ Partial Public Class Form1
 			Call MoveTeki1_1_CLR_V14_Val0_0_0()
 
             For i = 0 To 3
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V36_Val0_0_0(i)
                 End If
             Next i
 
             For i = 24 To 41
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V36_Val0_0_0(i)
                 End If
             Next i
 
             For i = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_V36_Val0_0_0(i)
                 End If
             Next i
@@ -240,14 +240,14 @@ Partial Public Class Form1
 			For i = 24 To 37
 				' The lower Py bound here is 60, so these L/R patterns can fire earlier than the
 				' 100-bound patterns.
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_Hou_L_V1_Val0_0_0(i)
                     Call SetTeki1_1_Hou_R_V1_Val0_0_0(i)
                 End If
             Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_Hou_L_V1_Val0_0_0(i)
                     Call SetTeki1_1_Hou_R_V1_Val0_0_0(i)
                 End If
@@ -257,13 +257,13 @@ Partial Public Class Form1
             Call MoveTeki1_1_Hou_R_V1_Val0_0_0()
 
             For i = 0 To 41
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val0_0_0(i)
                 End If
             Next i
 
             For i = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val0_0_0(i)
                 End If
             Next i
@@ -273,25 +273,25 @@ Partial Public Class Form1
 			For i = 0 To 3
 				' This pattern uses a lower Py bound of 120, not the 100 used by BW_V2_Val0_0_0
 				' above.
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
 			Next i
 			
 			For i = 24 To 34
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
 			Next i
 			
 			For i = 36 To 37
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
 			Next i
 			
 			For i = 56 To 56
-				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
                     Call SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
 			Next i
@@ -311,211 +311,211 @@ Partial Public Class Form1
         
         If m_Back_No = 1 Then
             If m_GameTime = 600 Then
-                ' Every x is an integer offset from the base (B270 - 30) / 2 + WG. / is floating
-                ' division and CInt rounds half to even. With WG = 0, B270 = 271 gives 120.5 ->
-                ' 120, and B270 = 273 gives 121.5 -> 122.
-                PutTeki1_1p(0, CInt((B270 - 30) / 2 + WG), -300, 4, 4)
+                ' Every x is an integer offset from the base (FieldWidth - 30) / 2 + WG. / is floating
+                ' division and CInt rounds half to even. With WG = 0, FieldWidth = 271 gives 120.5 ->
+                ' 120, and FieldWidth = 273 gives 121.5 -> 122.
+                PutTeki1_1p(0, CInt((FieldWidth - 30) / 2 + WG), -300, 4, 4)
             End If
 
             If m_GameTime = 640 Then
-                PutTeki1_1p(1, CInt((B270 - 30) / 2 + WG - 90), -300, 4, 4)
+                PutTeki1_1p(1, CInt((FieldWidth - 30) / 2 + WG - 90), -300, 4, 4)
             End If
 
             If m_GameTime = 680 Then
-                PutTeki1_1p(2, CInt((B270 - 30) / 2 + WG + 90), -300, 4, 4)
+                PutTeki1_1p(2, CInt((FieldWidth - 30) / 2 + WG + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 720 Then
                 ' This is the only spawn with 5, 5 as the last two arguments. The others use 4, 4,
                 ' except slot 56 with 2, 2.
-                PutTeki1_1p(3, CInt((B270 - 30) / 2 + WG + 45), -300, 5, 5)
+                PutTeki1_1p(3, CInt((FieldWidth - 30) / 2 + WG + 45), -300, 5, 5)
             End If
 
             If m_GameTime = 740 Then
-                PutTeki1_1p(4, CInt((B270 - 30) / 2 + WG - 130), -300, 4, 4)
+                PutTeki1_1p(4, CInt((FieldWidth - 30) / 2 + WG - 130), -300, 4, 4)
             End If
 
             If m_GameTime = 740 Then
-                PutTeki1_1p(5, CInt((B270 - 30) / 2 + WG + 130), -300, 4, 4)
+                PutTeki1_1p(5, CInt((FieldWidth - 30) / 2 + WG + 130), -300, 4, 4)
             End If
 
             If m_GameTime = 800 Then
-                PutTeki1_1p(6, CInt((B270 - 30) / 2 + WG - 210), -300, 4, 4)
+                PutTeki1_1p(6, CInt((FieldWidth - 30) / 2 + WG - 210), -300, 4, 4)
             End If
 
             If m_GameTime = 800 Then
-                PutTeki1_1p(7, CInt((B270 - 30) / 2 + WG + 210), -300, 4, 4)
+                PutTeki1_1p(7, CInt((FieldWidth - 30) / 2 + WG + 210), -300, 4, 4)
             End If
 
             If m_GameTime = 900 Then
                 ' Slots 8 to 10 and 11 to 13 form mirrored columns at -380 and +380 from the base.
                 ' They start at y 300, not -300, and spawn 50 ticks apart.
-                PutTeki1_1p(8, CInt((B270 - 30) / 2 - 380 + WG), 300, 4, 4)
+                PutTeki1_1p(8, CInt((FieldWidth - 30) / 2 - 380 + WG), 300, 4, 4)
             End If
             If m_GameTime = 950 Then
-                PutTeki1_1p(9, CInt((B270 - 30) / 2 - 380 + WG), 300, 4, 4)
+                PutTeki1_1p(9, CInt((FieldWidth - 30) / 2 - 380 + WG), 300, 4, 4)
             End If
             If m_GameTime = 1000 Then
-                PutTeki1_1p(10, CInt((B270 - 30) / 2 - 380 + WG), 300, 4, 4)
+                PutTeki1_1p(10, CInt((FieldWidth - 30) / 2 - 380 + WG), 300, 4, 4)
             End If
 
             If m_GameTime = 900 Then
-                PutTeki1_1p(11, CInt((B270 - 30) / 2 + 380 + WG), 300, 4, 4)
+                PutTeki1_1p(11, CInt((FieldWidth - 30) / 2 + 380 + WG), 300, 4, 4)
             End If
             If m_GameTime = 950 Then
-                PutTeki1_1p(12, CInt((B270 - 30) / 2 + 380 + WG), 300, 4, 4)
+                PutTeki1_1p(12, CInt((FieldWidth - 30) / 2 + 380 + WG), 300, 4, 4)
             End If
             If m_GameTime = 1000 Then
-                PutTeki1_1p(13, CInt((B270 - 30) / 2 + 380 + WG), 300, 4, 4)
+                PutTeki1_1p(13, CInt((FieldWidth - 30) / 2 + 380 + WG), 300, 4, 4)
             End If
 
             If m_GameTime = 960 Then
-                PutTeki1_1p(14, CInt((B270 - 30) / 2 + WG), -300, 4, 4)
+                PutTeki1_1p(14, CInt((FieldWidth - 30) / 2 + WG), -300, 4, 4)
             End If
             If m_GameTime = 1000 Then
-                PutTeki1_1p(15, CInt((B270 - 30) / 2 + WG - 90), -300, 4, 4)
+                PutTeki1_1p(15, CInt((FieldWidth - 30) / 2 + WG - 90), -300, 4, 4)
             End If
             If m_GameTime = 1000 Then
-                PutTeki1_1p(16, CInt((B270 - 30) / 2 + WG + 90), -300, 4, 4)
+                PutTeki1_1p(16, CInt((FieldWidth - 30) / 2 + WG + 90), -300, 4, 4)
             End If
             If m_GameTime = 1040 Then
-                PutTeki1_1p(17, CInt((B270 - 30) / 2 + WG - 180), -300, 4, 4)
+                PutTeki1_1p(17, CInt((FieldWidth - 30) / 2 + WG - 180), -300, 4, 4)
             End If
             If m_GameTime = 1040 Then
-                PutTeki1_1p(18, CInt((B270 - 30) / 2 + WG + 180), -300, 4, 4)
+                PutTeki1_1p(18, CInt((FieldWidth - 30) / 2 + WG + 180), -300, 4, 4)
             End If
 
             If m_GameTime = 1140 Then
-                PutTeki1_1p(19, CInt((B270 - 30) / 2 + WG), -300, 4, 4)
+                PutTeki1_1p(19, CInt((FieldWidth - 30) / 2 + WG), -300, 4, 4)
             End If
             If m_GameTime = 1190 Then
-                PutTeki1_1p(20, CInt((B270 - 30) / 2 + WG - 130), -300, 4, 4)
+                PutTeki1_1p(20, CInt((FieldWidth - 30) / 2 + WG - 130), -300, 4, 4)
             End If
             If m_GameTime = 1190 Then
-                PutTeki1_1p(21, CInt((B270 - 30) / 2 + WG + 130), -300, 4, 4)
+                PutTeki1_1p(21, CInt((FieldWidth - 30) / 2 + WG + 130), -300, 4, 4)
             End If
 
             If m_GameTime = 1300 Then
-                ' Slots 22 to 27 repeat the mirrored -380/+380 columns at y B480 - 300, 70 ticks
+                ' Slots 22 to 27 repeat the mirrored -380/+380 columns at y FieldHeight - 300, 70 ticks
                 ' apart. Slots 48 to 53 repeat this again starting at 3400.
-                PutTeki1_1p(22, CInt((B270 - 30) / 2 - 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(22, CInt((FieldWidth - 30) / 2 - 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 1370 Then
-                PutTeki1_1p(23, CInt((B270 - 30) / 2 - 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(23, CInt((FieldWidth - 30) / 2 - 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 1440 Then
-                PutTeki1_1p(24, CInt((B270 - 30) / 2 - 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(24, CInt((FieldWidth - 30) / 2 - 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 1300 Then
-                PutTeki1_1p(25, CInt((B270 - 30) / 2 + 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(25, CInt((FieldWidth - 30) / 2 + 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 1370 Then
-                PutTeki1_1p(26, CInt((B270 - 30) / 2 + 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(26, CInt((FieldWidth - 30) / 2 + 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 1440 Then
-                PutTeki1_1p(27, CInt((B270 - 30) / 2 + 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(27, CInt((FieldWidth - 30) / 2 + 380 + WG), FieldHeight - 300, 4, 4)
             End If
 
             If m_GameTime = 1400 Then
-                PutTeki1_1p(28, CInt((B270 - 30) / 2 + WG + 70), -300, 4, 4)
+                PutTeki1_1p(28, CInt((FieldWidth - 30) / 2 + WG + 70), -300, 4, 4)
             End If
             If m_GameTime = 1470 Then
-                PutTeki1_1p(29, CInt((B270 - 30) / 2 + WG - 120), -300, 4, 4)
+                PutTeki1_1p(29, CInt((FieldWidth - 30) / 2 + WG - 120), -300, 4, 4)
             End If
             If m_GameTime = 1470 Then
-                PutTeki1_1p(30, CInt((B270 - 30) / 2 + WG + 120), -300, 4, 4)
+                PutTeki1_1p(30, CInt((FieldWidth - 30) / 2 + WG + 120), -300, 4, 4)
             End If
 
             If m_GameTime = 1540 Then
-                PutTeki1_1p(31, CInt((B270 - 30) / 2 + WG + 40), -300, 4, 4)
+                PutTeki1_1p(31, CInt((FieldWidth - 30) / 2 + WG + 40), -300, 4, 4)
             End If
 
             If m_GameTime = 1610 Then
                 ' The offset is 120 + 50 = 170, and the next spawn uses -120 + 50 = -70.
-                PutTeki1_1p(32, CInt((B270 - 30) / 2 + WG + 120 + 50), -300, 4, 4)
+                PutTeki1_1p(32, CInt((FieldWidth - 30) / 2 + WG + 120 + 50), -300, 4, 4)
             End If
             If m_GameTime = 1680 Then
-                PutTeki1_1p(33, CInt((B270 - 30) / 2 + WG - 120 + 50), -300, 4, 4)
+                PutTeki1_1p(33, CInt((FieldWidth - 30) / 2 + WG - 120 + 50), -300, 4, 4)
             End If
 
             If m_GameTime = 1750 Then
-                PutTeki1_1p(34, CInt((B270 - 30) / 2 + WG + 70), -300, 4, 4)
+                PutTeki1_1p(34, CInt((FieldWidth - 30) / 2 + WG + 70), -300, 4, 4)
             End If
 
             If m_GameTime = 1850 Then
-                PutTeki1_1p(35, CInt((B270 - 30) / 2 + WG + 60 + 90), -300, 4, 4)
+                PutTeki1_1p(35, CInt((FieldWidth - 30) / 2 + WG + 60 + 90), -300, 4, 4)
             End If
             If m_GameTime = 1950 Then
-                PutTeki1_1p(36, CInt((B270 - 30) / 2 + WG - 60 + 90), -300, 4, 4)
+                PutTeki1_1p(36, CInt((FieldWidth - 30) / 2 + WG - 60 + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 2050 Then
-                PutTeki1_1p(37, CInt((B270 - 30) / 2 + WG + 90), -300, 4, 4)
+                PutTeki1_1p(37, CInt((FieldWidth - 30) / 2 + WG + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 2100 Then
-                PutTeki1_1p(38, CInt((B270 - 30) / 2 + WG + 90), -300, 4, 4)
+                PutTeki1_1p(38, CInt((FieldWidth - 30) / 2 + WG + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 2250 Then
-                PutTeki1_1p(39, CInt((B270 - 30) / 2 + WG + 60 + 90), -300, 4, 4)
+                PutTeki1_1p(39, CInt((FieldWidth - 30) / 2 + WG + 60 + 90), -300, 4, 4)
             End If
             If m_GameTime = 2400 Then
-                PutTeki1_1p(40, CInt((B270 - 30) / 2 + WG - 60 + 90), -300, 4, 4)
+                PutTeki1_1p(40, CInt((FieldWidth - 30) / 2 + WG - 60 + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 2550 Then
-                PutTeki1_1p(41, CInt((B270 - 30) / 2 + WG + 110), -300, 4, 4) ''110 = 60 + 50
+                PutTeki1_1p(41, CInt((FieldWidth - 30) / 2 + WG + 110), -300, 4, 4) ''110 = 60 + 50
             End If
 
             If m_GameTime = 2700 Then
-                PutTeki1_1p(42, CInt((B270 - 30) / 2 + WG + 90), -300, 4, 4)
+                PutTeki1_1p(42, CInt((FieldWidth - 30) / 2 + WG + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 2850 Then
-                PutTeki1_1p(43, CInt((B270 - 30) / 2 + WG + 60 + 90), -300, 4, 4)
+                PutTeki1_1p(43, CInt((FieldWidth - 30) / 2 + WG + 60 + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 3000 Then
-                PutTeki1_1p(44, CInt((B270 - 30) / 2 + WG + 110), -300, 4, 4)
+                PutTeki1_1p(44, CInt((FieldWidth - 30) / 2 + WG + 110), -300, 4, 4)
             End If
 
             If m_GameTime = 3150 Then
-                PutTeki1_1p(45, CInt((B270 - 30) / 2 + WG + 90), -300, 4, 4)
+                PutTeki1_1p(45, CInt((FieldWidth - 30) / 2 + WG + 90), -300, 4, 4)
             End If
 
             If m_GameTime = 3300 Then
-                PutTeki1_1p(46, CInt((B270 - 30) / 2 + WG + 60 + 90), -300, 4, 4)
+                PutTeki1_1p(46, CInt((FieldWidth - 30) / 2 + WG + 60 + 90), -300, 4, 4)
             End If
             If m_GameTime = 3450 Then
-                PutTeki1_1p(47, CInt((B270 - 30) / 2 + WG + 110), -300, 4, 4)
+                PutTeki1_1p(47, CInt((FieldWidth - 30) / 2 + WG + 110), -300, 4, 4)
             End If
 
             ' This group starts at 3400, before slot 47 at 3450, so the two waves overlap in time
             ' even though they appear later in the code.
             If m_GameTime = 3400 Then
-                PutTeki1_1p(48, CInt((B270 - 30) / 2 - 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(48, CInt((FieldWidth - 30) / 2 - 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 3470 Then
-                PutTeki1_1p(49, CInt((B270 - 30) / 2 - 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(49, CInt((FieldWidth - 30) / 2 - 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 3540 Then
-                PutTeki1_1p(50, CInt((B270 - 30) / 2 - 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(50, CInt((FieldWidth - 30) / 2 - 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 3400 Then
-                PutTeki1_1p(51, CInt((B270 - 30) / 2 + 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(51, CInt((FieldWidth - 30) / 2 + 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 3470 Then
-                PutTeki1_1p(52, CInt((B270 - 30) / 2 + 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(52, CInt((FieldWidth - 30) / 2 + 380 + WG), FieldHeight - 300, 4, 4)
             End If
             If m_GameTime = 3540 Then
-                PutTeki1_1p(53, CInt((B270 - 30) / 2 + 380 + WG), B480 - 300, 4, 4)
+                PutTeki1_1p(53, CInt((FieldWidth - 30) / 2 + 380 + WG), FieldHeight - 300, 4, 4)
             End If
 
             If m_GameTime = 3460 Then
                 ' Slot 56 is the only slot outside 0 to 53, and slots 54 and 55 are never placed
                 ' here. The stage 4 firing loops also give slot 56 a separate single-pass loop.
-                PutTeki1_1p(56, CInt((B270 - 30) / 2 + WG + 110), -300, 2, 2)
+                PutTeki1_1p(56, CInt((FieldWidth - 30) / 2 + WG + 110), -300, 2, 2)
             End If
 
         End If

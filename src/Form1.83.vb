@@ -121,10 +121,10 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             ' The start position is set only on the exact tick 2099. If that tick is never passed
             ' through, the roll keeps whatever position it had. Px centres a band 500 px wide:
-            ' with B270 = 540 and WG = 0, Px = 270 - 250 = 20. Py starts 100 px below B480.
+            ' with FieldWidth = 540 and WG = 0, Px = 270 - 250 = 20. Py starts 100 px below FieldHeight.
             If m_GameTime = 2099 Then
-                ch_StaffRoll1_1_Px = CInt(B270 / 2 - 500 / 2 + WG)
-                ch_StaffRoll1_1_Py = B480 + 100
+                ch_StaffRoll1_1_Px = CInt(FieldWidth / 2 - 500 / 2 + WG)
+                ch_StaffRoll1_1_Py = FieldHeight + 100
                 ch_StaffRoll1_1_Dx = 0
                 ch_StaffRoll1_1_Dy = 0
             End If
@@ -149,17 +149,17 @@ Partial Public Class Form1
         ' There are three phases of m_GameTime. From 201 to 400 the picture slides in from 600 px
         ' right of the base X at 2 px per tick, reaching +202. From 401 to 1200 it holds at +200.
         ' From 1201 to 1600 it slides out left at 2 px per tick, ending 598 px left of the base.
-        ' The base X is (B270 - 360) / 2 + WG.
+        ' The base X is (FieldWidth - 360) / 2 + WG.
         If m_GameTime >= 200 + 1 And m_GameTime <= 200 + 200 Then ' Start Display Layer Image 
             ' "/" is floating-point division here, so the sums are rounded to Integer when the
             ' Point is built. Only the top-left 360 x 800 pixels of Img are drawn, unscaled.
-            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - (200 + 1)), (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((FieldWidth - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - (200 + 1)), (FieldHeight - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 200 + 200 + 1 And m_GameTime <= 200 + 200 + 800 Then ' Displaying Layer Image 
-            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200, (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((FieldWidth - 360) / 2 + WG + 200, (FieldHeight - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 200 + 200 + 800 + 1 And m_GameTime <= 200 + 200 + 800 + 400 Then ' End Display Layer Image 
-            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 360) / 2 + WG + 200 - 2 * (m_GameTime - (200 + 200 + 800 + 1)), (B480 - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((FieldWidth - 360) / 2 + WG + 200 - 2 * (m_GameTime - (200 + 200 + 800 + 1)), (FieldHeight - 800) / 2 + 200), New Size(360, 800)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
         End If
         End Using
     End Sub
@@ -361,13 +361,13 @@ Partial Public Class Form1
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 40 + 40 Then
             ' 2.5 * (count - 41) is a Double. On odd steps the half pixel is rounded when the
             ' Point takes Integer values, so Y can move unevenly by one pixel.
-            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41), (B480 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41)), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((FieldWidth - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41), (FieldHeight - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41)), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 80 + 60 Then
-            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG, (B480 - 200) / 2), New Size(400, 200)), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((FieldWidth - 400) / 2 + WG, (FieldHeight - 200) / 2), New Size(400, 200)), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 140 + 40 Then
-            gWork.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141), (B480 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141)), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
+            gWork.DrawImage(Img, New Rectangle(New Point((FieldWidth - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141), (FieldHeight - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141)), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(0, 0, 400, 200), GraphicsUnit.Pixel)
         End If
         ' At count 181 the counter returns to 0 and ch_Jiki1_1_Active drops to 1. That stops
         ' DisplayGameOver1_1_1 from counting, so the sequence runs once per game over. Lives are

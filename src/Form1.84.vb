@@ -99,27 +99,27 @@ Partial Public Class Form1
 
                 Dim MyFont00 As New Font("Geneva", 10, FontStyle.Bold)
                 Dim MyBrush00 As New SolidBrush(Color.Yellow)
-                Dim MyPoint00 As New Point(20 + WG, B480 - 70)
+                Dim MyPoint00 As New Point(20 + WG, FieldHeight - 70)
                 ' Str puts a leading space before non-negative numbers, so the text reads with two
                 ' spaces after the colon.
                 gWork.DrawString("SHOT : " + Str(ch_Jiki1_1_Shot1_1_Py_St), MyFont00, MyBrush00, MyPoint00)
 
                 Dim MyPen00 As Pen
                 MyPen00 = New Pen(Color.Red, 16)
-                gWork.DrawLine(MyPen00, 20 + WG, B480 - 40, 20 + WG + 177, B480 - 40)
+                gWork.DrawLine(MyPen00, 20 + WG, FieldHeight - 40, 20 + WG + 177, FieldHeight - 40)
                 Dim MyPen01 As Pen
                 MyPen01 = New Pen(Color.Yellow, 16)
                 ' This grows 3 px per shot, so the 177 px red background is filled at 59.
-                gWork.DrawLine(MyPen01, 20 + WG, B480 - 40, 20 + WG + 3 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
+                gWork.DrawLine(MyPen01, 20 + WG, FieldHeight - 40, 20 + WG + 3 * ch_Jiki1_1_Shot1_1_Py_St, FieldHeight - 40)
 
                 Dim MyFont08 As New Font("Geneva", 12, FontStyle.Bold)
                 Dim MyBrush01 As New SolidBrush(Color.Yellow)
-                Dim MyPoint01 As New Point(410 + WG, B480 - 70)
+                Dim MyPoint01 As New Point(410 + WG, FieldHeight - 70)
                 Dim MyPen03 As Pen
                 MyPen03 = New Pen(Color.Red, 24)
                 ' The red background starts at 410 + WG and runs 200 px. The magenta bar starts at
                 ' 420 + WG, so its 180 px maximum ends at 600 + WG, inside the background.
-                gWork.DrawLine(MyPen03, 410 + WG, B480 - 40, 410 + WG + 200, B480 - 40)
+                gWork.DrawLine(MyPen03, 410 + WG, FieldHeight - 40, 410 + WG + 200, FieldHeight - 40)
                 Dim MyPen02 As Pen
                 MyPen02 = New Pen(Color.Magenta, 16)
 
@@ -131,8 +131,8 @@ Partial Public Class Form1
                     ' Counts 0 to 10 grow the bar 18 px per step, up to 180 px at 10. Counts 11 to
                     ' 20 shrink it from 180 px, down to 18 px at 20. Any other value draws nothing
                     ' for that entry.
-                    If ch_Teki1_1_BonBon_Cnt(I) >= 0 And ch_Teki1_1_BonBon_Cnt(I) <= 10 Then gWork.DrawLine(MyPen02, 420 + WG, B480 - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(I), B480 - 40)
-                    If ch_Teki1_1_BonBon_Cnt(I) >= 11 And ch_Teki1_1_BonBon_Cnt(I) <= 20 Then gWork.DrawLine(MyPen02, 420 + WG, B480 - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(I) - 11), B480 - 40)
+                    If ch_Teki1_1_BonBon_Cnt(I) >= 0 And ch_Teki1_1_BonBon_Cnt(I) <= 10 Then gWork.DrawLine(MyPen02, 420 + WG, FieldHeight - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(I), FieldHeight - 40)
+                    If ch_Teki1_1_BonBon_Cnt(I) >= 11 And ch_Teki1_1_BonBon_Cnt(I) <= 20 Then gWork.DrawLine(MyPen02, 420 + WG, FieldHeight - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(I) - 11), FieldHeight - 40)
                 Next I
 
             End If
@@ -330,13 +330,13 @@ Partial Public Class Form1
                     gWork.DrawImage(Me.PicJikiSelect00.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
                 End If
                 If m_GameTime >= 21 And m_GameTime <= 180 Then
-                    ' Frames 21 to 180 hold the image still at (WG, 0), at size B270 by B480.
-                    gWork.DrawImage(Me.PicJikiSelect00.Image, WG, 0, B270, B480)
+                    ' Frames 21 to 180 hold the image still at (WG, 0), at size FieldWidth by FieldHeight.
+                    gWork.DrawImage(Me.PicJikiSelect00.Image, WG, 0, FieldWidth, FieldHeight)
                 End If
                 If m_GameTime >= 181 And m_GameTime <= 200 Then
                     ' This shrinks toward the bottom right. At frame 190 the offset is (288, 162)
-                    ' and the size is B270 - 576 by B480 - 324.
-                    gWork.DrawImage(Me.PicJikiSelect00.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
+                    ' and the size is FieldWidth - 576 by FieldHeight - 324.
+                    gWork.DrawImage(Me.PicJikiSelect00.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), FieldWidth - 64 * (m_GameTime - 181), FieldHeight - 36 * (m_GameTime - 181))
                 End If
             End If
             ' Each of the three ships uses the same three-phase timing and differs only in the
@@ -346,10 +346,10 @@ Partial Public Class Form1
                     gWork.DrawImage(Me.PicJikiSelect01.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
                 End If
                 If m_GameTime >= 21 And m_GameTime <= 180 Then
-                    gWork.DrawImage(Me.PicJikiSelect01.Image, WG, 0, B270, B480)
+                    gWork.DrawImage(Me.PicJikiSelect01.Image, WG, 0, FieldWidth, FieldHeight)
                 End If
                 If m_GameTime >= 181 And m_GameTime <= 200 Then
-                    gWork.DrawImage(Me.PicJikiSelect01.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
+                    gWork.DrawImage(Me.PicJikiSelect01.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), FieldWidth - 64 * (m_GameTime - 181), FieldHeight - 36 * (m_GameTime - 181))
                 End If
             End If
             If m_Jiki_No = 3 Then
@@ -357,10 +357,10 @@ Partial Public Class Form1
                     gWork.DrawImage(Me.PicJikiSelect02.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
                 End If
                 If m_GameTime >= 21 And m_GameTime <= 180 Then
-                    gWork.DrawImage(Me.PicJikiSelect02.Image, WG, 0, B270, B480)
+                    gWork.DrawImage(Me.PicJikiSelect02.Image, WG, 0, FieldWidth, FieldHeight)
                 End If
                 If m_GameTime >= 181 And m_GameTime <= 200 Then
-                    gWork.DrawImage(Me.PicJikiSelect02.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
+                    gWork.DrawImage(Me.PicJikiSelect02.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), FieldWidth - 64 * (m_GameTime - 181), FieldHeight - 36 * (m_GameTime - 181))
                 End If
             End If
             ' This is drawn on every intro frame whatever m_Jiki_No is, and after the ship image

@@ -90,7 +90,7 @@ Partial Public Class Form1
             Dim B As Graphics
 
             B = Graphics.FromImage(CanvasWork)
-            B.FillRectangle(Brushes.Black, CInt(0), CInt(0), CInt(B1280), CInt(B480))
+            B.FillRectangle(Brushes.Black, CInt(0), CInt(0), CInt(B1280), CInt(FieldHeight))
             B.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1164 Then
@@ -110,7 +110,7 @@ Partial Public Class Form1
         If m_GameTime >= -1163 And m_GameTime <= -1100 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
-            B.DrawImage(Img00, CInt(320), CInt(0), CInt(B270), CInt(B480))
+            B.DrawImage(Img00, CInt(320), CInt(0), CInt(FieldWidth), CInt(FieldHeight))
             B.Dispose()
         End If
         If m_GameTime >= -1099 And m_GameTime <= -1050 Then
@@ -118,13 +118,13 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             ' Shrinks 12.8 by 14.4 per tick about the centre of the still rectangle, over ticks
             ' -1099 to -1050. From then until -1000 only Img02 is drawn.
-            B.DrawImage(Img00, CInt(320 + 6.4 * (m_GameTime + 1099)), CInt(7.2 * (m_GameTime + 1099)), CInt(B270 - 12.8 * (m_GameTime + 1099)), CInt(B480 - 14.4 * (m_GameTime + 1099)))
+            B.DrawImage(Img00, CInt(320 + 6.4 * (m_GameTime + 1099)), CInt(7.2 * (m_GameTime + 1099)), CInt(FieldWidth - 12.8 * (m_GameTime + 1099)), CInt(FieldHeight - 14.4 * (m_GameTime + 1099)))
             B.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
-            B.DrawImage(Img02, CInt(320), CInt(0), CInt(B270), CInt(B480))
+            B.DrawImage(Img02, CInt(320), CInt(0), CInt(FieldWidth), CInt(FieldHeight))
             B.Dispose()
         End If
         ' Ends the title. The next tick sees 1, so InitBack0_0_0 and InitData1_1 run before the
@@ -135,21 +135,21 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Copies only the two side strips of the wallpaper, using identical source and destination
-    ''' rectangles. The centre column from WG to WG+B270 is left as drawn.
+    ''' rectangles. The centre column from WG to WG+FieldWidth is left as drawn.
     ''' </summary>
     Public Sub DisplayTitle00_Kabegami00(CanvasWork As Bitmap, Img00 As Image)
         Dim B As Graphics
         B = Graphics.FromImage(CanvasWork)
-        B.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        B.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, FieldHeight)), New Rectangle(New Point(0, 0), New Size(WG, FieldHeight)), GraphicsUnit.Pixel)
         B.Dispose()
         B = Graphics.FromImage(CanvasWork)
-        B.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        B.DrawImage(Img00, New Rectangle(New Point(WG + FieldWidth, 0), New Size(WG, FieldHeight)), New Rectangle(New Point(WG + FieldWidth, 0), New Size(WG, FieldHeight)), GraphicsUnit.Pixel)
         B.Dispose()
     End Sub
     ''' <summary>
     ''' Drawn after all play content each tick, so these strips hide anything that runs past the
     ''' centre column. The black variant uses fixed strips at 0–320 and 960–1280 rather than WG and
-    ''' B270.
+    ''' FieldWidth.
     ''' </summary>
     Public Sub DisplayKabegami0_0(CanvasWork As Bitmap)
         If m_Kabegami00_On = 1 Then
@@ -157,10 +157,10 @@ Partial Public Class Form1
         Else
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
-            B.FillRectangle(Brushes.Black, 0, 0, CInt(320), CInt(B480))
+            B.FillRectangle(Brushes.Black, 0, 0, CInt(320), CInt(FieldHeight))
             B.Dispose()
             B = Graphics.FromImage(CanvasWork)
-            B.FillRectangle(Brushes.Black, 960, 0, CInt(320), CInt(B480))
+            B.FillRectangle(Brushes.Black, 960, 0, CInt(320), CInt(FieldHeight))
             B.Dispose()
         End If
     End Sub
@@ -270,7 +270,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Dim CanvasWork As Bitmap
-        CanvasWork = New Bitmap(B1280, B480)
+        CanvasWork = New Bitmap(B1280, FieldHeight)
         ' Checked before the increment, so initialisation runs exactly once after each reset to 1.
         If m_GameTime = 1 Then
             InitBack0_0_0()

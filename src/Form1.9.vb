@@ -88,8 +88,8 @@ Partial Public Class Form1
                 ' The kill box is the field widened by 100 on every side. Leaving it parks the
                 ' particle at the init position and frees the slot. Spawning for this slot already
                 ' ran above, so a freed slot can refill only on the next call.
-                If ch_Jiki1_1_Bakuhatuen1_1_0_x(t) <= -100 + WG Or ch_Jiki1_1_Bakuhatuen1_1_0_x(t) >= B270 + 100 + WG Or
-                    ch_Jiki1_1_Bakuhatuen1_1_0_y(t) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(t) >= B480 + 100 Then
+                If ch_Jiki1_1_Bakuhatuen1_1_0_x(t) <= -100 + WG Or ch_Jiki1_1_Bakuhatuen1_1_0_x(t) >= FieldWidth + 100 + WG Or
+                    ch_Jiki1_1_Bakuhatuen1_1_0_y(t) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(t) >= FieldHeight + 100 Then
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(t) = -2550
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(t) = -3550
                     ch_Jiki1_1_Bakuhatuen1_1_0_active(t) = 0
@@ -184,9 +184,9 @@ Partial Public Class Form1
 
         ' Slots 0 to 64 are reset, so each enemy array needs at least 65 elements.
         For t As Integer = 0 To 64
-            ' "/" yields a Double that is rounded to even when stored as Integer. With B270 = 270
+            ' "/" yields a Double that is rounded to even when stored as Integer. With FieldWidth = 270
             ' this gives 120 + WG; with 271, 120.5 rounds to 120.
-            ch_Teki1_1_Px(t) = (B270 - 30) / 2 + WG
+            ch_Teki1_1_Px(t) = (FieldWidth - 30) / 2 + WG
             ' -8550 keeps free slots far above the visible field.
             ch_Teki1_1_Py(t) = -8550
             ch_Teki1_1_Dx(t) = 0

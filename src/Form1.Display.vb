@@ -219,9 +219,9 @@ Partial Public Class Form1
             ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 51, 50, 50)
 
             ' The muzzle flash is raised by a random 0 to 11 pixels (Rnd.Next(12)) each frame only
-            ' while Py lies between 80 and B480 - 100 inclusive. Outside that band it is drawn at
+            ' while Py lies between 80 and FieldHeight - 100 inclusive. Outside that band it is drawn at
             ' rest and Rnd is not called.
-            If 80 <= ch_Teki1_1_Py(ti1_1) And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+            If 80 <= ch_Teki1_1_Py(ti1_1) And ch_Teki1_1_Py(ti1_1) <= FieldHeight - 100 Then
                 ' The flash uses the same Graphics and transform as the turret, so it turns with
                 ' it. Its x + 9 plus half of its 32-pixel width lands on the turret's centre line.
                 .DrawImage(PicSt2_Fbs0_15_Hou00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 45 + 9), _
@@ -249,7 +249,7 @@ Partial Public Class Form1
             .DrawImage(PicSzak2_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 45), _
             ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 51, 50, 50)
 
-            If 80 <= ch_Teki1_1_Py(ti1_1) And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+            If 80 <= ch_Teki1_1_Py(ti1_1) And ch_Teki1_1_Py(ti1_1) <= FieldHeight - 100 Then
                 .DrawImage(PicSt2_Fbs0_15_Hou00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1) + 45 + 9), _
                 ch_Teki1_1_Py(ti1_1) - 5 - 36 - 140 + 40 - 4 * ch_Teki1_1_Rt1_3(ti1_1) - 53 + 51 + 32 - Rnd.Next(12), 32, 48)
             Else

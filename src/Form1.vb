@@ -60,8 +60,8 @@ Partial Public Class Form1
     Public WG1366 As Integer = 1366
     Public HG768 As Integer = 768
     Public B1280 As Integer = 1280
-    Public B270 As Integer = 640
-    Public B480 As Integer = 720
+    Public FieldWidth As Integer = 640
+    Public FieldHeight As Integer = 720
     ''' <summary>
     ''' The ch_Back Dx initializers below read WG. Initializers run in source order, so WG must stay
     ''' declared above them; one placed before WG would copy 0.
