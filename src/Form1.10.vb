@@ -136,10 +136,8 @@ Partial Public Class Form1
             '弾移動
             '********************************************************************************
 
-            If ti1_1 >= 170 And ti1_1 <= 178 Or ti1_1 >= ch_Jiki1_1_Shot1_1_MAX And ti1_1 <= 187 Or ti1_1 >= 188 And ti1_1 <= 196 Or ti1_1 >= 197 And ti1_1 <= 205 Or ti1_1 >= 206 And ti1_1 <= 214 Or ti1_1 >= 215 And ti1_1 <= 223 Or ti1_1 >= 224 And ti1_1 <= 232 Or ti1_1 >= 233 And ti1_1 <= 241 Or ti1_1 >= 242 And ti1_1 <= 250 Or ti1_1 >= 251 And ti1_1 <= 259 Then
-                ' Plain straight-line bullets: a fixed Dx, Dy step each frame. The second
-                ' sub-range starts at ch_Jiki1_1_Shot1_1_MAX, so changing that value changes which
-                ' slots move here.
+            If ti1_1 >= 170 And ti1_1 <= 178 Or ti1_1 >= 179 And ti1_1 <= 187 Or ti1_1 >= 188 And ti1_1 <= 196 Or ti1_1 >= 197 And ti1_1 <= 205 Or ti1_1 >= 206 And ti1_1 <= 214 Or ti1_1 >= 215 And ti1_1 <= 223 Or ti1_1 >= 224 And ti1_1 <= 232 Or ti1_1 >= 233 And ti1_1 <= 241 Or ti1_1 >= 242 And ti1_1 <= 250 Or ti1_1 >= 251 And ti1_1 <= 259 Then
+                ' Plain straight-line bullets: a fixed Dx, Dy step each frame.
                 ch_Teki1_1_Px(ti1_1) += ch_Teki1_1_Dx(ti1_1)
                 ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
             End If

@@ -134,7 +134,7 @@ Partial Public Class Form1
                         If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = (3 * Math.PI / 2) + (0 * Math.PI / 20)
                         If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = 4.572762640225144
                         If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = 4.852015320544236
-                        If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = 4.4331363000655974
+                        If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = 4.4331363000655974
                         If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = 4.991641660703783
                     End If
                 End If

@@ -44,14 +44,14 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 + 21 - 13 + 80
                         '===============
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         '=== 20160321 ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 5 + 20 _
                                                                               + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) + 2.7 * ch_Teki1_1_Rt1_3(Kazu0) + 20
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 + 21 - 13 + 80
                         '===============
                     End If
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         '=== 20160321 ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 5 - 20 _
                                                                               - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 2.7 * ch_Teki1_1_Rt1_3(Kazu0) + 20
@@ -85,10 +85,10 @@ Partial Public Class Form1
                     If Kazu1 >= 40 And Kazu1 <= 59 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 128
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 60
                     End If
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 52
                     End If
                     If Kazu1 >= 100 And Kazu1 <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
@@ -126,7 +126,7 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 + 21 - 13 + 11 + 40
                         '======================
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 _
                                                                           + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) + 2.7 * ch_Teki1_1_Rt1_3(Kazu0) _
@@ -135,7 +135,7 @@ Partial Public Class Form1
                         '======================
                     End If
 
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 _
                                                                           - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 2.7 * ch_Teki1_1_Rt1_3(Kazu0) _
@@ -167,10 +167,10 @@ Partial Public Class Form1
                     If Kazu1 >= 40 And Kazu1 <= 59 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 128
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 60
                     End If
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 52
                     End If
                     If Kazu1 >= 100 And Kazu1 <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
@@ -203,14 +203,14 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 14 - 87 - 68 + 150
                         '======================
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 _
                                                                           + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 4.2 * ch_Teki1_1_Rt1_3(Kazu0) + 40
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 14 - 87 - 68 + 150
                         '======================
                     End If
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 _
                                                                           - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 4.2 * ch_Teki1_1_Rt1_3(Kazu0) + 40
@@ -240,10 +240,10 @@ Partial Public Class Form1
                     If Kazu1 >= 40 And Kazu1 <= 59 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 128
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 60
                     End If
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 52
                     End If
                     If Kazu1 >= 100 And Kazu1 <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
@@ -280,14 +280,14 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 33
                         '================
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 36
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 33
                         '================
                     End If
 
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 36
                         ch_Teki1_1_CLR_V6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 33
@@ -315,10 +315,10 @@ Partial Public Class Form1
                     If Kazu1 >= 40 And Kazu1 <= 59 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 128
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 60
                     End If
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 52
                     End If
                     If Kazu1 >= 100 And Kazu1 <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
@@ -355,7 +355,7 @@ Partial Public Class Form1
                                                                           + 4 * ch_Teki1_1_Rt1_3(Kazu0) + 200
                         '===================================
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 + 50 _
                                                                           + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 50
@@ -364,7 +364,7 @@ Partial Public Class Form1
                         '===================================
                     End If
 
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         '=== 20160321 Change ===
                         ch_Teki1_1_CLR_V6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 - 50 _
                                                                           - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 50
@@ -398,10 +398,10 @@ Partial Public Class Form1
                     If Kazu1 >= 40 And Kazu1 <= 59 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 98
                     End If
-                    If Kazu1 >= 60 And Kazu1 <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                    If Kazu1 >= 60 And Kazu1 <= 79 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 90
                     End If
-                    If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                    If Kazu1 >= 80 And Kazu1 <= 99 Then
                         ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 2 * Math.PI / 360 * 82
                     End If
                     If Kazu1 >= 100 And Kazu1 <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then

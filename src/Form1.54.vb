@@ -75,7 +75,7 @@ Partial Public Class Form1
 
                             ' The band edges come from the V4 and V5 constants. Changing those
                             ' constants moves shots between bands or leaves some with no band.
-                            If (i >= 60) And (i <= ch_Teki1_1_C_V4_Val0_0_0_MAX) Then
+                            If (i >= 60) And (i <= 79) Then
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 1) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 3) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) = 80 * Math.PI / 180
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 4) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 13) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) -= 6 * Math.PI / 360
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 14) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 300) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) += 1.3 * Math.PI / 180
@@ -84,7 +84,7 @@ Partial Public Class Form1
 
                             ' Shots 80-99 start at 110 degrees and turn upward first. Shots
                             ' 100-119 start at 70 degrees and mirror them.
-                            If (i >= 80) And (i <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                            If (i >= 80) And (i <= 99) Then
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 1) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 3) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) = 110 * Math.PI / 180
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 4) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 13) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) += 6 * Math.PI / 360
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 14) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 300) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) -= 1.3 * Math.PI / 180
@@ -128,14 +128,14 @@ Partial Public Class Form1
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 301) Then ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) = 0
                             End If
 
-                            If (i >= 60) And (i <= ch_Teki1_1_C_V4_Val0_0_0_MAX) Then
+                            If (i >= 60) And (i <= 79) Then
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 1) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 3) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) = 80 * Math.PI / 180
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 4) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 13) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) -= 6 * Math.PI / 360
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 14) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 300) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) += 1.3 * Math.PI / 180
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 301) Then ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) = 0
                             End If
 
-                            If (i >= 80) And (i <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                            If (i >= 80) And (i <= 99) Then
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 1) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 3) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) = 110 * Math.PI / 180
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 4) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 13) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) += 6 * Math.PI / 360
                                 If (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) >= 14) And (ch_Teki1_1_CLR_V6_Val0_0_0_drt(j, i) <= 300) Then ch_Teki1_1_CLR_V6_Val0_0_0_dr(j, i) -= 1.3 * Math.PI / 180

@@ -21,7 +21,7 @@ Partial Public Class Form1
                 If (Kazu0 >= 38 And Kazu0 <= 41) Then
 
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
 
                         ch_Teki1_1_CLR_V10_Val0_0_0_x(Kazu0, Kazu1) = _
                             ch_Teki1_1_Px(Kazu0) - 55 - 70 _
@@ -69,7 +69,7 @@ Partial Public Class Form1
 
                 If (Kazu0 >= 39 And Kazu0 <= 43) Then
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
 
                         ' Left point sits on a 240 radius circle at 90+Rt1_10 degrees, and the
                         ' right point at 90-Rt1_10 degrees. For Rt1_10 = 30, the left gets cos 120
@@ -103,7 +103,7 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V10_Val0_0_0_dy(Kazu0, Kazu1) = 14
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
                         ' The heading uses the same angle as the start point, so each particle
                         ' moves outward along its own radius.
                         ch_Teki1_1_CLR_V10_Val0_0_0_dr(Kazu0, Kazu1) = (90 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0R
@@ -120,7 +120,7 @@ Partial Public Class Form1
 
                 If (Kazu0 >= 20 And Kazu0 <= 23) Then
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
 
                         ' Left x is Px-20-Rt1_2 and right x is Px+50+Rt1_2, mirrored about Px+15.
                         ch_Teki1_1_CLR_V10_Val0_0_0_x(Kazu0, Kazu1) = _
@@ -153,7 +153,7 @@ Partial Public Class Form1
                 End If
 
                 If (Kazu0 = 56) Then
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
 
                         ' Radius 200 at 90+2*Rt1_2 degrees for the left and 90-2*Rt1_2 for the
                         ' right. The angle grows twice as fast as Rt1_2.
@@ -185,7 +185,7 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V10_Val0_0_0_dy(Kazu0, Kazu1) = 14
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
                         ch_Teki1_1_CLR_V10_Val0_0_0_dr(Kazu0, Kazu1) = _
                             (90 + 2 * ch_Teki1_1_Rt1_2(Kazu0)) * Math.PI / 180.0R
                     End If
@@ -202,7 +202,7 @@ Partial Public Class Form1
 
                 If (Kazu0 >= 24 And Kazu0 <= 28) Then
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
 
                         ' In this group the left side uses 90-2*Rt1_3 and the right uses
                         ' 90+2*Rt1_3, the reverse of the sign order in the other circle cases.
@@ -233,7 +233,7 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V10_Val0_0_0_dy(Kazu0, Kazu1) = 14
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
                         ' Each heading matches the angle of its own side's start point.
                         ch_Teki1_1_CLR_V10_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 2 * ch_Teki1_1_Rt1_3(Kazu0)) * Math.PI / 180.0R
                     End If
@@ -246,7 +246,7 @@ Partial Public Class Form1
 
                 If (Kazu0 = 36) Then
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
 
                         ' Left x is Px-35 minus the part terms and right x is Px+65 plus them,
                         ' mirrored about Px+15.
@@ -275,7 +275,7 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V10_Val0_0_0_dy(Kazu0, Kazu1) = 14
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 99) Then
                         ' Both halves head at 90 degrees regardless of the part values.
                         ch_Teki1_1_CLR_V10_Val0_0_0_dr(Kazu0, Kazu1) = Math.PI / 2.0R
                     End If

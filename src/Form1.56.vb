@@ -64,21 +64,21 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 114度
-						If j >= 60 And j <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+						If j >= 60 And j <= 79 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 114 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 3 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1.3 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 122度
-						If j >= 80 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+						If j >= 80 And j <= 99 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 122 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 3 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1.3 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 90度
-						If j >= 100 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+						If j >= 100 And j <= 119 Then
 							' These bands turn with -=, the mirror of the earlier bands, so the
 							' two halves of the star curl in opposite directions.
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 90 * RAD
@@ -101,7 +101,7 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 66度
-						If j >= 160 And j <= ch_Jiki1_1_Shot1_1_MAX Then
+						If j >= 160 And j <= 179 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 66 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 3 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1.3 * RAD
@@ -148,21 +148,21 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 114度
-						If j >= 60 And j <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+						If j >= 60 And j <= 79 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 114 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 122度
-						If j >= 80 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+						If j >= 80 And j <= 99 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 122 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 90度
-						If j >= 100 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+						If j >= 100 And j <= 119 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 90 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
@@ -183,7 +183,7 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 66度
-						If j >= 160 And j <= ch_Jiki1_1_Shot1_1_MAX Then
+						If j >= 160 And j <= 179 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 66 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
@@ -228,21 +228,21 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 94度
-						If j >= 60 And j <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+						If j >= 60 And j <= 79 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 94 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 102度
-						If j >= 80 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+						If j >= 80 And j <= 99 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 102 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) -= 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 110度
-						If j >= 100 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+						If j >= 100 And j <= 119 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 110 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
@@ -263,7 +263,7 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 86度
-						If j >= 160 And j <= ch_Jiki1_1_Shot1_1_MAX Then
+						If j >= 160 And j <= 179 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 3 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 86 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 4 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 13 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) += 1 * RAD
@@ -301,17 +301,17 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 106度
-						If j >= 60 And j <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+						If j >= 60 And j <= 79 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 106 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 106度
-						If j >= 80 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+						If j >= 80 And j <= 99 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 106 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 90度
-						If j >= 100 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+						If j >= 100 And j <= 119 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 90 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
@@ -326,7 +326,7 @@ Partial Public Class Form1
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If
 						'星形 74度
-						If j >= 160 And j <= ch_Jiki1_1_Shot1_1_MAX Then
+						If j >= 160 And j <= 179 Then
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) <= 300 Then ch_Teki1_1_CLR_V10_Val0_0_0_dr(i, j) = 74 * RAD
 							If ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) >= 301 Then ch_Teki1_1_CLR_V10_Val0_0_0_drt(i, j) = 0
 						End If

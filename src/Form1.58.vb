@@ -96,11 +96,10 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        ' This band's upper limit is ch_Teki1_1_C_V4_Val0_0_0_MAX, not 79. Slots
-                        ' between that value and 79 fall in no band. A slot that is also inside a
-                        ' later band runs both blocks in the order written, so the later start
-                        ' angle wins on frames 1 to 3 and both turns are added on later frames.
-                        If j >= 60 And j <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        ' A slot that is also inside a later band runs both blocks in the order
+                        ' written, so the later start angle wins on frames 1 to 3 and both turns
+                        ' are added on later frames.
+                        If j >= 60 And j <= 79 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) + (Pi / 180) * 24
                             End If
@@ -114,9 +113,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        ' The upper limit comes from ch_Teki1_1_C_V5_Val0_0_0_MAX, and the same
-                        ' overlap rule as band 60 applies.
-                        If j >= 80 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        ' The same overlap rule as band 60 applies.
+                        If j >= 80 And j <= 99 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) + (Pi / 180) * 32
                             End If
@@ -130,9 +128,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        ' The upper limit comes from ch_Teki1_1_CLR_V6_Val0_0_0_MAX, and the same
-                        ' overlap rule as band 60 applies.
-                        If j >= 100 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        ' The same overlap rule as band 60 applies.
+                        If j >= 100 And j <= 119 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) + (Pi / 180) * 40
                             End If
@@ -179,10 +176,9 @@ Partial Public Class Form1
                             End If
                         End If 'ほぼ自機外し
                         ' From 160 on, start angles drop 8 degrees per band (82, 74, 66, 58, 50
-                        ' and 42) and keep turning downward, mirroring bands 20 to 139. The upper
-                        ' limit here comes from ch_Jiki1_1_Shot1_1_MAX, and the same overlap rule
-                        ' as band 60 applies.
-                        If j >= 160 And j <= ch_Jiki1_1_Shot1_1_MAX Then
+                        ' and 42) and keep turning downward, mirroring bands 20 to 139. The same
+                        ' overlap rule as band 60 applies.
+                        If j >= 160 And j <= 179 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) - (Pi / 180) * 8
                             End If
@@ -196,9 +192,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If 'ほぼ自機外し
-                        ' The upper limit comes from ch_Teki1_1_CLR_V10_Val0_0_0_MAX, and the same
-                        ' overlap rule as band 60 applies.
-                        If j >= 180 And j <= ch_Teki1_1_CLR_V10_Val0_0_0_MAX Then
+                        ' The same overlap rule as band 60 applies.
+                        If j >= 180 And j <= 199 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) - (Pi / 180) * 16
                             End If
@@ -327,7 +322,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        If j >= 60 And j <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If j >= 60 And j <= 79 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = (Pi / 180) * 54
                             End If
@@ -341,7 +336,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        If j >= 80 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If j >= 80 And j <= 99 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = (Pi / 180) * 86
                             End If
@@ -355,7 +350,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        If j >= 100 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If j >= 100 And j <= 119 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = (Pi / 180) * 46
                             End If
@@ -400,7 +395,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If 'ほぼ自機外し
-                        If j >= 160 And j <= ch_Jiki1_1_Shot1_1_MAX Then
+                        If j >= 160 And j <= 179 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = (Pi / 180) * 102
                             End If
@@ -414,7 +409,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If 'ほぼ自機外し
-                        If j >= 180 And j <= ch_Teki1_1_CLR_V10_Val0_0_0_MAX Then
+                        If j >= 180 And j <= 199 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = (Pi / 180) * 118
                             End If
@@ -533,7 +528,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        If j >= 60 And j <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If j >= 60 And j <= 79 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) - (Pi / 180) * 16
                             End If
@@ -547,7 +542,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        If j >= 80 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If j >= 80 And j <= 99 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) + (Pi / 180) * 16
                             End If
@@ -561,7 +556,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If
-                        If j >= 100 And j <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If j >= 100 And j <= 119 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) - (Pi / 180) * 24
                             End If
@@ -603,7 +598,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If 'ほぼ自機外し
-                        If j >= 160 And j <= ch_Jiki1_1_Shot1_1_MAX Then
+                        If j >= 160 And j <= 179 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) - (Pi / 180) * 8
                             End If
@@ -617,7 +612,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) = 0
                             End If
                         End If 'ほぼ自機外し
-                        If j >= 180 And j <= ch_Teki1_1_CLR_V10_Val0_0_0_MAX Then
+                        If j >= 180 And j <= 199 Then
                             If ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) >= 1 And ch_Teki1_1_CLR_V14_Val0_0_0_drt(i, j) <= 3 Then
                                 ch_Teki1_1_CLR_V14_Val0_0_0_dr(i, j) = ((Pi / 180) * 90) + (Pi / 180) * 8
                             End If

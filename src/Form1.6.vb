@@ -121,15 +121,15 @@ Partial Public Class Form1
                 ' The upper bounds of the 60–79, 80–99 and 100–119 groups come from the target
                 ' constants. They must stay 79, 99 and 119, or groups overlap or some slots keep
                 ' their previous position.
-                If (m_Suu >= 60 And m_Suu <= ch_Teki1_1_C_V4_Val0_0_0_MAX) Then
+                If (m_Suu >= 60 And m_Suu <= 79) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = (ch_Jiki1_1_Px + 25) - 16
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Py - 2
                 End If
-                If (m_Suu >= 80 And m_Suu <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                If (m_Suu >= 80 And m_Suu <= 99) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = (ch_Jiki1_1_Px + 25) + 16
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Py - 2
                 End If
-                If (m_Suu >= 100 And m_Suu <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX) Then
+                If (m_Suu >= 100 And m_Suu <= 119) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = (ch_Jiki1_1_Px + 25) - 16
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Py - 2
                 End If
@@ -185,18 +185,18 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = (ch_Jiki1_1_Px + 25) + 16
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Py + 4
                 End If
-                If (m_Suu >= 60 And m_Suu <= ch_Teki1_1_C_V4_Val0_0_0_MAX) Then
+                If (m_Suu >= 60 And m_Suu <= 79) Then
                     ' Options sit at -5550,-6550 from InitJiki1_1_Op1_1 until something moves
                     ' them. If the options are not placed first, these shots start far outside the
                     ' form.
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Op1_1_Px(0)
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Op1_1_Py(0) - 2
                 End If
-                If (m_Suu >= 80 And m_Suu <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                If (m_Suu >= 80 And m_Suu <= 99) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Op1_1_Px(1)
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Op1_1_Py(1) - 2
                 End If
-                If (m_Suu >= 100 And m_Suu <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX) Then
+                If (m_Suu >= 100 And m_Suu <= 119) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Op1_1_Px(0)
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Op1_1_Py(0) - 2
                 End If
@@ -249,15 +249,15 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Op1_1_Px(1)
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Op1_1_Py(1) - 2
                 End If
-                If (m_Suu >= 60 And m_Suu <= ch_Teki1_1_C_V4_Val0_0_0_MAX) Then
+                If (m_Suu >= 60 And m_Suu <= 79) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Op1_1_Px(0)
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Op1_1_Py(0) - 2
                 End If
-                If (m_Suu >= 80 And m_Suu <= ch_Teki1_1_C_V5_Val0_0_0_MAX) Then
+                If (m_Suu >= 80 And m_Suu <= 99) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Op1_1_Px(1)
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Op1_1_Py(1) - 2
                 End If
-                If (m_Suu >= 100 And m_Suu <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX) Then
+                If (m_Suu >= 100 And m_Suu <= 119) Then
                     ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Op1_1_Px(0)
                     ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Op1_1_Py(0) - 2
                 End If

@@ -47,19 +47,17 @@ Partial Public Class Form1
                         If p >= 40 And p <= 59 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 276 * Math.PI / 180
                         End If
-                        ' The upper bounds of this group and the next two come from
-                        ' ch_Teki1_1_C_V4_Val0_0_0_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX and
-                        ' ch_Teki1_1_CLR_V6_Val0_0_0_MAX rather than from a literal. Every group
-                        ' is a separate If, not ElseIf. Where a bound lets two ranges overlap,
-                        ' both blocks run for that slot and the later assignment wins. In the
-                        ' curving groups of ship 1, each block would also advance Drt again.
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        ' Every group is a separate If, not ElseIf. Where a bound lets two
+                        ' ranges overlap, both blocks run for that slot and the later assignment
+                        ' wins. In the curving groups of ship 1, each block would also advance Drt
+                        ' again.
+                        If p >= 60 And p <= 79 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 258 * Math.PI / 180
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 282 * Math.PI / 180
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 250 * Math.PI / 180
                         End If
                         If p >= 120 And p <= 139 Then
@@ -84,13 +82,13 @@ Partial Public Class Form1
                         If p >= 40 And p <= 59 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 276 * Math.PI / 180
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 258 * Math.PI / 180
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 282 * Math.PI / 180
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 250 * Math.PI / 180
                         End If
                         If p >= 120 And p <= 139 Then
@@ -156,15 +154,15 @@ Partial Public Class Form1
                         If p >= 40 And p <= 59 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 276 * Math.PI / 180
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 258 * Math.PI / 180
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             ch_Jiki1_1_Shot1_1_Dr(p) = 282 * Math.PI / 180
                         End If
                         ' Slots 100–119 start at 140° for frames 1–4. They turn +18° on frames
                         ' 5–12 (8 × 18 = 144°) to reach 284°, then keep turning +1° per frame.
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             ch_Jiki1_1_Shot1_1_Drt(p) += 1
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 140 * Math.PI / 180
@@ -245,7 +243,7 @@ Partial Public Class Form1
                         ' Slots 60–79 swing shorter and sharper: 150° for frames 1–4, then +27° on
                         ' frames 5–9 (5 × 27 = 135°) to reach 285°, then +1° per frame from frame
                         ' 10.
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             ch_Jiki1_1_Shot1_1_Drt(p) += 1
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 150 * Math.PI / 180
@@ -262,7 +260,7 @@ Partial Public Class Form1
                         End If
                         ' Mirror of slots 60–79: 30°, then −135° to −105° (255°), then −1° per
                         ' frame.
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             ch_Jiki1_1_Shot1_1_Drt(p) += 1
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 30 * Math.PI / 180
@@ -277,7 +275,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             ch_Jiki1_1_Shot1_1_Drt(p) += 1
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 140 * Math.PI / 180
@@ -380,7 +378,7 @@ Partial Public Class Form1
                         End If
                         ' From here on, level 7 reuses the 150°/30°, 140°/40° and 130°/50° curls
                         ' of levels 5 and 6.
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             ch_Jiki1_1_Shot1_1_Drt(p) += 1
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 150 * Math.PI / 180
@@ -395,7 +393,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             ch_Jiki1_1_Shot1_1_Drt(p) += 1
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 30 * Math.PI / 180
@@ -410,7 +408,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             ch_Jiki1_1_Shot1_1_Drt(p) += 1
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 140 * Math.PI / 180
@@ -523,7 +521,7 @@ Partial Public Class Form1
                         End If
                         ' The outer groups drift twice as fast. Slots 60–79 start at 264° and lose
                         ' 2° per frame from frame 5, reaching 264 − 2 × 10 = 244° by frame 14.
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 264 * Math.PI / 180
                             End If
@@ -538,7 +536,7 @@ Partial Public Class Form1
                             End If
                         End If
                         ' Mirror of slots 60–79: 276°, then +2° per frame, 296° by frame 14.
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 276 * Math.PI / 180
                             End If
@@ -553,7 +551,7 @@ Partial Public Class Form1
                             End If
                         End If
                         ' 258°, then −2° per frame, 238° by frame 14.
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 258 * Math.PI / 180
                             End If
@@ -649,7 +647,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 264 * Math.PI / 180
                             End If
@@ -663,7 +661,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 276 * Math.PI / 180
                             End If
@@ -677,7 +675,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 258 * Math.PI / 180
                             End If
@@ -768,7 +766,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 264 * Math.PI / 180
                             End If
@@ -782,7 +780,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 276 * Math.PI / 180
                             End If
@@ -796,7 +794,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 140 * Math.PI / 180
                             End If
@@ -887,7 +885,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 150 * Math.PI / 180
                             End If
@@ -901,7 +899,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 30 * Math.PI / 180
                             End If
@@ -915,7 +913,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 140 * Math.PI / 180
                             End If
@@ -1012,7 +1010,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 150 * Math.PI / 180
                             End If
@@ -1026,7 +1024,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 30 * Math.PI / 180
                             End If
@@ -1040,7 +1038,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 140 * Math.PI / 180
                             End If
@@ -1146,7 +1144,7 @@ Partial Public Class Form1
                         End If
                         ' 262°, then −4° × 8 to 230° by frame 12, then +5° per frame, reaching
                         ' 270° (straight up) on frame 20 (230 + 8 × 5).
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 262 * Math.PI / 180
                             End If
@@ -1162,7 +1160,7 @@ Partial Public Class Form1
                         End If
                         ' Mirror of slots 60–79: 278°, then 310° by frame 12, then 270° on frame
                         ' 20 (310 − 40).
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 278 * Math.PI / 180
                             End If
@@ -1177,7 +1175,7 @@ Partial Public Class Form1
                             End If
                         End If
                         ' 254°, then 222° by frame 12, then 262° on frame 20.
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 254 * Math.PI / 180
                             End If
@@ -1271,7 +1269,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 262 * Math.PI / 180
                             End If
@@ -1285,7 +1283,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 278 * Math.PI / 180
                             End If
@@ -1299,7 +1297,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 254 * Math.PI / 180
                             End If
@@ -1397,7 +1395,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 262 * Math.PI / 180
                             End If
@@ -1411,7 +1409,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) >= 1 And ch_Jiki1_1_Shot1_1_Drt(p) <= 4 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 278 * Math.PI / 180
                             End If
@@ -1427,7 +1425,7 @@ Partial Public Class Form1
                         End If
                         ' 90° on frame 1, then +23° on frames 2–9 (8 × 23 = 184°) to 274°, then
                         ' +2° per frame from frame 10.
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) = 1 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 90 * Math.PI / 180
                             End If
@@ -1523,7 +1521,7 @@ Partial Public Class Form1
                         End If
                         ' 90°, then +36° on frames 2–6 (5 × 36 = 180°), so the shot points
                         ' straight up on frame 6, then turns +2° per frame from frame 7.
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) = 1 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 90 * Math.PI / 180
                             End If
@@ -1539,7 +1537,7 @@ Partial Public Class Form1
                         End If
                         ' Mirror of slots 60–79: 90° − 180° = −90°, straight up on frame 6, then
                         ' −2° per frame.
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) = 1 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 90 * Math.PI / 180
                             End If
@@ -1554,7 +1552,7 @@ Partial Public Class Form1
                             End If
                         End If
                         ' Same 23° loop as slots 100–119 at level 5.
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) = 1 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 90 * Math.PI / 180
                             End If
@@ -1647,7 +1645,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 60 And p <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If p >= 60 And p <= 79 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) = 1 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 90 * Math.PI / 180
                             End If
@@ -1661,7 +1659,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 80 And p <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then
+                        If p >= 80 And p <= 99 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) = 1 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 90 * Math.PI / 180
                             End If
@@ -1675,7 +1673,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Drt(p) = 0
                             End If
                         End If
-                        If p >= 100 And p <= ch_Teki1_1_CLR_V6_Val0_0_0_MAX Then
+                        If p >= 100 And p <= 119 Then
                             If ch_Jiki1_1_Shot1_1_Drt(p) = 1 Then
                                 ch_Jiki1_1_Shot1_1_Dr(p) = 90 * Math.PI / 180
                             End If

@@ -30,11 +30,10 @@ Partial Public Class Form1
                     ' another, 3 and 6 a third. Any other number draws nothing and leaves Stf set.
                     If (ch_Jiki1_1_Shot1_1_No = 1 Or ch_Jiki1_1_Shot1_1_No = 4 Or ch_Jiki1_1_Shot1_1_No = 7) Then
                         ' The slot index picks the sprite size. Slots 0 to 19 are 42x48, drawn at
-                        ' Px-21, Py-24 so the image is centred on the pivot. Slots 20 up to
-                        ' ch_Teki1_1_C_V5_Val0_0_0_MAX are 26x40, and slots 100 up to MAX are
-                        ' 10x40.
+                        ' Px-21, Py-24 so the image is centred on the pivot. Slots 20 to 99
+                        ' are 26x40, and slots 100 up to MAX are 10x40.
                         If j >= 0 And j <= 19 Then g1_1.DrawImage(PicJ1_Shot0_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 21), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 24), 42, 48)
-                        If j >= 20 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g1_1.DrawImage(PicJ1_Shot0_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
+                        If j >= 20 And j <= 99 Then g1_1.DrawImage(PicJ1_Shot0_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g1_1.DrawImage(PicJ1_Shot0_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 10, 40)
                         ' The flash goes through gWork, which has no transform, so it stays upright
                         ' at the ship's position rather than the shot's. Clearing Stf straight
@@ -46,7 +45,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 2 Or ch_Jiki1_1_Shot1_1_No = 5 Then
                         If j >= 0 And j <= 19 Then g1_1.DrawImage(PicJ1_Shot1_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 21), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 24), 42, 48)
-                        If j >= 20 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g1_1.DrawImage(PicJ1_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
+                        If j >= 20 And j <= 99 Then g1_1.DrawImage(PicJ1_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g1_1.DrawImage(PicJ1_Shot1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 10, 40)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
                             gWork.DrawImage(PicJ1_Shot1_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
@@ -55,7 +54,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 3 Or ch_Jiki1_1_Shot1_1_No = 6 Then
                         If j >= 0 And j <= 19 Then g1_1.DrawImage(PicJ1_Shot2_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 21), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 24), 42, 48)
-                        If j >= 20 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g1_1.DrawImage(PicJ1_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
+                        If j >= 20 And j <= 99 Then g1_1.DrawImage(PicJ1_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 26, 40)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g1_1.DrawImage(PicJ1_Shot2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 20), 10, 40)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
                             gWork.DrawImage(PicJ1_Shot2_0_Stf00.Image, ch_Jiki1_1_Px - 20, ch_Jiki1_1_Py - 40, 90, 52)
@@ -129,11 +128,11 @@ Partial Public Class Form1
                     Dim g3_1 As Graphics = Graphics.FromImage(CanvasWork)
                     g3_1.Transform = myMatrix3_1
                     If (ch_Jiki1_1_Shot1_1_No = 1 Or ch_Jiki1_1_Shot1_1_No = 4 Or ch_Jiki1_1_Shot1_1_No = 7) Then
-                        ' For ship 3, slots 0 to 19 and 60 up to ch_Teki1_1_C_V5_Val0_0_0_MAX use
+                        ' For ship 3, slots 0 to 19 and 60 to 99 use
                         ' the 20x42 sprite. Slots 20 to 59 and 100 up to MAX use the 8x42 sprite.
                         If j >= 0 And j <= 19 Then g3_1.DrawImage(PicJ3_Shot0_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 20 And j <= 59 Then g3_1.DrawImage(PicJ3_Shot0_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
-                        If j >= 60 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g3_1.DrawImage(PicJ3_Shot0_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
+                        If j >= 60 And j <= 99 Then g3_1.DrawImage(PicJ3_Shot0_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g3_1.DrawImage(PicJ3_Shot0_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
                             ' Ship 3 flashes at option positions 0 to 3, so the option arrays need
@@ -149,7 +148,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 2 Or ch_Jiki1_1_Shot1_1_No = 5 Then
                         If j >= 0 And j <= 19 Then g3_1.DrawImage(PicJ3_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 20 And j <= 59 Then g3_1.DrawImage(PicJ3_Shot1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
-                        If j >= 60 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g3_1.DrawImage(PicJ3_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
+                        If j >= 60 And j <= 99 Then g3_1.DrawImage(PicJ3_Shot1_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g3_1.DrawImage(PicJ3_Shot1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
                             gWork.DrawImage(PicJ3_Shot1_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)
@@ -163,7 +162,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 3 Or ch_Jiki1_1_Shot1_1_No = 6 Then
                         If j >= 0 And j <= 19 Then g3_1.DrawImage(PicJ3_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 20 And j <= 59 Then g3_1.DrawImage(PicJ3_Shot2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
-                        If j >= 60 And j <= ch_Teki1_1_C_V5_Val0_0_0_MAX Then g3_1.DrawImage(PicJ3_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
+                        If j >= 60 And j <= 99 Then g3_1.DrawImage(PicJ3_Shot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 10), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 20, 42)
                         If j >= 100 And j <= ch_Jiki1_1_Shot1_1_MAX Then g3_1.DrawImage(PicJ3_Shot2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(j) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(j) - 21), 8, 42)
                         If ch_Jiki1_1_Shot1_1_Stf(j) = 1 Then
                             gWork.DrawImage(PicJ3_Shot2_1_Stf00.Image, ch_Jiki1_1_Op1_1_Px(0) - 17, ch_Jiki1_1_Op1_1_Py(0) - 62, 34, 52)

@@ -140,7 +140,7 @@ Partial Public Class Form1
                         End If
 
                         ' With that constant at 79, this band covers indices 65 to 79.
-                        If t >= 65 And t <= ch_Teki1_1_C_V4_Val0_0_0_MAX Then
+                        If t >= 65 And t <= 79 Then
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicZbak5bb.Image,
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(t) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(t) - 10),
