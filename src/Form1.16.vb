@@ -62,8 +62,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15), _
 										  CInt(ch_Teki1_1_Py(i) - 15), _
-										  CInt(60), _
-										  CInt(60))
+										  60, _
+										  60)
 
 						End If
 
@@ -83,8 +83,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 3), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 30), _
-										  CInt(34), _
-										  CInt(38))
+										  34, _
+										  38)
 
 							'背骨
 
@@ -97,16 +97,16 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSzak1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5), _
 										  CInt(ch_Teki1_1_Py(i) - 5), _
-										  CInt(40), _
-										  CInt(40))
+										  40, _
+										  40)
 
 
 							'肩　腕
 							gWork.DrawImage(PicSt2_Sfs0_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 30 + 20 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(50), _
-										  CInt(118))
+										  50, _
+										  118)
 
 							' The two arms mirror about Px + 15. This 60-px image sits at Px - 45
 							' minus the spread, and the next at Px + 15 plus it. For Rt1_2 = 10
@@ -114,8 +114,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs0_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 35), _
-										  CInt(60), _
-										  CInt(100))
+										  60, _
+										  100)
 
 							' CInt rounds to the nearest integer, with halves going to even. For
 							' Rt1_2 = 3 the offset 3.6 becomes 4, so fractional factors can step a
@@ -123,28 +123,28 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs0_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 3 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 35), _
-										  CInt(60), _
-										  CInt(100))
+										  60, _
+										  100)
 
 							' The claw tops are at Py - 84 - 4 * Rt1_3, so Rt1_3 lifts the claws
 							' while also moving each one outward 2 px per unit.
 							gWork.DrawImage(PicSt2_Sfs0_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 35 + 20 - 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(54), _
-										  CInt(116))
+										  54, _
+										  116)
 
 							gWork.DrawImage(PicSt2_Sfs0_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 40 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(54), _
-										  CInt(116))
+										  54, _
+										  116)
 
 							'背骨
 							gWork.DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) + 17), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(26), _
+										  26, _
 										  CInt(14 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							' The 26-px backbone drawn above starts 17 px into this 60-px head, so
@@ -153,20 +153,20 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12), _
-										  CInt(60), _
-										  CInt(60))
+										  60, _
+										  60)
 
 							gWork.DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 17), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(26), _
+										  26, _
 										  CInt(14 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 - 12), _
-										  CInt(60), _
-										  CInt(60))
+										  60, _
+										  60)
 
 						End If
 
@@ -183,8 +183,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 21 - 9 - 0.4 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(18), _
-										  CInt(60))
+										  18, _
+										  60)
 
 
 							' The 18-px arms at Px - 3 and Px + 15, before the Rt1_2 spread, are
@@ -194,8 +194,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 21 + 9 + 0.4 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(18), _
-										  CInt(60))
+										  18, _
+										  60)
 
 							'背骨
 							gWork.DrawImage(PicSzak3_0_Bkf01.Image, _
@@ -217,8 +217,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15), _
 										  CInt(ch_Teki1_1_Py(i) - 15), _
-										  CInt(60), _
-										  CInt(60))
+										  60, _
+										  60)
 
 						End If
 
@@ -262,8 +262,8 @@ Partial Public Class Form1
 							g.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15), _
 										  CInt(ch_Teki1_1_Py(i) - 15), _
-										  CInt(60), _
-										  CInt(60))
+										  60, _
+										  60)
 							g.Dispose()
 							objMatrix02.Dispose()
 
@@ -287,8 +287,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30), _
-										  CInt(14), _
-										  CInt(40))
+										  14, _
+										  40)
 
 							' Each shield segment sits 40 px above the one before and shifts right
 							' by a growing multiple of Rt1_10, so the column bends most at the
@@ -298,46 +298,46 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.1 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 40), _
-										  CInt(14), _
-										  CInt(40))
+										  14, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.3 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 80), _
-										  CInt(14), _
-										  CInt(40))
+										  14, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.9 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 120), _
-										  CInt(14), _
-										  CInt(40))
+										  14, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 1.5 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 160), _
-										  CInt(14), _
-										  CInt(40))
+										  14, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 2.4 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 200), _
-										  CInt(14), _
-										  CInt(40))
+										  14, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 3.6 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 240), _
-										  CInt(14), _
-										  CInt(40))
+										  14, _
+										  40)
 
 							'DBシールド中核
 
 							gWork.DrawImage(PicSzak1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 4 * ch_Teki1_1_Rt1_10(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 280), _
-										  CInt(40), _
-										  CInt(40))
+										  40, _
+										  40)
 
 
 
@@ -347,8 +347,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs1_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29), _
-										  CInt(216), _
-										  CInt(104))
+										  216, _
+										  104)
 
 
 							' Each lion image is 216 px wide. The left one sits at Px - 201 minus
@@ -357,29 +357,29 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs1_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29), _
-										  CInt(216), _
-										  CInt(104))
+										  216, _
+										  104)
 
 							'回転軸
 
 							gWork.DrawImage(PicSt2_Sfs1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.9 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(40), _
-										  CInt(40))
+										  40, _
+										  40)
 							gWork.DrawImage(PicSt2_Sfs1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.9 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(40), _
-										  CInt(40))
+										  40, _
+										  40)
 
 							'基本
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10), _
 										  CInt(ch_Teki1_1_Py(i) - 10), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 
 							'上腕Ｒ
@@ -387,28 +387,28 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(i) + 43), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(6), _
+										  6, _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 							'上腕Ｌ
 
 							gWork.DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(i) + 1), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(6), _
+										  6, _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 							'前腕Ｒ
 							Dim g As Graphics
 
@@ -432,7 +432,7 @@ Partial Public Class Form1
 							g.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 22 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(10), _
+										  10, _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
 							g.Dispose()
 							objMatrix01.Dispose()
@@ -440,14 +440,14 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(10), _
+										  10, _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs1_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41), _
-										  CInt(60), _
-										  CInt(120))
+										  60, _
+										  120)
 
 							'前腕Ｌ
 
@@ -466,7 +466,7 @@ Partial Public Class Form1
 							h.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(10), _
+										  10, _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
 							h.Dispose()
 							objMatrix03.Dispose()
@@ -476,40 +476,40 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(10), _
+										  10, _
 										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs1_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41), _
-										  CInt(60), _
-										  CInt(120))
+										  60, _
+										  120)
 
 							'手Ｒ
 							gWork.DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 - 26 - 1.1 * ch_Teki1_1_Rt1_2(i) - 0.5 * ch_Teki1_1_Rt1_3(i) + 13), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(26), _
+										  26, _
 										  CInt(18 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs1_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 - 26 - 1.1 * ch_Teki1_1_Rt1_2(i) - 0.5 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(52), _
-										  CInt(120))
+										  52, _
+										  120)
 
 							'手Ｌ
 							gWork.DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 + 26 + 1.1 * ch_Teki1_1_Rt1_2(i) + 0.5 * ch_Teki1_1_Rt1_3(i) + 13), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(26), _
+										  26, _
 										  CInt(18 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs1_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 + 26 + 1.1 * ch_Teki1_1_Rt1_2(i) + 0.5 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(52), _
-										  CInt(120))
+										  52, _
+										  120)
 
 							'シールドアーム Ｇ
 
@@ -530,8 +530,8 @@ Partial Public Class Form1
 							j.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i) + 107), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 							' Inside the band from Py 80 to FieldHeight - 100, both ends included, the
 							' part is shifted up by Rnd.Next(12) pixels. It is redrawn each frame,
@@ -541,14 +541,14 @@ Partial Public Class Form1
 								j.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i) + 107 + 7), _
 											  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41 - Rnd.Next(12)), _
-											  CInt(36), _
-											  CInt(50))
+											  36, _
+											  50)
 							Else
 								j.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i) + 107 + 7), _
 											  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41), _
-											  CInt(36), _
-											  CInt(50))
+											  36, _
+											  50)
 							End If
 							j.Dispose()
 							objMatrix07.Dispose()
@@ -569,23 +569,23 @@ Partial Public Class Form1
 							k.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i) + 216 - 107 - 50), _
 										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
 
 								k.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i) + 216 - 107 - 50 + 7), _
 											  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41 - Rnd.Next(12)), _
-											  CInt(36), _
-											  CInt(50))
+											  36, _
+											  50)
 
 							Else
 								k.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i) + 216 - 107 - 50 + 7), _
 											  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41), _
-											  CInt(36), _
-											  CInt(50))
+											  36, _
+											  50)
 
 							End If
 							k.Dispose()
@@ -601,14 +601,14 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSzak4_0_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 14), _
 										  CInt(ch_Teki1_1_Py(i) - 20 + 19 - 9 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(58), _
+										  58, _
 										  CInt(9 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							'首
 							gWork.DrawImage(PicSzak4_0_Bkf01.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 10), _
 										  CInt(ch_Teki1_1_Py(i) - 20 + 13 - 4 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(10), _
+										  10, _
 										  CInt(4 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							' This 70-px body at Px - 20 covers the lower ends of the neck and
@@ -617,8 +617,8 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSzak4_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20), _
 										  CInt(ch_Teki1_1_Py(i) - 20), _
-										  CInt(70), _
-										  CInt(70))
+										  70, _
+										  70)
 
 						End If
 
@@ -639,77 +639,77 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs2_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 2.3 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14), _
-										  CInt(50), _
-										  CInt(90))
+										  50, _
+										  90)
 
 							gWork.DrawImage(PicSt2_Sfs2_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 2.3 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14), _
-										  CInt(50), _
-										  CInt(90))
+										  50, _
+										  90)
 
 
 							gWork.DrawImage(PicSt2_Sfs2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(40), _
-										  CInt(40))
+										  40, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(40), _
-										  CInt(40))
+										  40, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs2_12_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 11), _
 										  CInt(ch_Teki1_1_Py(i) - 5 + 9 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(8), _
+										  8, _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSzak1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5), _
 										  CInt(ch_Teki1_1_Py(i) - 5), _
-										  CInt(40), _
-										  CInt(40))
+										  40, _
+										  40)
 
 							gWork.DrawImage(PicSt2_Sfs2_13_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 44), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(4), _
+										  4, _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 							gWork.DrawImage(PicSt2_Sfs2_14_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(4), _
+										  4, _
 										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 							'上腕Ｒ＆Ｌ
 
 							gWork.DrawImage(PicSt2_Sfs2_7.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20), _
-										  CInt(120), _
-										  CInt(60))
+										  120, _
+										  60)
 
 							gWork.DrawImage(PicSt2_Sfs2_8.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20), _
-										  CInt(120), _
-										  CInt(60))
+										  120, _
+										  60)
 
 
 							'前腕Ｒ＆Ｌ
@@ -717,53 +717,53 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs2_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42), _
-										  CInt(60), _
-										  CInt(120))
+										  60, _
+										  120)
 
 							gWork.DrawImage(PicSt2_Sfs2_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42), _
-										  CInt(60), _
-										  CInt(120))
+										  60, _
+										  120)
 
 
 							'メインＧ
 							gWork.DrawImage(PicSt2_Sfs2_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 34 - 49 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 3 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197), _
-										  CInt(98), _
-										  CInt(232))
+										  98, _
+										  232)
 
 							gWork.DrawImage(PicSt2_Sfs2_6.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 34 + 49 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 3 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197), _
-										  CInt(98), _
-										  CInt(232))
+										  98, _
+										  232)
 
 							'拳Ｇ
 							gWork.DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i) + 20), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(30), _
+										  30, _
 										  CInt(20 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs2_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(70), _
-										  CInt(140))
+										  70, _
+										  140)
 
 							gWork.DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i) + 20), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(30), _
+										  30, _
 										  CInt(20 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs2_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(70), _
-										  CInt(140))
+										  70, _
+										  140)
 
 							'ダブルシールド
 							Dim h As Graphics
@@ -786,8 +786,8 @@ Partial Public Class Form1
 							h.DrawImage(PicSt2_Sfs2_10.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85), _
-										  CInt(50), _
-										  CInt(240))
+										  50, _
+										  240)
 							h.Dispose()
 							objMatrix03.Dispose()
 							'ダブルシールド
@@ -806,8 +806,8 @@ Partial Public Class Form1
 							h2.DrawImage(PicSt2_Sfs2_10.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85), _
-										  CInt(50), _
-										  CInt(240))
+										  50, _
+										  240)
 							h2.Dispose()
 							objMatrix04.Dispose()
 
@@ -831,7 +831,7 @@ Partial Public Class Form1
 							j.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(40), _
+										  40, _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
 							j.Dispose()
 							objMatrix05.Dispose()
@@ -839,14 +839,14 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(40), _
+										  40, _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs2_9.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45), _
-										  CInt(100), _
-										  CInt(140))
+										  100, _
+										  140)
 
 
 							Dim k As Graphics
@@ -864,7 +864,7 @@ Partial Public Class Form1
 							k.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(40), _
+										  40, _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
 							k.Dispose()
 							objMatrix06.Dispose()
@@ -872,14 +872,14 @@ Partial Public Class Form1
 							gWork.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
-										  CInt(40), _
+										  40, _
 										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
 
 							gWork.DrawImage(PicSt2_Sfs2_9.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i)), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45), _
-										  CInt(100), _
-										  CInt(140))
+										  100, _
+										  140)
 
 							'手Ｒ　Ｌ
 							Dim l2 As Graphics
@@ -898,8 +898,8 @@ Partial Public Class Form1
 							l2.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 							' This uses the same Py band and random upward shift as the shield
 							' arms of slots 30 to 33.
@@ -908,15 +908,15 @@ Partial Public Class Form1
 								l2.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _
 											  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38 - Rnd.Next(12)), _
-											  CInt(34), _
-											  CInt(64))
+											  34, _
+											  64)
 							Else
 
 								l2.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _
 											  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38), _
-											  CInt(34), _
-											  CInt(64))
+											  34, _
+											  64)
 							End If
 							l2.Dispose()
 							objMatrix07.Dispose()
@@ -936,22 +936,22 @@ Partial Public Class Form1
 							m.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
 										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45), _
-										  CInt(50), _
-										  CInt(50))
+										  50, _
+										  50)
 
 							If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= FieldHeight - 100 Then
 
 								m.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _
 											  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38 - Rnd.Next(12)), _
-											  CInt(34), _
-											  CInt(64))
+											  34, _
+											  64)
 							Else
 								m.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _
 											  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38), _
-											  CInt(34), _
-											  CInt(64))
+											  34, _
+											  64)
 							End If
 							m.Dispose()
 							objMatrix08.Dispose()

@@ -27,7 +27,7 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             ' 240 by 80 at (200+WG, 320) has the same centre as the pivot above, so the still
             ' caption takes over where the growing one stopped.
-            B.DrawImage(ImageCg, 200 + WG, 320, CInt(240), CInt(80))
+            B.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
             B.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -65,7 +65,7 @@ Partial Public Class Form1
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
-            B.DrawImage(ImageCg, 200 + WG, CInt(320 + SuuY), CInt(240), CInt(80))
+            B.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
             B.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -90,7 +90,7 @@ Partial Public Class Form1
             Dim B As Graphics
 
             B = Graphics.FromImage(CanvasWork)
-            B.FillRectangle(Brushes.Black, CInt(0), CInt(0), CInt(B1280), CInt(FieldHeight))
+            B.FillRectangle(Brushes.Black, 0, 0, B1280, FieldHeight)
             B.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1164 Then
@@ -110,7 +110,7 @@ Partial Public Class Form1
         If m_GameTime >= -1163 And m_GameTime <= -1100 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
-            B.DrawImage(Img00, CInt(320), CInt(0), CInt(FieldWidth), CInt(FieldHeight))
+            B.DrawImage(Img00, WG, 0, FieldWidth, FieldHeight)
             B.Dispose()
         End If
         If m_GameTime >= -1099 And m_GameTime <= -1050 Then
@@ -118,13 +118,13 @@ Partial Public Class Form1
             B = Graphics.FromImage(CanvasWork)
             ' Shrinks 12.8 by 14.4 per tick about the centre of the still rectangle, over ticks
             ' -1099 to -1050. From then until -1000 only Img02 is drawn.
-            B.DrawImage(Img00, CInt(320 + 6.4 * (m_GameTime + 1099)), CInt(7.2 * (m_GameTime + 1099)), CInt(FieldWidth - 12.8 * (m_GameTime + 1099)), CInt(FieldHeight - 14.4 * (m_GameTime + 1099)))
+            B.DrawImage(Img00, CInt(WG + 6.4 * (m_GameTime + 1099)), CInt(7.2 * (m_GameTime + 1099)), CInt(FieldWidth - 12.8 * (m_GameTime + 1099)), CInt(FieldHeight - 14.4 * (m_GameTime + 1099)))
             B.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
-            B.DrawImage(Img02, CInt(320), CInt(0), CInt(FieldWidth), CInt(FieldHeight))
+            B.DrawImage(Img02, WG, 0, FieldWidth, FieldHeight)
             B.Dispose()
         End If
         ' Ends the title. The next tick sees 1, so InitBack0_0_0 and InitData1_1 run before the
@@ -148,8 +148,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Drawn after all play content each tick, so these strips hide anything that runs past the
-    ''' centre column. The black variant uses fixed strips at 0–320 and 960–1280 rather than WG and
-    ''' FieldWidth.
+    ''' centre column. The black variant fills the same two strips.
     ''' </summary>
     Public Sub DisplayKabegami0_0(CanvasWork As Bitmap)
         If m_Kabegami00_On = 1 Then
@@ -157,10 +156,10 @@ Partial Public Class Form1
         Else
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
-            B.FillRectangle(Brushes.Black, 0, 0, CInt(320), CInt(FieldHeight))
+            B.FillRectangle(Brushes.Black, 0, 0, WG, FieldHeight)
             B.Dispose()
             B = Graphics.FromImage(CanvasWork)
-            B.FillRectangle(Brushes.Black, 960, 0, CInt(320), CInt(FieldHeight))
+            B.FillRectangle(Brushes.Black, WG + FieldWidth, 0, WG, FieldHeight)
             B.Dispose()
         End If
     End Sub
