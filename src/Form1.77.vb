@@ -13,8 +13,6 @@ Partial Public Class Form1
             If Me.m_Back_No = 1 Then
                 If Kazu0 >= 45 And Kazu0 <= 47 Then
 
-                    Dim Rt As Integer
-
                     '-----------------------------------------------------------------------------------------------------------
 
                     If Kazu1 >= 0 And Kazu1 <= 19 Then
@@ -50,8 +48,6 @@ Partial Public Class Form1
             '
             If Me.m_Back_No = 2 Then
                 If Kazu0 >= 30 And Kazu0 <= 33 Then
-
-                    Dim Rt As Integer
 
                     '-----------------------------------------------------------------------------------------------------------
 

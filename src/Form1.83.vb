@@ -12,7 +12,6 @@ Partial Public Class Form1
     Public Sub DrawPtnStaffRoll1_1_1(ByVal CanvasWork As Bitmap, ByVal Cl_01 As Color)
         Using gWork As Graphics = Graphics.FromImage(CanvasWork)
         Dim Font1 As New Font("Geneva", 11, FontStyle.Bold)
-        Dim Font2 As New Font("Geneva", 12, FontStyle.Bold)
         Dim Brush_01 As New SolidBrush(Cl_01)
 
         ' Each of the twelve credit lines sits 160 px below the one before, at Py + k * 160. A
@@ -132,7 +131,6 @@ Partial Public Class Form1
             ' the first frame uses the start position and Py ends 4004 px higher. The last credit
             ' line trails the first by 11 * 160 = 1760 px.
             If m_GameTime >= 2100 And m_GameTime <= 3100 Then
-                Dim Rnd As New Random
                 ' Only player numbers 1 to 3 get a colour. For any other value nothing is drawn,
                 ' but Py still moves.
                 If m_Jiki_No = 1 Then DrawPtnStaffRoll1_1_1(CanvasWork, Color.Yellow)
@@ -204,7 +202,6 @@ Partial Public Class Form1
 
                 'RANKING NO_01  MSG
                 Dim Font2 As New Font("Geneva", 8, FontStyle.Bold)
-                Dim Font3 As New Font("Geneva", 20, FontStyle.Bold)
                 Dim Brush_02 As New SolidBrush(Color.Cyan)
 
                 ' Rows step 50 px down and 5 px right each time, forming a staircase that starts
