@@ -10,38 +10,38 @@ Partial Public Class Form1
                 If Kazu0 >= 38 And Kazu0 <= 41 Then
                     ' This gives x = Px + 75 + 0.9 × Rt1_2 and y = Py - 87 - 3 × Rt1_3. Example:
                     ' Px=100, Py=300, Rt1_2=10, Rt1_3=2 give x = 184 and y = 207.
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Px(Kazu0) - 15 + 30)) + 0.9 * CDbl(Me.ch_Teki1_1_Rt1_2(Kazu0)) + 60
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Py(Kazu0) - 5 - 23 - 89 + 30 - 3 * Me.ch_Teki1_1_Rt1_3(Kazu0)))
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.ch_Teki1_1_Px(Kazu0) - 15 + 30 + 0.9 * Me.ch_Teki1_1_Rt1_2(Kazu0) + 60
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = Me.ch_Teki1_1_Py(Kazu0) - 5 - 23 - 89 + 30 - 3 * Me.ch_Teki1_1_Rt1_3(Kazu0)
                 End If
                 ' And binds tighter than Or, so this covers enemies 42 to 47. The constants reduce
                 ' to x = Px + 236 plus the weighted Rt1_2..Rt1_5, and y = Py - 191.
                 If Kazu0 >= 42 And Kazu0 <= 44 Or Kazu0 >= 45 And Kazu0 <= 47 Then
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Px(Kazu0) - 55 + 70)) + 0.8 * CDbl(Me.ch_Teki1_1_Rt1_2(Kazu0)) + 2.7 * CDbl(Me.ch_Teki1_1_Rt1_3(Kazu0)) + 2.2 * CDbl(Me.ch_Teki1_1_Rt1_4(Kazu0)) + 3.2 * CDbl(Me.ch_Teki1_1_Rt1_5(Kazu0)) + 140 - 29 - 20 + 100 - 40 + 70
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Py(Kazu0) - 5 + 21 - 13 + 11 - 34 - 31 - 9 - 131))
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.ch_Teki1_1_Px(Kazu0) - 55 + 70 + 0.8 * Me.ch_Teki1_1_Rt1_2(Kazu0) + 2.7 * Me.ch_Teki1_1_Rt1_3(Kazu0) + 2.2 * Me.ch_Teki1_1_Rt1_4(Kazu0) + 3.2 * Me.ch_Teki1_1_Rt1_5(Kazu0) + 140 - 29 - 20 + 100 - 40 + 70
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = Me.ch_Teki1_1_Py(Kazu0) - 5 + 21 - 13 + 11 - 34 - 31 - 9 - 131
                 End If
                 If Kazu0 = 56 Then
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Px(Kazu0) - 43 + 58)) + 0.6 * CDbl(Me.ch_Teki1_1_Rt1_2(Kazu0)) + 2.8 * CDbl(Me.ch_Teki1_1_Rt1_3(Kazu0)) + 2.8 * CDbl(Me.ch_Teki1_1_Rt1_4(Kazu0)) - 5.5 * CDbl(Me.ch_Teki1_1_Rt1_5(Kazu0)) + 5.1 * CDbl(Me.ch_Teki1_1_Rt1_6(Kazu0)) + 58 + 30
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Py(Kazu0) - 5 - 14 - 45 + 23 + 14 + 44 - 102 + 17))
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.ch_Teki1_1_Px(Kazu0) - 43 + 58 + 0.6 * Me.ch_Teki1_1_Rt1_2(Kazu0) + 2.8 * Me.ch_Teki1_1_Rt1_3(Kazu0) + 2.8 * Me.ch_Teki1_1_Rt1_4(Kazu0) - 5.5 * Me.ch_Teki1_1_Rt1_5(Kazu0) + 5.1 * Me.ch_Teki1_1_Rt1_6(Kazu0) + 58 + 30
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = Me.ch_Teki1_1_Py(Kazu0) - 5 - 14 - 45 + 23 + 14 + 44 - 102 + 17
                 End If
             End If
             If Me.m_Back_No = 2 Then
                 If Kazu0 >= 39 And Kazu0 <= 43 Then
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Px(Kazu0) - 34 + 49)) + 0.8 * CDbl(Me.ch_Teki1_1_Rt1_2(Kazu0)) + 3.9 * CDbl(Me.ch_Teki1_1_Rt1_3(Kazu0)) + 3 * CDbl(Me.ch_Teki1_1_Rt1_4(Kazu0)) + 98
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Py(Kazu0) - 5 - 25 - 42 - 197))
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.ch_Teki1_1_Px(Kazu0) - 34 + 49 + 0.8 * Me.ch_Teki1_1_Rt1_2(Kazu0) + 3.9 * Me.ch_Teki1_1_Rt1_3(Kazu0) + 3 * Me.ch_Teki1_1_Rt1_4(Kazu0) + 98
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = Me.ch_Teki1_1_Py(Kazu0) - 5 - 25 - 42 - 197
                 End If
                 If Kazu0 = 56 Then
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Px(Kazu0) - 55 + 70)) + 0.6 * CDbl(Me.ch_Teki1_1_Rt1_2(Kazu0)) + 140
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Py(Kazu0) - 5 - 36 - 140 + 40 - 4 * Me.ch_Teki1_1_Rt1_3(Kazu0) - 53))
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.ch_Teki1_1_Px(Kazu0) - 55 + 70 + 0.6 * Me.ch_Teki1_1_Rt1_2(Kazu0) + 140
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = Me.ch_Teki1_1_Py(Kazu0) - 5 - 36 - 140 + 40 - 4 * Me.ch_Teki1_1_Rt1_3(Kazu0) - 53
                 End If
             End If
             If Me.m_Back_No = 4 Then
                 If Kazu0 = 35 Then
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Px(Kazu0) - 85 + 100)) + 1.1 * CDbl(Me.ch_Teki1_1_Rt1_2(Kazu0)) + 2.1 * CDbl(Me.ch_Teki1_1_Rt1_3(Kazu0)) + 60 + 40
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Py(Kazu0) - 10 + 24 - 42 - 37 - 75 - 84))
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.ch_Teki1_1_Px(Kazu0) - 85 + 100 + 1.1 * Me.ch_Teki1_1_Rt1_2(Kazu0) + 2.1 * Me.ch_Teki1_1_Rt1_3(Kazu0) + 60 + 40
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = Me.ch_Teki1_1_Py(Kazu0) - 10 + 24 - 42 - 37 - 75 - 84
                 End If
                 If Kazu0 = 56 Then
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Px(Kazu0) - 55 + 70)) + 1.2 * CDbl(Me.ch_Teki1_1_Rt1_2(Kazu0)) + CDbl(Me.ch_Teki1_1_Rt1_3(Kazu0)) + 8.2 * CDbl(Me.ch_Teki1_1_Rt1_4(Kazu0)) + 6 * CDbl(Me.ch_Teki1_1_Rt1_5(Kazu0)) + 140
-                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = CDbl(CInt(Me.ch_Teki1_1_Py(Kazu0) - 20 - 34 - 44 - 129 - 85 + 67 + 97))
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) = Me.ch_Teki1_1_Px(Kazu0) - 55 + 70 + 1.2 * Me.ch_Teki1_1_Rt1_2(Kazu0) + Me.ch_Teki1_1_Rt1_3(Kazu0) + 8.2 * Me.ch_Teki1_1_Rt1_4(Kazu0) + 6 * Me.ch_Teki1_1_Rt1_5(Kazu0) + 140
+                    Me.ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) = Me.ch_Teki1_1_Py(Kazu0) - 20 - 34 - 44 - 129 - 85 + 67 + 97
                 End If
             End If
             ' Every bullet moves 16 pixels per Move call along its angle. Because dx and dy are

@@ -60,8 +60,8 @@ Partial Public Class Form1
 							' ends. A later DrawImage always paints over an earlier one, and every
 							' pattern relies on this back-to-front order.
 							gWork.DrawImage(PicSzak3_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 15), _
-										  CInt(ch_Teki1_1_Py(i) - 15), _
+										  ch_Teki1_1_Px(i) - 15, _
+										  ch_Teki1_1_Py(i) - 15, _
 										  60, _
 										  60)
 
@@ -81,8 +81,8 @@ Partial Public Class Form1
 							' This is the first part drawn for the slot, so every later part
 							' covers it.
 							gWork.DrawImage(PicSt2_Sfs0_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) + 3), _
-										  CInt(ch_Teki1_1_Py(i) - 5 + 30), _
+										  ch_Teki1_1_Px(i) + 3, _
+										  ch_Teki1_1_Py(i) - 5 + 30, _
 										  34, _
 										  38)
 
@@ -95,16 +95,16 @@ Partial Public Class Form1
 
 
 							gWork.DrawImage(PicSzak1_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 5), _
-										  CInt(ch_Teki1_1_Py(i) - 5), _
+										  ch_Teki1_1_Px(i) - 5, _
+										  ch_Teki1_1_Py(i) - 5, _
 										  40, _
 										  40)
 
 
 							'肩　腕
 							gWork.DrawImage(PicSt2_Sfs0_1.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 10), _
-										  CInt(ch_Teki1_1_Py(i) - 5 + 30 + 20 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Px(i) - 10, _
+										  ch_Teki1_1_Py(i) - 5 + 30 + 20 - 30 + 3 * ch_Teki1_1_Rt1_3(i), _
 										  50, _
 										  118)
 
@@ -113,7 +113,7 @@ Partial Public Class Form1
 							' and Rt1_3 = 2 each arm moves 18 px outward (12 + 6).
 							gWork.DrawImage(PicSt2_Sfs0_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 3 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 35), _
+										  ch_Teki1_1_Py(i) - 15 - 12 + 35, _
 										  60, _
 										  100)
 
@@ -122,7 +122,7 @@ Partial Public Class Form1
 							' part by one pixel as the counters change.
 							gWork.DrawImage(PicSt2_Sfs0_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 3 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 35), _
+										  ch_Teki1_1_Py(i) - 15 - 12 + 35, _
 										  60, _
 										  100)
 
@@ -130,41 +130,41 @@ Partial Public Class Form1
 							' while also moving each one outward 2 px per unit.
 							gWork.DrawImage(PicSt2_Sfs0_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 35 + 20 - 2 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
 										  54, _
 										  116)
 
 							gWork.DrawImage(PicSt2_Sfs0_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 40 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 15 - 12 - 97 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
 										  54, _
 										  116)
 
 							'背骨
 							gWork.DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) + 17), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i), _
 										  26, _
-										  CInt(14 * ch_Teki1_1_BkfCnt1_1(i)))
+										  14 * ch_Teki1_1_BkfCnt1_1(i))
 
 							' The 26-px backbone drawn above starts 17 px into this 60-px head, so
 							' it is centred on it (17 + 13 = 30). It grows upward 14 px per
 							' BkfCnt1_1 from a fixed bottom at Py - 2.
 							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12), _
+										  ch_Teki1_1_Py(i) - 15 - 12, _
 										  60, _
 										  60)
 
 							gWork.DrawImage(PicSt2_Sfs0_6_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 17), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 15 - 12 + 25 - 14 * ch_Teki1_1_BkfCnt1_1(i), _
 										  26, _
-										  CInt(14 * ch_Teki1_1_BkfCnt1_1(i)))
+										  14 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSzak3_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 - 12), _
+										  ch_Teki1_1_Py(i) - 15 - 12, _
 										  60, _
 										  60)
 
@@ -182,7 +182,7 @@ Partial Public Class Form1
 							'腕
 							gWork.DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 21 - 9 - 0.4 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i), _
 										  18, _
 										  60)
 
@@ -193,7 +193,7 @@ Partial Public Class Form1
 							' behind them.
 							gWork.DrawImage(PicSt2_Sfs0_0_Op0_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 21 + 9 + 0.4 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 15 + 53 - 30 + 3 * ch_Teki1_1_Rt1_3(i), _
 										  18, _
 										  60)
 
@@ -215,8 +215,8 @@ Partial Public Class Form1
 							GraphicsUnit.Pixel)
 
 							gWork.DrawImage(PicSzak3_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 15), _
-										  CInt(ch_Teki1_1_Py(i) - 15), _
+										  ch_Teki1_1_Px(i) - 15, _
+										  ch_Teki1_1_Py(i) - 15, _
 										  60, _
 										  60)
 
@@ -260,8 +260,8 @@ Partial Public Class Form1
 							GraphicsUnit.Pixel)
 
 							g.DrawImage(PicSzak3_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 15), _
-										  CInt(ch_Teki1_1_Py(i) - 15), _
+										  ch_Teki1_1_Px(i) - 15, _
+										  ch_Teki1_1_Py(i) - 15, _
 										  60, _
 										  60)
 							g.Dispose()
@@ -285,8 +285,8 @@ Partial Public Class Form1
 
 							'DBシールド 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
-										  CInt(ch_Teki1_1_Px(i) + 8), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30), _
+										  ch_Teki1_1_Px(i) + 8, _
+										  ch_Teki1_1_Py(i) - 10 - 30, _
 										  14, _
 										  40)
 
@@ -297,45 +297,45 @@ Partial Public Class Form1
 							' the 40-px core at Px - 5 share the centre Px + 15.
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.1 * ch_Teki1_1_Rt1_10(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 40), _
+										  ch_Teki1_1_Py(i) - 10 - 30 - 40, _
 										  14, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.3 * ch_Teki1_1_Rt1_10(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 80), _
+										  ch_Teki1_1_Py(i) - 10 - 30 - 80, _
 										  14, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 0.9 * ch_Teki1_1_Rt1_10(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 120), _
+										  ch_Teki1_1_Py(i) - 10 - 30 - 120, _
 										  14, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 1.5 * ch_Teki1_1_Rt1_10(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 160), _
+										  ch_Teki1_1_Py(i) - 10 - 30 - 160, _
 										  14, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 2.4 * ch_Teki1_1_Rt1_10(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 200), _
+										  ch_Teki1_1_Py(i) - 10 - 30 - 200, _
 										  14, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs1_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) + 8 + 3.6 * ch_Teki1_1_Rt1_10(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 240), _
+										  ch_Teki1_1_Py(i) - 10 - 30 - 240, _
 										  14, _
 										  40)
 
 							'DBシールド中核
 
 							gWork.DrawImage(PicSzak1_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 5 + 4 * ch_Teki1_1_Rt1_10(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 30 - 280), _
+										  ch_Teki1_1_Px(i) - 5 + 4 * ch_Teki1_1_Rt1_10(i), _
+										  ch_Teki1_1_Py(i) - 10 - 30 - 280, _
 										  40, _
 										  40)
 
@@ -346,7 +346,7 @@ Partial Public Class Form1
 
 							gWork.DrawImage(PicSt2_Sfs1_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29, _
 										  216, _
 										  104)
 
@@ -356,7 +356,7 @@ Partial Public Class Form1
 							' 93 and Px + 123, are symmetric about Px + 15.
 							gWork.DrawImage(PicSt2_Sfs1_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29, _
 										  216, _
 										  104)
 
@@ -364,20 +364,20 @@ Partial Public Class Form1
 
 							gWork.DrawImage(PicSt2_Sfs1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.9 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), _
 										  40, _
 										  40)
 							gWork.DrawImage(PicSt2_Sfs1_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.9 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 10 + 31 - 20 + 2 * ch_Teki1_1_Rt1_3(i), _
 										  40, _
 										  40)
 
 							'基本
 
 							gWork.DrawImage(PicSzak2_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 10), _
-										  CInt(ch_Teki1_1_Py(i) - 10), _
+										  ch_Teki1_1_Px(i) - 10, _
+										  ch_Teki1_1_Py(i) - 10, _
 										  50, _
 										  50)
 
@@ -386,13 +386,13 @@ Partial Public Class Form1
 
 							gWork.DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(i) + 43), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i), _
 										  6, _
-										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
+										  5 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24), _
+										  ch_Teki1_1_Py(i) - 10 - 24, _
 										  50, _
 										  50)
 
@@ -400,13 +400,13 @@ Partial Public Class Form1
 
 							gWork.DrawImage(PicSt2_Sfs1_7_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(i) + 1), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 + 15 - 5 * ch_Teki1_1_BkfCnt1_1(i), _
 										  6, _
-										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
+										  5 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24), _
+										  ch_Teki1_1_Py(i) - 10 - 24, _
 										  50, _
 										  50)
 							'前腕Ｒ
@@ -431,21 +431,21 @@ Partial Public Class Form1
 
 							g.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 22 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 + 22 - 7 * ch_Teki1_1_BkfCnt1_1(i), _
 										  10, _
-										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
+										  7 * ch_Teki1_1_BkfCnt1_1(i))
 							g.Dispose()
 							objMatrix01.Dispose()
 
 							gWork.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i), _
 										  10, _
-										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
+										  7 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs1_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41, _
 										  60, _
 										  120)
 
@@ -465,9 +465,9 @@ Partial Public Class Form1
 
 							h.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i), _
 										  10, _
-										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
+										  7 * ch_Teki1_1_BkfCnt1_1(i))
 							h.Dispose()
 							objMatrix03.Dispose()
 
@@ -475,39 +475,39 @@ Partial Public Class Form1
 							' straight and turned copies overlap around the pivot.
 							gWork.DrawImage(PicSt2_Sfs1_8_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 + 32 - 7 * ch_Teki1_1_BkfCnt1_1(i), _
 										  10, _
-										  CInt(7 * ch_Teki1_1_BkfCnt1_1(i)))
+										  7 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs1_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41, _
 										  60, _
 										  120)
 
 							'手Ｒ
 							gWork.DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 - 26 - 1.1 * ch_Teki1_1_Rt1_2(i) - 0.5 * ch_Teki1_1_Rt1_3(i) + 13), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i), _
 										  26, _
-										  CInt(18 * ch_Teki1_1_BkfCnt1_1(i)))
+										  18 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs1_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 - 26 - 1.1 * ch_Teki1_1_Rt1_2(i) - 0.5 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i), _
 										  52, _
 										  120)
 
 							'手Ｌ
 							gWork.DrawImage(PicSt2_Sfs1_9_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 + 26 + 1.1 * ch_Teki1_1_Rt1_2(i) + 0.5 * ch_Teki1_1_Rt1_3(i) + 13), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i) + 36 - 18 * ch_Teki1_1_BkfCnt1_1(i), _
 										  26, _
-										  CInt(18 * ch_Teki1_1_BkfCnt1_1(i)))
+										  18 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs1_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 11 + 26 + 1.1 * ch_Teki1_1_Rt1_2(i) + 0.5 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i)), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 51 + 30 - 3 * ch_Teki1_1_Rt1_2(i), _
 										  52, _
 										  120)
 
@@ -529,7 +529,7 @@ Partial Public Class Form1
 
 							j.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i) + 107), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49, _
 										  50, _
 										  50)
 
@@ -546,7 +546,7 @@ Partial Public Class Form1
 							Else
 								j.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 - 108 - 1.1 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) - 2.2 * ch_Teki1_1_Rt1_4(i) + 107 + 7), _
-											  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41), _
+											  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41, _
 											  36, _
 											  50)
 							End If
@@ -568,7 +568,7 @@ Partial Public Class Form1
 
 							k.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i) + 216 - 107 - 50), _
-										  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49), _
+										  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49, _
 										  50, _
 										  50)
 
@@ -583,7 +583,7 @@ Partial Public Class Form1
 							Else
 								k.DrawImage(PicSt2_Sfs1_6.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 93 + 108 + 1.1 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2.2 * ch_Teki1_1_Rt1_4(i) + 216 - 107 - 50 + 7), _
-											  CInt(ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41), _
+											  ch_Teki1_1_Py(i) - 10 - 24 - 41 - 29 + 49 + 41, _
 											  36, _
 											  50)
 
@@ -599,24 +599,24 @@ Partial Public Class Form1
 						If i >= 34 And i <= 38 Or i >= 44 And i <= 53 Then
 							'体
 							gWork.DrawImage(PicSzak4_0_Bkf00.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 14), _
-										  CInt(ch_Teki1_1_Py(i) - 20 + 19 - 9 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Px(i) - 14, _
+										  ch_Teki1_1_Py(i) - 20 + 19 - 9 * ch_Teki1_1_BkfCnt1_1(i), _
 										  58, _
-										  CInt(9 * ch_Teki1_1_BkfCnt1_1(i)))
+										  9 * ch_Teki1_1_BkfCnt1_1(i))
 
 							'首
 							gWork.DrawImage(PicSzak4_0_Bkf01.Image, _
-										  CInt(ch_Teki1_1_Px(i) + 10), _
-										  CInt(ch_Teki1_1_Py(i) - 20 + 13 - 4 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Px(i) + 10, _
+										  ch_Teki1_1_Py(i) - 20 + 13 - 4 * ch_Teki1_1_BkfCnt1_1(i), _
 										  10, _
-										  CInt(4 * ch_Teki1_1_BkfCnt1_1(i)))
+										  4 * ch_Teki1_1_BkfCnt1_1(i))
 
 							' This 70-px body at Px - 20 covers the lower ends of the neck and
 							' body parts drawn before it. With BkfCnt1_1 = 0 only this image
 							' shows.
 							gWork.DrawImage(PicSzak4_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 20), _
-										  CInt(ch_Teki1_1_Py(i) - 20), _
+										  ch_Teki1_1_Px(i) - 20, _
+										  ch_Teki1_1_Py(i) - 20, _
 										  70, _
 										  70)
 
@@ -638,62 +638,62 @@ Partial Public Class Form1
 
 							gWork.DrawImage(PicSt2_Sfs2_1.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 2.3 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14), _
+										  ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14, _
 										  50, _
 										  90)
 
 							gWork.DrawImage(PicSt2_Sfs2_2.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 2.3 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14), _
+										  ch_Teki1_1_Py(i) - 5 + 28 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 14, _
 										  50, _
 										  90)
 
 
 							gWork.DrawImage(PicSt2_Sfs2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i), _
 										  40, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 5 + 28 - 20 + 2 * ch_Teki1_1_Rt1_3(i), _
 										  40, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs2_12_Bkf00.Image, _
-										  CInt(ch_Teki1_1_Px(i) + 11), _
-										  CInt(ch_Teki1_1_Py(i) - 5 + 9 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Px(i) + 11, _
+										  ch_Teki1_1_Py(i) - 5 + 9 - 5 * ch_Teki1_1_BkfCnt1_1(i), _
 										  8, _
-										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
+										  5 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSzak1_0.Image, _
-										  CInt(ch_Teki1_1_Px(i) - 5), _
-										  CInt(ch_Teki1_1_Py(i) - 5), _
+										  ch_Teki1_1_Px(i) - 5, _
+										  ch_Teki1_1_Py(i) - 5, _
 										  40, _
 										  40)
 
 							gWork.DrawImage(PicSt2_Sfs2_13_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 44), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i), _
 										  4, _
-										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
+										  5 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25), _
+										  ch_Teki1_1_Py(i) - 5 - 25, _
 										  50, _
 										  50)
 
 							gWork.DrawImage(PicSt2_Sfs2_14_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 + 18 - 5 * ch_Teki1_1_BkfCnt1_1(i), _
 										  4, _
-										  CInt(5 * ch_Teki1_1_BkfCnt1_1(i)))
+										  5 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25), _
+										  ch_Teki1_1_Py(i) - 5 - 25, _
 										  50, _
 										  50)
 
@@ -701,13 +701,13 @@ Partial Public Class Form1
 
 							gWork.DrawImage(PicSt2_Sfs2_7.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20, _
 										  120, _
 										  60)
 
 							gWork.DrawImage(PicSt2_Sfs2_8.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20, _
 										  120, _
 										  60)
 
@@ -716,13 +716,13 @@ Partial Public Class Form1
 
 							gWork.DrawImage(PicSt2_Sfs2_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42, _
 										  60, _
 										  120)
 
 							gWork.DrawImage(PicSt2_Sfs2_3.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42, _
 										  60, _
 										  120)
 
@@ -730,38 +730,38 @@ Partial Public Class Form1
 							'メインＧ
 							gWork.DrawImage(PicSt2_Sfs2_5.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 34 - 49 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 3 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197, _
 										  98, _
 										  232)
 
 							gWork.DrawImage(PicSt2_Sfs2_6.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 34 + 49 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 3 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 - 197, _
 										  98, _
 										  232)
 
 							'拳Ｇ
 							gWork.DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i) + 20), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i), _
 										  30, _
-										  CInt(20 * ch_Teki1_1_BkfCnt1_1(i)))
+										  20 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs2_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i), _
 										  70, _
 										  140)
 
 							gWork.DrawImage(PicSt2_Sfs2_15_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i) + 20), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i) + 46 - 20 * ch_Teki1_1_BkfCnt1_1(i), _
 										  30, _
-										  CInt(20 * ch_Teki1_1_BkfCnt1_1(i)))
+										  20 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs2_4.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i), _
 										  70, _
 										  140)
 
@@ -785,7 +785,7 @@ Partial Public Class Form1
 							'ダブルシールド
 							h.DrawImage(PicSt2_Sfs2_10.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85, _
 										  50, _
 										  240)
 							h.Dispose()
@@ -805,7 +805,7 @@ Partial Public Class Form1
 							'ダブルシールド
 							h2.DrawImage(PicSt2_Sfs2_10.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 85, _
 										  50, _
 										  240)
 							h2.Dispose()
@@ -830,21 +830,21 @@ Partial Public Class Form1
 
 							j.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i), _
 										  40, _
-										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
+										  19 * ch_Teki1_1_BkfCnt1_1(i))
 							j.Dispose()
 							objMatrix05.Dispose()
 
 							gWork.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i), _
 										  40, _
-										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
+										  19 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs2_9.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45, _
 										  100, _
 										  140)
 
@@ -863,21 +863,21 @@ Partial Public Class Form1
 							'シールド拳
 							k.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i), _
 										  40, _
-										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
+										  19 * ch_Teki1_1_BkfCnt1_1(i))
 							k.Dispose()
 							objMatrix06.Dispose()
 
 							gWork.DrawImage(PicSt2_Sfs2_16_Bkf00.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 30), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i)), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 46 - 19 * ch_Teki1_1_BkfCnt1_1(i), _
 										  40, _
-										  CInt(19 * ch_Teki1_1_BkfCnt1_1(i)))
+										  19 * ch_Teki1_1_BkfCnt1_1(i))
 
 							gWork.DrawImage(PicSt2_Sfs2_9.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i)), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45, _
 										  100, _
 										  140)
 
@@ -897,7 +897,7 @@ Partial Public Class Form1
 
 							l2.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45, _
 										  50, _
 										  50)
 
@@ -914,7 +914,7 @@ Partial Public Class Form1
 
 								l2.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.9 * ch_Teki1_1_Rt1_3(i) - 4.1 * ch_Teki1_1_Rt1_4(i) - 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _
-											  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38), _
+											  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38, _
 											  34, _
 											  64)
 							End If
@@ -935,7 +935,7 @@ Partial Public Class Form1
 							'シールド拳
 							m.DrawImage(PicSzak2_0.Image, _
 										  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25), _
-										  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45), _
+										  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45, _
 										  50, _
 										  50)
 
@@ -949,7 +949,7 @@ Partial Public Class Form1
 							Else
 								m.DrawImage(PicSt2_Sfs2_11.Image, _
 											  CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.9 * ch_Teki1_1_Rt1_3(i) + 4.1 * ch_Teki1_1_Rt1_4(i) + 3.4 * ch_Teki1_1_Rt1_4(i) + 25 + 8), _
-											  CInt(ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38), _
+											  ch_Teki1_1_Py(i) - 5 - 25 - 42 + 20 - 45 + 45 + 38, _
 											  34, _
 											  64)
 							End If

@@ -103,7 +103,7 @@ Partial Public Class Form1
 
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
-            B.DrawImage(Img00, CInt(640 - 8.85 * (m_GameTime + 1200)), CInt(360 - 10 * (m_GameTime + 1200)), CInt(17.7 * (m_GameTime + 1200)), CInt(20 * (m_GameTime + 1200)))
+            B.DrawImage(Img00, CInt(640 - 8.85 * (m_GameTime + 1200)), 360 - 10 * (m_GameTime + 1200), CInt(17.7 * (m_GameTime + 1200)), 20 * (m_GameTime + 1200))
             B.Dispose()
             TfmMatLocal.Dispose()
         End If
