@@ -281,7 +281,7 @@ Partial Public Class Form1
     ''' Only the checked branch changes the border. If the click leaves this item unchecked, the
     ''' form keeps its current border while the Off item is still cleared.
     ''' </summary>
-    Private Sub TileBarOnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TitleBarOnToolStripMenuItem.Click
+    Private Sub TitleBarOnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TitleBarOnToolStripMenuItem.Click
 
         If (TitleBarOnToolStripMenuItem.Checked = True) Then
             ' Sizable gives the form a title bar and a border the user can drag to resize.

@@ -85,7 +85,7 @@ Partial Public Class Form1
     ''' Title sequence for m_GameTime -1200 to -1000 over a black backdrop covering the whole
     ''' canvas. Img02 is drawn after Img00 in every phase, so it always sits on top.
     ''' </summary>
-    Public Sub DislayTitle1_1(CanvasWork As Bitmap, Img00 As Image, Img02 As Image)
+    Public Sub DisplayTitle1_1(CanvasWork As Bitmap, Img00 As Image, Img02 As Image)
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             Dim B As Graphics
 
@@ -370,7 +370,7 @@ Partial Public Class Form1
 
         ' Drawn after the stage layers, so while m_GameTime is in the title range its black fill
         ' covers them.
-        DislayTitle1_1(CanvasWork, PicTitle00.Image, PicTitle01.Image)
+        DisplayTitle1_1(CanvasWork, PicTitle00.Image, PicTitle01.Image)
 
         DisplayKabegami0_0(CanvasWork)
         DisplayUpDate(CanvasWork)
