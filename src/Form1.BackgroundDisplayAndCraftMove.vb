@@ -149,8 +149,8 @@ Partial Public Class Form1
     Public Sub InitJiki1_1()
 
         ' Starts far off-screen, so nothing shows before the intro places the ship at frame 1.
-        ch_Jiki1_1_Px = -5550
-        ch_Jiki1_1_Py = -6550
+        ch_Jiki1_1_Px = Er5550
+        ch_Jiki1_1_Py = Er6550
         ch_Jiki1_1_Dx = 0
         ch_Jiki1_1_Dy = 0
         ch_Jiki1_1_Sx1_1 = 0

@@ -53,8 +53,8 @@ Partial Public Class Form1
     Public Sub InitJiki1_1_Op1_1()
         ' The four option arrays need indices 0 to 3, because ship 3 reads all four.
         For i As Integer = 0 To 3 'オプション本体&自機付属２個&標的付属２個ナンバー(3)
-            ch_Jiki1_1_Op1_1_Px(i) = -5550
-            ch_Jiki1_1_Op1_1_Py(i) = -6550
+            ch_Jiki1_1_Op1_1_Px(i) = Er5550
+            ch_Jiki1_1_Op1_1_Py(i) = Er6550
             ch_Jiki1_1_Op1_1_Dx(i) = 0
             ch_Jiki1_1_Op1_1_Dy(i) = 0
         Next i
@@ -66,8 +66,8 @@ Partial Public Class Form1
         ' with 65 columns, or this loop throws.
         For i As Integer = 0 To ch_Jiki1_1_Shot1_1_MAX
             ' The far-negative coordinate keeps unused slots outside the form.
-            ch_Jiki1_1_Shot1_1_Px(i) = -5550
-            ch_Jiki1_1_Shot1_1_Py(i) = -5550
+            ch_Jiki1_1_Shot1_1_Px(i) = Er5550
+            ch_Jiki1_1_Shot1_1_Py(i) = Er5550
             ch_Jiki1_1_Shot1_1_Dx(i) = 0
             ch_Jiki1_1_Shot1_1_Dy(i) = 0
 

@@ -1746,8 +1746,8 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Shot1_1_Px(p) <= -300 + WG Or ch_Jiki1_1_Shot1_1_Px(p) >= FieldWidth + 300 + WG Or ch_Jiki1_1_Shot1_1_Py(p) <= -100 Or ch_Jiki1_1_Shot1_1_Py(p) >= FieldHeight + 300 Then
                     ' Besides being deactivated, the shot is parked at (−5550, −5550). The enemy
                     ' tests below still run in this same frame, using the parked position.
-                    ch_Jiki1_1_Shot1_1_Px(p) = -5550
-                    ch_Jiki1_1_Shot1_1_Py(p) = -5550
+                    ch_Jiki1_1_Shot1_1_Px(p) = Er5550
+                    ch_Jiki1_1_Shot1_1_Py(p) = Er5550
                     ch_Jiki1_1_Shot1_1_Active(p) = 0
                 End If
 

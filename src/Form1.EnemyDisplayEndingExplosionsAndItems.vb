@@ -232,7 +232,7 @@ Partial Public Class Form1
 		For ii = 0 To 64
 			For jj = 0 To 8
 
-				ch_Item1_1_x(ii, jj) = -5550
+				ch_Item1_1_x(ii, jj) = Er5550
 				ch_Item1_1_y(ii, jj) = 5550
 				ch_Item1_1_dx(ii, jj) = 0
 				ch_Item1_1_dy(ii, jj) = 0
@@ -405,7 +405,7 @@ Partial Public Class Form1
 					' repeating.
 					If ch_Item1_1_cnt1_1(ii, jj) >= 20 Then
 						ch_Item1_1_cnt1_1(ii, jj) = 21
-						ch_Item1_1_x(ii, jj) = -5550
+						ch_Item1_1_x(ii, jj) = Er5550
 						ch_Item1_1_y(ii, jj) = 5550
 						ch_Item1_1_Active2(ii, jj) = 2
 
@@ -451,7 +451,7 @@ Partial Public Class Form1
 				If ch_Item1_1_x(ii, jj) <= -100 + WG Or ch_Item1_1_x(ii, jj) >= FieldWidth + 100 + WG _
 					Or ch_Item1_1_y(ii, jj) <= -100 Or ch_Item1_1_y(ii, jj) >= FieldHeight + 100 Then
 
-					ch_Item1_1_x(ii, jj) = -5550
+					ch_Item1_1_x(ii, jj) = Er5550
 					ch_Item1_1_y(ii, jj) = 5550
 					ch_Item1_1_dx(ii, jj) = 0
 					ch_Item1_1_dy(ii, jj) = 0
