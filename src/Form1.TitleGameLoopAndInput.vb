@@ -668,8 +668,8 @@ Partial Public Class Form1
             ((m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 5) And (m_GameTime >= 291 And m_GameTime <= 4700)) Then
                 ' Offsets are measured against a 1280 by 720 form: a 1000-pixel-wide form adds 140
                 ' to x. The division yields a Double, and CInt rounds halves to even.
-                ch_Jiki1_1_Px = CInt(e.X - 15 + (1280 - Me.Width) / 2)
-                ch_Jiki1_1_Py = CInt(e.Y - 70 + (720 - Me.Height) / 2 - 20 * (igs1_1 - 1))
+                ch_Jiki1_1_Px = CInt(e.X - 15 + (B1280 - Me.Width) / 2)
+                ch_Jiki1_1_Py = CInt(e.Y - 70 + (FieldHeight - Me.Height) / 2 - 20 * (igs1_1 - 1))
             End If
         End If
     End Sub
