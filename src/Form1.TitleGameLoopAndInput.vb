@@ -2,12 +2,12 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Plays a 200-tick caption starting one tick after Suu200. It spins and grows for 36 ticks,
+    ''' Plays a 200-tick caption starting one tick after StTime. It spins and grows for 36 ticks,
     ''' holds still for 127, then spins and shrinks for 37. Every phase stays centred on (320+WG,
     ''' 360), so the caption does not drift while it scales.
     ''' </summary>
-    Public Sub Draw_Text_2dCg1_1_1(CanvasWork As Bitmap, ImageCg As Image, Suu200 As Integer)
-        If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
+    Public Sub Draw_Text_2dCg1_1_1(CanvasWork As Bitmap, ImageCg As Image, StTime As Integer)
+        If m_GameTime >= 1 + StTime And m_GameTime <= 36 + StTime Then
             Dim B As Graphics
             Dim TfmMatLocal As Drawing2D.Matrix
 
@@ -15,14 +15,14 @@ Partial Public Class Form1
             ' The angle grows 10 degrees per tick and reaches 350 on the last grow tick. The size
             ' grows 6.6 by 2.2 per tick, so that tick draws 231 by 77, just under the 240 by 80 of
             ' the still phase.
-            TfmMatLocal.RotateAt(+10 * (m_GameTime - (1 + Suu200)), New Point(320 + WG, 360))
+            TfmMatLocal.RotateAt(+10 * (m_GameTime - (1 + StTime)), New Point(320 + WG, 360))
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
-            B.DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200))), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
+            B.DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + StTime))), CInt(360 - 1.1 * (m_GameTime - (1 + StTime))), CInt(6.6 * (m_GameTime - (1 + StTime))), CInt(2.2 * (m_GameTime - (1 + StTime))))
             B.Dispose()
             TfmMatLocal.Dispose()
         End If
-        If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
+        If m_GameTime >= 37 + StTime And m_GameTime <= 163 + StTime Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
             ' 240 by 80 at (200+WG, 320) has the same centre as the pivot above, so the still
@@ -30,17 +30,17 @@ Partial Public Class Form1
             B.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
             B.Dispose()
         End If
-        If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
+        If m_GameTime >= 164 + StTime And m_GameTime <= 200 + StTime Then
             Dim B As Graphics
             Dim TfmMatLocal As Drawing2D.Matrix
 
             TfmMatLocal = New Drawing2D.Matrix
             ' This turns the other way, reaching -360 on the final tick. After CInt that tick
             ' draws 2 by 1 (240-237.6 and 80-79.2), so the width and height never go negative.
-            TfmMatLocal.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(320 + WG, 360))
+            TfmMatLocal.RotateAt(-10 * (m_GameTime - (164 + StTime)), New Point(320 + WG, 360))
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
-            B.DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200))), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            B.DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + StTime))), CInt(320 + 1.1 * (m_GameTime - (164 + StTime))), CInt(240 - 6.6 * (m_GameTime - (164 + StTime))), CInt(80 - 2.2 * (m_GameTime - (164 + StTime))))
             B.Dispose()
             TfmMatLocal.Dispose()
         End If
@@ -49,34 +49,34 @@ Partial Public Class Form1
     ''' Same effect as Draw_Text_2dCg1_1_1, with the image and the pivot both shifted down by SuuY
     ''' pixels.
     ''' </summary>
-    Public Sub Draw_Text_2dCg1_1_2(CanvasWork As Bitmap, ImageCg As Image, SuuY As Integer, Suu200 As Integer)
-        If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
+    Public Sub Draw_Text_2dCg1_1_2(CanvasWork As Bitmap, ImageCg As Image, SuuY As Integer, StTime As Integer)
+        If m_GameTime >= 1 + StTime And m_GameTime <= 36 + StTime Then
             Dim B As Graphics
             Dim TfmMatLocal As Drawing2D.Matrix
 
             TfmMatLocal = New Drawing2D.Matrix
-            TfmMatLocal.RotateAt(+10 * (m_GameTime - (1 + Suu200)), New Point(320 + WG, 360 + SuuY))
+            TfmMatLocal.RotateAt(+10 * (m_GameTime - (1 + StTime)), New Point(320 + WG, 360 + SuuY))
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
-            B.DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
+            B.DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + StTime))), CInt(360 - 1.1 * (m_GameTime - (1 + StTime)) + SuuY), CInt(6.6 * (m_GameTime - (1 + StTime))), CInt(2.2 * (m_GameTime - (1 + StTime))))
             B.Dispose()
             TfmMatLocal.Dispose()
         End If
-        If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
+        If m_GameTime >= 37 + StTime And m_GameTime <= 163 + StTime Then
             Dim B As Graphics
             B = Graphics.FromImage(CanvasWork)
             B.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
             B.Dispose()
         End If
-        If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
+        If m_GameTime >= 164 + StTime And m_GameTime <= 200 + StTime Then
             Dim B As Graphics
             Dim TfmMatLocal As Drawing2D.Matrix
 
             TfmMatLocal = New Drawing2D.Matrix
-            TfmMatLocal.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(320 + WG, 360 + SuuY))
+            TfmMatLocal.RotateAt(-10 * (m_GameTime - (164 + StTime)), New Point(320 + WG, 360 + SuuY))
             B = Graphics.FromImage(CanvasWork)
             B.Transform = TfmMatLocal
-            B.DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            B.DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + StTime))), CInt(320 + 1.1 * (m_GameTime - (164 + StTime)) + SuuY), CInt(240 - 6.6 * (m_GameTime - (164 + StTime))), CInt(80 - 2.2 * (m_GameTime - (164 + StTime))))
             B.Dispose()
             TfmMatLocal.Dispose()
         End If
