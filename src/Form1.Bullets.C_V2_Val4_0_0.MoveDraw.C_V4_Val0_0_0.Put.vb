@@ -64,7 +64,7 @@ Partial Public Class Form1
                             ch_Teki1_1_C_V2_Val4_0_0_drt(tw1, tw2) += 1
                             If tw2 >= 0 And tw2 <= 19 Then
                                 If ch_Teki1_1_C_V2_Val4_0_0_drt(tw1, tw2) >= 1 And ch_Teki1_1_C_V2_Val4_0_0_drt(tw1, tw2) <= 4 Then ch_Teki1_1_C_V2_Val4_0_0_dr(tw1, tw2) = PI * 0.5
-                                ' Stages 2 and 3 turn more slowly, PI/180 (1 degree) per frame.
+                                ' Stages 2 and 4 turn more slowly, PI/180 (1 degree) per frame.
                                 ' Here the first half subtracts and the second half adds, which is
                                 ' the reverse of stage 1.
                                 If ch_Teki1_1_C_V2_Val4_0_0_drt(tw1, tw2) >= 5 And ch_Teki1_1_C_V2_Val4_0_0_drt(tw1, tw2) <= 74 Then ch_Teki1_1_C_V2_Val4_0_0_dr(tw1, tw2) -= PI / 180
@@ -80,7 +80,7 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If m_Back_No = 3 Then
+                    If m_Back_No = 4 Then
                         If tw1 = 35 Then
                             ch_Teki1_1_C_V2_Val4_0_0_drt(tw1, tw2) += 1
                             If tw2 >= 0 And tw2 <= 19 Then
@@ -221,8 +221,7 @@ Partial Public Class Form1
 
         End If
 
-        ' This block draws row 35 for stage 4. Move curves row 35 only when m_Back_No is 3; on
-        ' other stages Move keeps the row's heading unchanged.
+        ' This block draws row 35 for stage 4, the row that Move curves on that stage.
         If m_Back_No = 4 Then
 
             For tw1 = 35 To 35

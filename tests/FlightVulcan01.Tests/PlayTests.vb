@@ -125,6 +125,14 @@ Public Class PlayTests
                 Tick(Game, 10)
                 Assert.Equal(1, Game.ch_Teki1_1_C_V1_Val0_0_0_active(19, 0))
                 Assert.Equal(0.5 * Math.PI + 7 * 1.6 * Math.PI / 180, Game.ch_Teki1_1_C_V1_Val0_0_0_dr(19, 0), 6)
+                ' On stage 4 a shot of craft 35's pairs bends away from straight down.
+                Game.Stage4ToolStripMenuItem.PerformClick()
+                Tick(Game, 2)
+                Game.PutTeki1_1_C_V2_Val4_0_0(35, 0)
+                Game.ch_Teki1_1_C_V2_Val4_0_0_x(35, 0) = Game.WG + 100
+                Game.ch_Teki1_1_C_V2_Val4_0_0_y(35, 0) = 100
+                Tick(Game, 10)
+                Assert.Equal(0.5 * Math.PI - 6 * Math.PI / 180, Game.ch_Teki1_1_C_V2_Val4_0_0_dr(35, 0), 6)
             End Sub)
     End Sub
 
