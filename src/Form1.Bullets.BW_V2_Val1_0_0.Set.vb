@@ -8,8 +8,8 @@ Partial Public Class Form1
         End If
     End Sub
     Public Sub SetPtn4Teki1_1_BW_V2_Val1_0_0(Kazu0 As Integer, i As Integer)
-        ' Count 8 matches only i = 2 and places indices 2 and 22. Each pair is offset by 20, so i
-        ' from 0 to 19 uses indices 0 to 39.
+        ' Count 8 matches only i = 2 and places indices 2 and 22. Each pair is offset by 20. The
+        ' caller's count starts at 1, so i = 0 never matches and indices 0 and 20 stay unused.
         If ch_Teki1_1_BW_V2_Val1_0_0_cnt(Kazu0) = 4 * i Then
             PutTeki1_1_BW_V2_Val1_0_0(Kazu0, i)
             PutTeki1_1_BW_V2_Val1_0_0(Kazu0, 20 + i)
