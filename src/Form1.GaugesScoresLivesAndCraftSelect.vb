@@ -78,6 +78,18 @@ Partial Public Class Form1
         Dim MyBrush11 As New SolidBrush(Cl1)
         Dim MyPoint12 As New Point(330 + WG, 90 + GageH)
         gWork.DrawString("PROCESS", MyFont10, MyBrush11, MyPoint12)
+        MyPen0.Dispose()
+        MyPen1.Dispose()
+        MyFont8.Dispose()
+        MyBrush07.Dispose()
+        MyPen2.Dispose()
+        MyPen3.Dispose()
+        MyFont9.Dispose()
+        MyBrush10.Dispose()
+        MyPen00.Dispose()
+        MyPen01.Dispose()
+        MyFont10.Dispose()
+        MyBrush11.Dispose()
 
         End Using
     End Sub
@@ -134,6 +146,14 @@ Partial Public Class Form1
                     If ch_Teki1_1_BonBon_Cnt(I) >= 0 And ch_Teki1_1_BonBon_Cnt(I) <= 10 Then gWork.DrawLine(MyPen02, 420 + WG, FieldHeight - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(I), FieldHeight - 40)
                     If ch_Teki1_1_BonBon_Cnt(I) >= 11 And ch_Teki1_1_BonBon_Cnt(I) <= 20 Then gWork.DrawLine(MyPen02, 420 + WG, FieldHeight - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(I) - 11), FieldHeight - 40)
                 Next I
+                MyFont00.Dispose()
+                MyBrush00.Dispose()
+                MyPen00.Dispose()
+                MyPen01.Dispose()
+                MyFont08.Dispose()
+                MyBrush01.Dispose()
+                MyPen03.Dispose()
+                MyPen02.Dispose()
 
             End If
         End If
